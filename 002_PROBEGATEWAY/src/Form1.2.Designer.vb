@@ -1,0 +1,54 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Toolbar1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents CALIB20 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents CALIB4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DIAGNOSTIC As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TEMP_SENSOR As System.Windows.Forms.ToolStripButton
+    Friend WithEvents echo_chart As System.Windows.Forms.ToolStripButton
+    Friend WithEvents echo_profile As System.Windows.Forms.ToolStripButton
+    Friend WithEvents auto_scan As System.Windows.Forms.ToolStripButton
+    Friend WithEvents s_download As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FILE_MENU As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelSIDtoDis As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SensorSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TOOLS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents applications As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem19 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResettoDefaults As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Selectprot As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RSprot As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MDprot As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents rsenid As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ADDSENSOR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents REMOVEID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FIXID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RESETp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DistanceCalib4ma As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DistanceCalib20ma As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents temps As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tempc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tempfr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents radarfilt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents rPIPE As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents selDiam As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ftblank As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents windowout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lofeco As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cleanshot As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents sel203 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bursts As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Filters As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents highpower As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dumpoff As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dumpon As System.Windows.Forms.ToolStripMenuItem
+End Class

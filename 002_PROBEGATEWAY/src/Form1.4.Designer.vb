@@ -1,0 +1,51 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PowerCoefToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MINIProbeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TCPIPToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents ReSize1 As LarcomAndYoung.Windows.Forms.ReSize
+    Friend WithEvents DistanceToTargetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SOLID_LIQUID_RADAR_ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TANKDISPLAYToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectDataLinkSpeedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CUSTOMTANKFarmToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DACoffset As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents FactoryTools As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents SPDdlk As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents SPD0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents SPD1 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents racalib As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents rbcalib As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents bcalib As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents acalib As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents clrEE As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents menu20dac As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents menu4mA As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents ETdistance As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents fultankdist As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents RADARFRQ As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents radar5 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents radar6 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents radar7 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents menuTransduser As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents FRQ6 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents frq5 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents frq4 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents frq0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents frq1 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents frq2 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents frq3 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents ToolStripMenuItem13 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents ToolStripMenuItem14 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents tmpC As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Rntemp As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents TNtemp As System.Windows.Forms.ToolStripMenuItem
+End Class

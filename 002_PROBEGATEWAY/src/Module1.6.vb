@@ -1,0 +1,190 @@
+Imports EASendMail20
+
+
+Imports System.Net.Sockets
+
+
+Imports System.Data.OleDb
+
+
+Module Module1
+    Public locpath As String
+    Public TDformat As Int32
+    Public TNAME As String
+    Public CUSTOM As Int32
+    Public sefi As String
+    Public Const cl4 As Int32 = 20
+    Public tankcp As System.Windows.Forms.Form()
+  
+
+
+
+    Public tankcpo As Int32
+
+
+    Public ALARMFt() As Int32
+    ''' <summary>
+    ''' Opens a new display window for whichever tank form's Name matches TNAME, stores it at
+    ''' tankcp(tankcpo) and records its number in CUSTOM. tankcp must already be sized so tankcpo is
+    ''' a valid index.
+    ''' </summary>
+    Public Function ShowTank()
+        If TANK_1.Name = TNAME Then
+            CUSTOM = 1
+            Dim custouai As New TANK_1()
+            tankcp(tankcpo) = custouai
+            ' Show first so the form loads and starts running, then hide it so it keeps working in
+            ' the background without being seen.
+            custouai.Show()
+            custouai.Visible = 0
+        ElseIf TANK_2.Name = TNAME Then
+            CUSTOM = 2
+            Dim custouai As New TANK_2()
+            tankcp(tankcpo) = custouai
+            custouai.Show()
+            custouai.Visible = 0
+
+        ElseIf TANK_3.Name = TNAME Then
+            CUSTOM = 3
+            Dim custouai As New TANK_3()
+            tankcp(tankcpo) = custouai
+            custouai.Show()
+            custouai.Visible = 0
+        ElseIf TANK_4.Name = TNAME Then
+            CUSTOM = 4
+            Dim custouai As New TANK_4()
+            tankcp(tankcpo) = custouai
+            custouai.Show()
+            custouai.Visible = 0
+        ElseIf TANK_5.Name = TNAME Then
+            CUSTOM = 5
+            Dim custouai As New TANK_5()
+            tankcp(tankcpo) = custouai
+            custouai.Show()
+            custouai.Visible = 0
+        ElseIf TANK_6.Name = TNAME Then
+            CUSTOM = 6
+            Dim custouai As New TANK_6()
+            tankcp(tankcpo) = custouai
+            custouai.Show()
+            custouai.Visible = 0
+        ElseIf TANK_7.Name = TNAME Then
+            CUSTOM = 7
+            Dim custouai As New TANK_7()
+            tankcp(tankcpo) = custouai
+            custouai.Show()
+            custouai.Visible = 0
+        ElseIf TANK_8.Name = TNAME Then
+            CUSTOM = 8
+            Dim custouai As New TANK_8()
+            tankcp(tankcpo) = custouai
+            custouai.Show()
+            custouai.Visible = 0
+        End If
+        ' Returns 1 even when no tank name matches. In that case nothing is stored and CUSTOM
+        ' keeps its old value.
+        Return 1
+    End Function
+    ''' <summary>
+    ''' Appends every listed tank's readings to the history file, then rewrites the latest-readings
+    ''' file with the same block.
+    ''' </summary>
+    Public Function hcollect() As Integer
+        Dim lec, ora, NUME, LED
+        
+        Dim lineitem, pla, platar, ina As Object
+        Dim objStreamWriter As IO.StreamWriter
+        If TDformat = 0 Then
+            objStreamWriter = IO.File.AppendText(locpath + "\um_PROBE\GatewayPC_NET\log/Tanks_H.txt")
+        Else
+            objStreamWriter = IO.File.AppendText(locpath + "\um_PROBE\GatewayPC_NET\log/Tanks_H.csv")
+        End If
+
+
+        ' The time is taken once, before the loop, so every tank in one pass gets the same stamp,
+        ' e.g. "14:05  03/07/24".
+        ora = Format(TimeOfDay, "HH:mm")
+        lec = Format(Today(), "MM/dd/yy")
+        For lineitem = 0 To CUSTOM_TANKS.ListBox1.Items.Count - 1
+            pla = CUSTOM_TANKS.ListBox1.Items.Item(lineitem)
+            platar = InStr(1, pla, " ", CompareMethod.Binary)
+            ' Each ListBox entry needs a space after the name. Without one, InStr returns 0 and
+            ' Left gets -1, which throws.
+            ina = Left(pla, platar - 1)
+            If TDformat = 1 Then
+                objStreamWriter.WriteLine("'" & ora & "  " & lec)
+            Else
+                objStreamWriter.WriteLine(ora & "  " & lec)
+            End If
+            objStreamWriter.WriteLine("Tank Name = " & ina)
+
+            ' ListBox index i maps to items(i + 1). The four controls are written from index 3
+            ' down to 0.
+            objStreamWriter.WriteLine(CUSTOM_TANKS.items(lineitem + 1).Controls(3).Text)
+            objStreamWriter.WriteLine(CUSTOM_TANKS.items(lineitem + 1).Controls(2).Text)
+            objStreamWriter.WriteLine(CUSTOM_TANKS.items(lineitem + 1).Controls(1).Text)
+            objStreamWriter.WriteLine(CUSTOM_TANKS.items(lineitem + 1).Controls(0).Text)
+            objStreamWriter.WriteLine("                                                   ")
+        Next lineitem
+        objStreamWriter.Close()
+        Try
+            If TDformat = 0 Then
+                Kill(locpath + "\um_PROBE\GatewayPC_NET\log/Tanks_Last.txt")
+            Else
+                Kill(locpath + "\um_PROBE\GatewayPC_NET\log/Tanks_Last.txt")
+            End If
+        Catch exp As Exception
+
+        End Try
+      
+
+        If TDformat = 0 Then
+            sefi = locpath + "\um_PROBE\GatewayPC_NET\log/Tanks_Last.txt"
+        Else
+            sefi = locpath + "\um_PROBE\GatewayPC_NET\log/Tanks_Last.csv"
+        End If
+        Dim objStreamWr As IO.StreamWriter
+        ' Append is False, so this file holds only the latest pass.
+        objStreamWr = New IO.StreamWriter(sefi, False)
+
+
+            ora = Format(TimeOfDay, "HH:mm")
+            lec = Format(Today(), "MM/dd/yy")
+            For lineitem = 0 To CUSTOM_TANKS.ListBox1.Items.Count - 1
+                NUME = CUSTOM_TANKS.ListBox1.Items.Item(lineitem)
+                LED = InStr(1, NUME, " ", CompareMethod.Binary)
+                pla = Left(NUME, LED - 1)
+                If TDformat = 1 Then
+                    objStreamWr.WriteLine("'" & ora & "  " & lec)
+                Else
+                    objStreamWr.WriteLine(ora & "  " & lec)
+                End If
+
+                objStreamWr.WriteLine("Tank Name = " & pla)
+
+                objStreamWr.WriteLine(CUSTOM_TANKS.items(lineitem + 1).Controls(3).Text)
+                objStreamWr.WriteLine(CUSTOM_TANKS.items(lineitem + 1).Controls(2).Text)
+                objStreamWr.WriteLine(CUSTOM_TANKS.items(lineitem + 1).Controls(1).Text)
+                objStreamWr.WriteLine(CUSTOM_TANKS.items(lineitem + 1).Controls(0).Text)
+                objStreamWr.WriteLine("                                                   ")
+
+
+            Next lineitem
+       
+        objStreamWr.Close()
+
+    End Function
+
+    Public Function alarmsav() As Integer
+        Dim objStreamWr As IO.StreamWriter
+        Dim nonro As Object
+        objStreamWr = IO.File.AppendText(locpath + "\um_PROBE\GatewayPC_NET\AlarmSAV.txt")
+        ' The loop is inclusive, so it writes 21 values (0 to 20). ALARMFt needs at least 21
+        ' elements.
+        For nonro = 0 To cl4
+            objStreamWr.WriteLine(ALARMFt(nonro))
+        Next nonro
+        objStreamWr.Close()
+    End Function
+
+End Module

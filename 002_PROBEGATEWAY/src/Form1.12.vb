@@ -67,7 +67,7 @@ Partial Public Class Form1
                     If Convert.ToSingle(Label16.Text) <> 0 Then
                         ' The sound is played only while silencef is 0, and it plays again on
                         ' every tick while the reading stays in this band.
-                        If silencef = 0 Then My.Computer.Audio.Play("C:\LEVEL\um_PROBE\GatewayPC_NET\notify.wav", AudioPlayMode.Background)
+                        If silencef = 0 Then My.Computer.Audio.Play(locpath & "\um_PROBE\GatewayPC_NET\notify.wav", AudioPlayMode.Background)
                         CUSTOM_TANKS.tbar(tk).FillColor = System.Drawing.Color.Red
                         ALARMFt(SelSID0) = 1
                     Else
@@ -92,7 +92,7 @@ Partial Public Class Form1
                     End If
                 ElseIf flg1 = (t4 > Convert.ToSingle(Label19.Text)) Then
                     If Convert.ToSingle(Label19.Text) <> 0 Then
-                        If silencef = 0 Then My.Computer.Audio.Play("C:\LEVEL\um_PROBE\GatewayPC_NET\notify.wav", AudioPlayMode.Background)
+                        If silencef = 0 Then My.Computer.Audio.Play(locpath & "\um_PROBE\GatewayPC_NET\notify.wav", AudioPlayMode.Background)
                         CUSTOM_TANKS.tbar(tk).FillColor = System.Drawing.Color.Red
                         ALARMFt(SelSID0) = 1
                     Else

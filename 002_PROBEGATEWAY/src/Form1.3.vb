@@ -213,8 +213,8 @@ Partial Public Class Form1
         ClR2 = 30
         ' locpath is assigned only when ChDir succeeds, and every later path is built from it.
         Try
-            ChDir("c:\level\um_PROBE\GatewayPC_NET\")
-            locpath = "c:\level"
+            ChDir(My.Settings.locpath & "\um_PROBE\GatewayPC_NET\")
+            locpath = My.Settings.locpath
         Catch ex As Exception
         End Try
 

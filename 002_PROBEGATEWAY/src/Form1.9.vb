@@ -219,7 +219,7 @@ Partial Public Class Form1
         Try
             ' Timer2 only starts after a successful connect; on failure the protocol checks are
             ' left as they were.
-            tcpClient.Connect("169.254.240.117", 10001)
+            tcpClient.Connect(My.Settings.ProbeHost, My.Settings.ProbePort)
         Catch ex As Exception
             StatusBar1.Items.Item(0).Text = "TCP/IP Not Connected"
 
@@ -294,7 +294,7 @@ Partial Public Class Form1
             ' When the stream cannot be read, every tick tries to reconnect to the same fixed
             ' address and port.
             Try
-                tcpClient.Connect("169.254.240.117", 10001)
+                tcpClient.Connect(My.Settings.ProbeHost, My.Settings.ProbePort)
                 networkStream = tcpClient.GetStream()
 
             Catch ex As Exception

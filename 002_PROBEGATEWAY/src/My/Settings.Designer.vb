@@ -44,6 +44,30 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("c:\level")> _
+        Public ReadOnly Property locpath() As String
+            Get
+                Return CType(Me("locpath"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("169.254.240.117")> _
+        Public ReadOnly Property ProbeHost() As String
+            Get
+                Return CType(Me("ProbeHost"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("10001")> _
+        Public ReadOnly Property ProbePort() As Integer
+            Get
+                Return CType(Me("ProbePort"), Integer)
+            End Get
+        End Property
     End Class
 End Namespace
 

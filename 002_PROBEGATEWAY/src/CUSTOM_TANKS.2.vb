@@ -22,7 +22,7 @@ Partial Public Class CUSTOM_TANKS
         End Get
     End Property
 
-    Private Sub CUSTOM_TANKS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CUSTOM_TANKS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim DANE() As Object
         Dim PATH As Object
         Dim TIDX As Object

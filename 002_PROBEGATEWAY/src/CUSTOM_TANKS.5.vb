@@ -6,7 +6,9 @@ Partial Public Class CUSTOM_TANKS
     ''' Indexed from 1: list entry i of ListBox1 is reported from items(i + 1), so element 0 is not
     ''' read here.
     ''' </summary>
-    Public items() As GroupBox
+    Public items(20) As GroupBox
+    Public tbar(20) As SymbolFactoryDotNet.CutawayControl
+    Public labels(20) As Integer
     Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
     Friend WithEvents Label80 As System.Windows.Forms.Label
     Friend WithEvents Label76 As System.Windows.Forms.Label

@@ -383,8 +383,13 @@ Partial Public Class Form1
             .Item(1).Text = Now
         End With
 
-        ' Image.FromFile keeps RED_1.ICO locked while the image is in use.
-        StatusBar1.Items(2).Image = Bitmap.FromFile(locpath + "\um_PROBE\GatewayPC_NET\RED_1.ICO")
+        ' The open stream keeps RED_1.ICO locked while the image is in use.
+        StatusBar1.Items(2).Image = Bitmap.FromStream(IO.File.OpenRead(locpath + "\um_PROBE\GatewayPC_NET\RED_1.ICO"))
+        ' The designer hides these and nothing else shows them; each handler's own guard refuses until the link runs.
+        For Each item As ToolStripItem In New ToolStripItem() {TOOLS, applications, SensorSt, ToolStripMenuItem6, ToolStripMenuItem9, ToolStripStatusLabel5, ToolStripStatusLabel4}.Concat(Toolbar1.Items.Cast(Of ToolStripItem))
+            item.Visible = True
+            item.Enabled = True
+        Next
     End Sub
 
 

@@ -116,8 +116,8 @@ Partial Public Class Form1
             ' Stopping Timer1 ends polling. bycnt = 0 drops any half-received frame.
             Timer1.Enabled = False
             bycnt = 0
-            Toolbar1.Items(5).Enabled = False
-            Toolbar1.Items(4).Enabled = True
+            Toolbar1.Items(3).Enabled = False
+            Toolbar1.Items(1).Enabled = True
             StartDataLink = 1
             ' Pending calibration requests are cancelled so they do not fire on the next start.
             FTcalibration = 0
@@ -139,7 +139,7 @@ Partial Public Class Form1
                 Toolbar1.Items(I).Enabled = True
             Next
             StatusBar1.Items(2).Text = "Data Link stopped"
-            StatusBar1.Items(2).Image = System.Drawing.Image.FromFile(CStr(locpath) & "\um_PROBE\GatewayPC_NET\RED_1.ICO")
+            StatusBar1.Items(2).Image = System.Drawing.Image.FromStream(IO.File.OpenRead(CStr(locpath) & "\um_PROBE\GatewayPC_NET\RED_1.ICO"))
         Else
             MsgBox("Stop profile logging and profile display")
             ToolStripButton5.Checked = False

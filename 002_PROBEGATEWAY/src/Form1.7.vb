@@ -2,6 +2,7 @@ Option Strict Off
 Option Explicit On
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
+    Private butt As Object
     Private Sub sel203_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sel203.Click
         Dim ChangeVal As Object
         If StartDataLink = 0 And autoscanF = 0 And AllSensorsStatus = 0 And logprof = 0 Then

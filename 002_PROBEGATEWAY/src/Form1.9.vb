@@ -19,6 +19,7 @@ Imports System.Data.SqlClient
 Imports System.Convert
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
+    Private myReadBuffer(67) As Byte
 
     Public Sub auto_scan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles auto_scan.Click
         Dim atmp As Object

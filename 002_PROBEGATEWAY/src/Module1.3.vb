@@ -14,7 +14,7 @@ Partial Module Module1
     Public Const cl0 As Integer = 12
     Public Const ch1 As Integer = 15
     Public ErrNum As Integer
-    Public ErrTab() As String
+    Public ErrTab(10) As String
 
     ''' <summary>
     ''' Four branches cover every sign combination of ee - ef and the order of ec against ee. When

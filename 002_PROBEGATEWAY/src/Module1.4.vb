@@ -90,7 +90,7 @@ Partial Module Module1
     Public f140c As Single
     Public f140d As Single
 
-    Public PeakTab() As Integer
+    Public PeakTab(10) As Integer
 
     Public errorFlags As String
     Public Function UPLOAD() As Integer

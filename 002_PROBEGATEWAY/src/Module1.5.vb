@@ -15,7 +15,6 @@ Partial Module Module1
     Public Const FRQ As Integer = 60
     Public Const echoFT0 As Integer = 65
     Public Const cntndata As Integer = 11
-    Public Const cl4 As Integer = 20
     Public Const rd2 As Integer = 30
 
     Public psize As Integer
@@ -645,7 +644,7 @@ Partial Module Module1
             End If
         Next ff
     End Function
-    Public ProfTab() As Integer
-    Public SensTab() As Integer
+    Public ProfTab(2100) As Integer
+    Public SensTab(53) As Integer
 
 End Module

@@ -13,8 +13,7 @@ Module Module1
     Public TNAME As String
     Public CUSTOM As Int32
     Public sefi As String
-    Public Const cl4 As Int32 = 20
-    Public tankcp As System.Windows.Forms.Form()
+    Public tankcp(20) As System.Windows.Forms.Form
   
 
 
@@ -22,7 +21,7 @@ Module Module1
     Public tankcpo As Int32
 
 
-    Public ALARMFt() As Int32
+    Public ALARMFt(270) As Int32
     ''' <summary>
     ''' Opens a new display window for whichever tank form's Name matches TNAME, stores it at
     ''' tankcp(tankcpo) and records its number in CUSTOM. tankcp must already be sized so tankcpo is

@@ -17,8 +17,102 @@ Partial Module Module1
     Public DataReceived As Integer
     Public numberOfBytesRead As Integer
     '---------------------------------- 
-    Public bytes() As Byte
-    Public OutBuffer() As Byte
+    Public bytes(67) As Byte
+    Public OutBuffer(8) As Byte
+    '---------------------------------- link, polling and scan
+    Public StartDataLink As Integer
+    Public ModRTU, ModRTUready As Integer
+    Public modbFP, scanDB As Integer
+    Public ret_val, retscn, tmsgid As Integer
+    Public HPORT As Integer
+    Public Hspeed, Nspeed As Integer
+    Public spd_tun, ini_speed, SPDflag_T As Integer
+    Public UploadFlg0, firstpass, DownloadF As Integer
+    Public AllSensorsStatus, CalibInProgress As Integer
+    Public MODINI, dzwonek As Integer
+    Public autoscanF, autoscanCNT, autoscanTM As Integer
+    Public SelSID0, SIDbuf, SensorNB, SaveSoffset As Integer
+    Public SensTabM(20) As Integer
+    Public PICbuf(4) As Integer
+    '---------------------------------- request flags (PICbuf holds the payload)
+    Public RDsenID, FIXsenID, FIXSID, ResetProbe, ResetDefaults As Integer
+    Public SPDflag, SPDflagF, PWRadjst, reflection_flag As Integer
+    Public Selectfilter, Selectburst, SelectLossOfE, LossEchoFlag As Integer
+    Public DAC_flag, AverageFlag, FACflag, CleanShotF As Integer
+    Public highPWR, FTblankF, WindOutF, WindowOutFlag, WindowOutFlagM As Integer
+    Public pipeFlag, radarFilter, radarRange, DiamFlag As Integer
+    Public ANTENA_6, ANTENA_8, SELEALR, butflag, setpointFlag As Integer
+    Public rfreq5, rfreq6, rfreq7 As Integer
+    Public Pfreq25, Pfreq45, Pfreq51, Pfreq64, Pfreq69, Pfreq80, Pfreq148 As Integer
+    Public oil_calib, oilflag, oil_tuning, serialnb, mod_units As Integer
+    Public NtempFlag, NtempDisp, TTcalibration, FTcalibration, ETcalibration As Integer
+    Public racalibF, R2Calib, SbCalib, LaCalib As Integer
+    Public clearEE, clearEEcnt, DAC20calib, DAC4calib As Integer
+    Public ETdistF, FTdistF, FTdistT As Integer
+    '---------------------------------- sensor data base and readings
+    Public Sensordb(20, 24) As Single
+    Public CTdist As Long
+    Public CTdisp As Single
+    Public ETCdist, FTCdist As Long
+    Public przeg, przeg1 As Long
+    Public znak1, znak2 As Integer
+    Public cal20H, cal20L, cal4H, cal4L As Integer
+    Public spanH, spanL As Integer
+    Public pomiarMA As Single
+    Public arrpomiar(2) As Single
+    Public T_FEET, T_METER As Single
+    Public WindowOutTimer, WindowOutTimerM As Long
+    '---------------------------------- distance calibration (Frame4)
+    Public TankDist As Integer
+    Public ETdist, ETdistSave As Single
+    Public FTdist, FTdistSave As Single
+    Public SAVEfeetE, SAVEfeetF, SAVEfeetT As Single
+    Public SAVEinchE, SAVEinchF, SAVEinchT As Single
+    '---------------------------------- probe settings
+    Public RFRQ, PROTflag As Integer
+    Public REFtemp, MaxT As Single
+    Public BURSTsav, FILTERsav As Integer
+    Public p_day, p_month, p_year, p_srnb As String
+    Public TNtempV As Integer
+    Public FAClow, FAChigh As Integer
+    Public OIL_VAL As Single
+    Public oil_pic As Integer
+    Public oilapplication, oildata, OILCOUNTER As Integer
+    Public refl_data As Integer
+    Public factory_set, production, ModifyMemory As Integer
+    '---------------------------------- temperature
+    Public TEMPF, TGoffset As Integer
+    Public TempTab(59) As Single
+    Public TempGraph(10) As Single
+    '---------------------------------- alarms: index = sensor ID, ID + 100 = units flag
+    Public HHalarm(270), Halarm(270), Lalarm(270), LLalarm(270) As Single
+    Public alarm_s(270), silence_s(270) As Integer
+    Public dzwo(270) As Integer
+    Public hh_dz, h_dz, l_dz, ll_dz As Integer
+    Public ALARMF, silencef, a_units As Integer
+    '---------------------------------- tanks
+    Public SIUNITS As Integer
+    Public lselect, tankcnt, tankflg As Integer
+    Public custom_tanks_l, cust_ref As Integer
+    Public TANK1_FL, TANK6_FL, TANK7_FL, TANK8_FL As Integer
+    Public TNAME1 As String
+    Public tanks_lst(20) As String
+    Public SR As System.IO.StreamReader
+    Public wysokosc_1, srednica_1, QM_1 As Single
+    Public wysokosc_6, srednica_6, QM_6 As Single
+    Public wysokosc_7, srednica_7, QM_7 As Single
+    Public wysokosc_8, wysokosc1_8, LENGTH_8, szerokosc_8, QM_8 As Single
+    '---------------------------------- reports, mail and logging
+    Public RPFLAG, reportf, SendMail, DataLogg As Integer
+    Public rateTD, rateTDc As Integer
+    Public rptim, startrp As String
+    Public mail_from, mail_to, mail_user, mail_pasw As String
+    Public SMTP_ADR, SMTP_PORT, smtp_encr, emailadres As String
+    Public dataPATH, LOGGPATH, selfile As String
+    Public lastdat(32) As String
+    '---------------------------------- sensor list and diagnostics
+    Public addsensorF, removeIDF, form2Flg As Integer
+    Public errors(7) As System.Windows.Forms.Label
     '*********************************************************
     Function SendToSensor() As Integer
         SendToSensor = 0
@@ -97,4 +191,93 @@ Partial Module Module1
         End If
     End Function
     '*************************************************************   
+    ' written in the probe link / data windows / reports issue
+    Public Sub SendNextReq()
+    End Sub
+    ' written in the probe link / data windows / reports issue
+    Public Sub UpdateSensorFile()
+    End Sub
+    ' written in the probe link / data windows / reports issue
+    Public Sub checkErrors()
+    End Sub
+    ' written in the probe link / data windows / reports issue
+    Public Sub tempSensor()
+    End Sub
+    ' written in the probe link / data windows / reports issue
+    Public Sub LOGRPRT()
+    End Sub
+    Public Function OctToBin(ByVal c As String) As String
+        '-------------------------------------------------------------------------------
+        'convert one octal digit into 3 bit symbols, the inverse of binoctal
+        '-------------------------------------------------------------------------------
+        ' Anything other than one digit 0 to 7 returns "".
+        Dim Result As String = ""
+        Select Case c
+            Case "0" : Result = "000"
+            Case "1" : Result = "001"
+            Case "2" : Result = "010"
+            Case "3" : Result = "011"
+            Case "4" : Result = "100"
+            Case "5" : Result = "101"
+            Case "6" : Result = "110"
+            Case "7" : Result = "111"
+        End Select
+        Return Result
+    End Function
+    '-------------------------------------------------------------------------------
+    ' Two-point calibrations. Each pair gives the slope a (counts per inch) and the
+    ' offset b (counts) of the line count = a * inches + b through the AD value aa at
+    ' the first distance and bb at the second, so that inches = (count - b) / a.
+    '   CalA, CalB   : aa at ClR1 (17.5 in), bb at CalD1 (126.75 in, the switch point)
+    '   CalR1, CalR2 : aa at ClR1, bb at ClR2 (30 in for radar, 126.75 in otherwise)
+    '   CalR3, CalR4 : aa at ClR2, bb at CalD1 (used only while ClR2 = 30)
+    ' Equal distances give slope 0 and offset aa instead of a division by zero.
+    '-------------------------------------------------------------------------------
+    Public Function CalSlope(ByVal aa As Long, ByVal bb As Long, ByVal da As Double, ByVal db As Double) As Single
+        If db = da Then Return 0
+        Return CSng((bb - aa) / (db - da))
+    End Function
+    Public Function CalA(ByVal aa As Long, ByVal bb As Long) As Single
+        Return CalSlope(aa, bb, ClR1, CalD1)
+    End Function
+    Public Function CalB(ByVal aa As Long, ByVal bb As Long) As Single
+        Return CSng(aa - CalSlope(aa, bb, ClR1, CalD1) * ClR1)
+    End Function
+    Public Function CalR1(ByVal aa As Long, ByVal bb As Long) As Single
+        Return CalSlope(aa, bb, ClR1, ClR2)
+    End Function
+    Public Function CalR2(ByVal aa As Long, ByVal bb As Long) As Single
+        Return CSng(aa - CalSlope(aa, bb, ClR1, ClR2) * ClR1)
+    End Function
+    Public Function CalR3(ByVal aa As Long, ByVal bb As Long) As Single
+        Return CalSlope(aa, bb, ClR2, CalD1)
+    End Function
+    Public Function CalR4(ByVal aa As Long, ByVal bb As Long) As Single
+        Return CSng(aa - CalSlope(aa, bb, ClR2, CalD1) * ClR2)
+    End Function
+    ''' <summary>
+    ''' Returns 1 when name may be given to a new tank. Returns 0 after a message when it is
+    ''' empty, holds a space, or is already used in TNK_IDX.txt (the text before the first space
+    ''' of each line), compared without regard to case.
+    ''' </summary>
+    Public Function CheckTank_name(ByVal name As String) As Integer
+        Dim path As String = locpath & "\um_PROBE\GatewayPC_NET/TNK_IDX.txt"
+        Dim used As String
+        Dim sp As Integer
+        If name Is Nothing OrElse name.Trim() = "" Then
+            MsgBox("Enter tank name")
+            Return 0
+        End If
+        If System.IO.File.Exists(path) Then
+            For Each line As String In System.IO.File.ReadAllLines(path)
+                sp = InStr(1, line, " ")
+                If sp > 0 Then used = Left(line, sp - 1) Else used = line.Trim()
+                If used <> "" And String.Compare(used, name, True) = 0 Then
+                    MsgBox("Tank name already in use, enter different name")
+                    Return 0
+                End If
+            Next
+        End If
+        Return 1
+    End Function
 End Module

@@ -684,7 +684,7 @@ Public Class TANK_1
 
                 'create new custom tank data-file
 
-                System.IO.File.WriteAllLines(locpath & "\um_PROBE\GatewayPC_NET\" & T_NAME.Text & ".txt", TEXT_LINES)
+                System.IO.File.WriteAllLines(locpath & "\um_PROBE\GatewayPC_NET\" & T_NAME.Text & ".txt", CType(TEXT_LINES, String()))
                 tankid = TEXT_LINES(1)
                 'write new tank name and id to tnk_idx.txt
                 SW = System.IO.File.AppendText(locpath & "\um_PROBE\GatewayPC_NET\TNK_IDX.TXT")
@@ -736,7 +736,7 @@ Public Class TANK_1
 
                     'overwrite tank data-file
 
-                    System.IO.File.WriteAllLines(locpath & "\um_PROBE\GatewayPC_NET\" & T_NAME.Text & ".txt", TEXT_LINES)
+                    System.IO.File.WriteAllLines(locpath & "\um_PROBE\GatewayPC_NET\" & T_NAME.Text & ".txt", CType(TEXT_LINES, String()))
                     tankid = TEXT_LINES(1)
                     SIUNITS = TEXT_LINES(3)
                     If SIUNITS = 0 Then

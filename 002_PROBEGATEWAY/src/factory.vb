@@ -1,0 +1,117 @@
+''' <summary>
+''' Factory-settings window. Form1's Factory Settings items (Form1.10) show it and make one frame
+''' visible: Frame20mA / Frame4mA (DAC 20 mA / 4 mA calibration), Frame5 (Ntemp Radar) or Frame7
+''' (Ntemp Transducer). Like the Form1 handlers, each SEND fills PICbuf(1) (low byte) and
+''' PICbuf(2) (high byte) first and then raises the request flag with factory_set = 1; the link
+''' sends the request.
+''' Label16 (" Ntemp= ...") sits below the frames, not inside one: Form1.10 TNtemp_Click writes it
+''' while only Frame7 is shown, and the radar path (Frame5) raises NtempDisp for it.
+''' </summary>
+Public Class factory
+
+    ''' <summary>
+    ''' Reads a two-byte count (0 to 65535) from box. Returns False, after a message, for anything
+    ''' else.
+    ''' </summary>
+    Private Function ReadCount(ByVal box As TextBox, ByRef count As Integer) As Boolean
+        If IsNumeric(box.Text) Then
+            Dim v As Double = CDbl(box.Text)
+            If v >= 0 And v <= 65535 And v = Int(v) Then
+                count = CInt(v)
+                Return True
+            End If
+        End If
+        MsgBox("Wrong data, enter a whole number from 0 to 65535")
+        Return False
+    End Function
+
+    ' Frame20mA SEND: DAC count for 20 mA.
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim count As Integer
+        If StartDataLink = 0 Then
+            If ReadCount(TextBox1, count) Then
+                PICbuf(1) = count Mod 256
+                PICbuf(2) = count \ 256
+                DAC20calib = 1
+                factory_set = 1
+            End If
+        Else
+            MsgBox("start data link")
+        End If
+    End Sub
+
+    ' Frame20mA EXIT.
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Frame20mA.Visible = False
+    End Sub
+
+    ' Frame4mA SEND: DAC count for 4 mA.
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Dim count As Integer
+        If StartDataLink = 0 Then
+            If ReadCount(TextBox2, count) Then
+                PICbuf(1) = count Mod 256
+                PICbuf(2) = count \ 256
+                DAC4calib = 1
+                factory_set = 1
+            End If
+        Else
+            MsgBox("start data link")
+        End If
+    End Sub
+
+    ' Frame4mA EXIT.
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        Frame4mA.Visible = False
+    End Sub
+
+    ' Frame5 SEND: Ntemp Radar calibration request (no value).
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        If StartDataLink = 0 And Radar = 1 Then
+            NtempFlag = 1
+            factory_set = 1
+        Else
+            MsgBox("start datalink and connect to radar")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Frame5 EXIT. Form1.10 Rntemp_Click opens Frame5 only while NtempFlag = 0 and sets it to 1,
+    ''' and nothing else clears it, so it is cleared here.
+    ''' </summary>
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        Frame5.Visible = False
+        NtempFlag = 0
+    End Sub
+
+    ' Frame7 SEND: Ntemp Transducer value.
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        Dim count As Integer
+        If StartDataLink = 0 And Radar = 0 Then
+            If ReadCount(TextBox3, count) Then
+                TNtempV = count
+                PICbuf(1) = count Mod 256
+                PICbuf(2) = count \ 256
+                NtempDisp = 1
+                factory_set = 1
+                Label16.Text = " Ntemp= " & TNtempV
+                Label17.Text = "Sent"
+            End If
+        Else
+            MsgBox("start data link")
+        End If
+    End Sub
+
+    ' Frame7 EXIT.
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+        Frame7.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Closing the window with Frame5 open must not leave Ntemp Radar refused for good.
+    ''' </summary>
+    Private Sub factory_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        If Frame5.Visible Then NtempFlag = 0
+    End Sub
+
+End Class

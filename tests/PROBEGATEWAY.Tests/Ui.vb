@@ -1,0 +1,109 @@
+Imports System.Threading
+Imports System.Windows.Forms
+Imports System.Collections.Generic
+
+''' <summary>
+''' Runs the program's own windows for the tests: every step runs on one UI thread (the program's default form
+''' instances belong to the thread that makes them), the data root is a fresh copy of the shipped data folder,
+''' and each modal dialog a handler opens (MsgBox, InputBox) is answered with the next given reply and its text
+''' kept in Seen.
+''' </summary>
+Public Module Ui
+    Public Seen As New List(Of String)
+    Public DataRoot As String
+    Private replies As New Queue(Of String)
+    Private host As Control
+    Private ready As New ManualResetEvent(False)
+
+    Private Sub Start()
+        If host IsNot Nothing Then Exit Sub
+        DataRoot = Path.Combine(Path.GetTempPath(), "probe-gateway-tests-" & Process.GetCurrentProcess().Id)
+        Dim shipped = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../002_PROBEGATEWAY/level"))
+        For Each f In Directory.GetFiles(shipped, "*", SearchOption.AllDirectories)
+            Dim target = DataRoot & f.Substring(shipped.Length)
+            Directory.CreateDirectory(Path.GetDirectoryName(target))
+            File.Copy(f, target, True)
+        Next
+        PROBE_GATEWAY.My.MySettings.Default("locpath") = DataRoot
+        Dim t As New Thread(
+            Sub()
+                host = New Control()
+                host.CreateControl()
+                Dim answerer As New System.Windows.Forms.Timer With {.Interval = 100}
+                AddHandler answerer.Tick, AddressOf Answer
+                answerer.Start()
+                ready.Set()
+                Application.Run()
+            End Sub)
+        t.IsBackground = True
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        ready.WaitOne()
+    End Sub
+
+    ''' <summary>Runs a step on the UI thread, answering its dialogs with the replies in turn.</summary>
+    Public Sub [Do](action As Action, ParamArray answers() As String)
+        Start()
+        SyncLock Seen
+            replies = New Queue(Of String)(answers)
+        End SyncLock
+        host.Invoke(action)
+    End Sub
+
+    Public Function [Get](Of T)(f As Func(Of T)) As T
+        Start()
+        Return CType(host.Invoke(f), T)
+    End Function
+
+    ''' <summary>Lets the program's timers run until the condition holds; false if it never did.</summary>
+    Public Function WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 30) As Boolean
+        Dim until = Now.AddSeconds(seconds)
+        Do
+            If [Get](condition) Then Return True
+            Thread.Sleep(50)
+        Loop While Now < until
+        Return False
+    End Function
+
+    Private Sub Answer(sender As Object, e As EventArgs)
+        For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
+            If Not f.Modal OrElse Not f.Visible Then Continue For
+            Dim words As New List(Of String) From {f.Text}
+            Dim box As TextBox = Nothing
+            Dim buttons As New List(Of Button)
+            Collect(f, words, box, buttons)
+            Dim reply As String = Nothing
+            SyncLock Seen
+                Seen.Add(String.Join(" | ", words))
+                If replies.Count > 0 Then reply = replies.Dequeue()
+            End SyncLock
+            If box IsNot Nothing Then
+                If reply Is Nothing Then
+                    f.CancelButton?.PerformClick()
+                    If f.Visible Then f.DialogResult = DialogResult.Cancel
+                    Continue For
+                End If
+                box.Text = reply
+                reply = Nothing
+            End If
+            Dim press = buttons.FirstOrDefault(Function(b) reply IsNot Nothing AndAlso b.Text.Replace("&", "") = reply)
+            If press Is Nothing Then press = TryCast(f.AcceptButton, Button)
+            If press Is Nothing AndAlso buttons.Count > 0 Then press = buttons(0)
+            If press IsNot Nothing Then press.PerformClick()
+            If f.Visible Then f.DialogResult = If(press IsNot Nothing AndAlso press.DialogResult <> DialogResult.None, press.DialogResult, DialogResult.OK)
+        Next
+    End Sub
+
+    Private Sub Collect(c As Control, words As List(Of String), ByRef box As TextBox, buttons As List(Of Button))
+        For Each child As Control In c.Controls
+            If TypeOf child Is TextBox Then
+                box = CType(child, TextBox)
+            ElseIf TypeOf child Is Button Then
+                buttons.Add(CType(child, Button))
+            ElseIf child.Text <> "" Then
+                words.Add(child.Text)
+            End If
+            Collect(child, words, box, buttons)
+        Next
+    End Sub
+End Module

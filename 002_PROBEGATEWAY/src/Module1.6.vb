@@ -186,4 +186,8 @@ Module Module1
         objStreamWr.Close()
     End Function
 
+    ' written in the reports issue
+    Public Sub LOGRPRT()
+    End Sub
+
 End Module

@@ -203,9 +203,6 @@ Partial Module Module1
     ' written in the probe link / data windows / reports issue
     Public Sub tempSensor()
     End Sub
-    ' written in the probe link / data windows / reports issue
-    Public Sub LOGRPRT()
-    End Sub
     Public Function OctToBin(ByVal c As String) As String
         '-------------------------------------------------------------------------------
         'convert one octal digit into 3 bit symbols, the inverse of binoctal

@@ -8,17 +8,28 @@ Imports System.Collections.Generic
 ''' and each modal dialog a handler opens (MsgBox, InputBox) is answered with the next given reply and its text
 ''' kept in Seen.
 ''' </summary>
-Public Module Ui
+Friend Module Ui
     Public Seen As New List(Of String)
     Public DataRoot As String
     Private replies As New Queue(Of String)
     Private host As Control
     Private ready As New ManualResetEvent(False)
 
+    ''' <summary>The program's default form instances (Form1, CUSTOM_TANKS, ...), used on the UI thread.</summary>
+    Friend ReadOnly Property Forms As PROBE_GATEWAY.My.MyProject.MyForms
+        Get
+            Return PROBE_GATEWAY.My.MyProject.Forms
+        End Get
+    End Property
+
+    Public Function RepoRoot() As String
+        Return Reflection.Assembly.GetExecutingAssembly().GetCustomAttributes(GetType(Reflection.AssemblyMetadataAttribute), False).Cast(Of Reflection.AssemblyMetadataAttribute)().First(Function(a) a.Key = "RepoRoot").Value
+    End Function
+
     Private Sub Start()
         If host IsNot Nothing Then Exit Sub
         DataRoot = Path.Combine(Path.GetTempPath(), "probe-gateway-tests-" & Process.GetCurrentProcess().Id)
-        Dim shipped = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../002_PROBEGATEWAY/level"))
+        Dim shipped = Path.Combine(RepoRoot, "002_PROBEGATEWAY/level")
         For Each f In Directory.GetFiles(shipped, "*", SearchOption.AllDirectories)
             Dim target = DataRoot & f.Substring(shipped.Length)
             Directory.CreateDirectory(Path.GetDirectoryName(target))
@@ -72,6 +83,9 @@ Public Module Ui
             Dim box As TextBox = Nothing
             Dim buttons As New List(Of Button)
             Collect(f, words, box, buttons)
+            ' Mono's message box draws its text itself and keeps it in a field.
+            Dim message = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If message IsNot Nothing Then words.Add(CStr(message.GetValue(f)))
             Dim reply As String = Nothing
             SyncLock Seen
                 Seen.Add(String.Join(" | ", words))

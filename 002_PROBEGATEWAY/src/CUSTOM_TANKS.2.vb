@@ -142,6 +142,8 @@ Partial Public Class CUSTOM_TANKS
 
         Timer1.Enabled = True
         tankflg = 1
+        ' The designer hides and disables DELETE, the only way to remove a tank.
+        Button1.Visible = True : Button1.Enabled = True
 
     End Sub
 
@@ -218,7 +220,7 @@ Partial Public Class CUSTOM_TANKS
             ' something was dropped.
             For Each oline In DANE
                 xf = InStr(1, oline, " ")
-                If ((ListBox1.Items.Contains(oline)) And (Mid(oline, 1, xf - 1) <> dtemp)) Then
+                If ((ListBox1.Items.Contains(Replace(oline, "  ID=", Space(47) & "ID="))) And (Mid(oline, 1, xf - 1) <> dtemp)) Then
                     i = i + 1
                 Else
                     tkeep0 = oline
@@ -233,7 +235,7 @@ Partial Public Class CUSTOM_TANKS
                 ' file can be deleted.
                 For Each oline In DANE
                     xf = InStr(1, oline, " ")
-                    If ((ListBox1.Items.Contains(oline)) And (Mid(oline, 1, xf - 1) <> dtemp)) Then
+                    If ((ListBox1.Items.Contains(Replace(oline, "  ID=", Space(47) & "ID="))) And (Mid(oline, 1, xf - 1) <> dtemp)) Then
                         lines(i) = oline
                         i = i + 1
                     Else

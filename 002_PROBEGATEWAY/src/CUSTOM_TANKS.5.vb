@@ -237,9 +237,9 @@ Partial Public Class CUSTOM_TANKS
             If TDformat = 0 Then
                 ' Opens the file with its associated program; any failure, such as a missing file,
                 ' is shown in a message box instead of thrown.
-                System.Diagnostics.Process.Start(locpath + "\UM_PROBE\GatewayPC_NET\log\Tanks_H.TXT")
+                System.Diagnostics.Process.Start(locpath + "\um_PROBE\GatewayPC_NET\log\Tanks_H.txt")
             Else
-                System.Diagnostics.Process.Start(locpath + "\UM_PROBE\GatewayPC_NET\log\Tanks_H.csv")
+                System.Diagnostics.Process.Start(locpath + "\um_PROBE\GatewayPC_NET\log\Tanks_H.csv")
             End If
         Catch err As Exception
             MessageBox.Show(err.Message)
@@ -261,9 +261,9 @@ Partial Public Class CUSTOM_TANKS
         Try
             If TDformat = 0 Then
                 ' Same as Button7, for Tanks_Last.
-                System.Diagnostics.Process.Start(locpath + "\UM_PROBE\GatewayPC_NET\log\Tanks_Last.TXT")
+                System.Diagnostics.Process.Start(locpath + "\um_PROBE\GatewayPC_NET\log\Tanks_Last.txt")
             Else
-                System.Diagnostics.Process.Start(locpath + "\UM_PROBE\GatewayPC_NET\log\Tanks_Last.csv")
+                System.Diagnostics.Process.Start(locpath + "\um_PROBE\GatewayPC_NET\log\Tanks_Last.csv")
             End If
         Catch err As Exception
             MessageBox.Show(err.Message)

@@ -378,6 +378,7 @@ timerus:
         ' well.
         If testpaswd = "1abm1" Then
             FactoryTools.Enabled = True
+            FactoryTools.Visible = True
 
             racalib.Enabled = False
             rbcalib.Enabled = False
@@ -388,6 +389,7 @@ timerus:
             clrEE.Enabled = False
         ElseIf testpaswd = "1abm11" Then
             FactoryTools.Enabled = True
+            FactoryTools.Visible = True
             racalib.Enabled = True
             rbcalib.Enabled = True
             bcalib.Enabled = True
@@ -396,9 +398,10 @@ timerus:
             serialnumb.Enabled = True
             clrEE.Enabled = True
         Else
-            ' Any other entry, including Cancel, disables only the top menu and leaves the
+            ' Any other entry, including Cancel, disables and hides only the top menu and leaves the
             ' sub-items as they were.
             FactoryTools.Enabled = False
+            FactoryTools.Visible = False
         End If
 
     End Sub

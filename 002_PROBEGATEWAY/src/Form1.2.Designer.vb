@@ -24,6 +24,7 @@ Partial Class Form1
     Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem19 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ResettoDefaults As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Selectprot As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RSprot As System.Windows.Forms.ToolStripMenuItem

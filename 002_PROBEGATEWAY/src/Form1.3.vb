@@ -385,8 +385,9 @@ Partial Public Class Form1
 
         ' The open stream keeps RED_1.ICO locked while the image is in use.
         StatusBar1.Items(2).Image = Bitmap.FromStream(IO.File.OpenRead(locpath + "\um_PROBE\GatewayPC_NET\RED_1.ICO"))
-        ' The designer hides these and nothing else shows them; each handler's own guard refuses until the link runs.
-        For Each item As ToolStripItem In New ToolStripItem() {TOOLS, applications, SensorSt, ToolStripMenuItem6, ToolStripMenuItem9, ToolStripStatusLabel5, ToolStripStatusLabel4}.Concat(Toolbar1.Items.Cast(Of ToolStripItem))
+        ' The designer hides these and nothing else shows them; each handler's own guard refuses until the link runs
+        ' (PASSWORD's until the password is right).
+        For Each item As ToolStripItem In New ToolStripItem() {TOOLS, applications, SensorSt, ToolStripMenuItem6, ToolStripMenuItem9, PASSWORDToolStripMenuItem, ToolStripStatusLabel5, ToolStripStatusLabel4}.Concat(Toolbar1.Items.Cast(Of ToolStripItem))
             item.Visible = True
             item.Enabled = True
         Next

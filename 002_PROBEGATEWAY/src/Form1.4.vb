@@ -212,18 +212,26 @@ Partial Public Class Form1
 
     Private Sub ToolStripMenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem9.Click
 
-        Process.Start((CStr(locpath) & "\UM_PROBE\GatewayPC_NET\FAQ.pdf"))
+        Try
+            Process.Start((CStr(locpath) & "\um_PROBE\GatewayPC_NET\FAQ.pdf"))
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
 
     End Sub
 
     Private Sub ToolStripMenuItem19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem19.Click
 
 
-        Process.Start((CStr(locpath) & "\UM_PROBE\GatewayPC_NET\Help_Tank_Display.pdf"))
+        Try
+            Process.Start((CStr(locpath) & "\um_PROBE\GatewayPC_NET\Help_Tank_Display.pdf"))
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
 
     End Sub
 
-    Private Sub ToolStripMenuItem20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
 
         aboutB.Show()
 

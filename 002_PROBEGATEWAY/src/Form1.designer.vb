@@ -80,6 +80,7 @@ Partial Class Form1
         Me.ToolStripMenuItem9 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem10 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem19 = New System.Windows.Forms.ToolStripMenuItem
+        Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FactoryTools = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem5 = New System.Windows.Forms.ToolStripMenuItem
         Me.SPDdlk = New System.Windows.Forms.ToolStripMenuItem
@@ -324,7 +325,7 @@ Partial Class Form1
         Me.s_download.Text = "Download "
         Me.s_download.Visible = False
         'Timer1
-        Me.Timer1.Interval = 1000
+        Me.Timer1.Interval = 50
         'MenuStrip1
         Me.MenuStrip1.AllowMerge = False
         Me.MenuStrip1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -593,7 +594,7 @@ Partial Class Form1
         Me.ToolStripMenuItem9.Text = "FAQ"
         Me.ToolStripMenuItem9.Visible = False
         'ToolStripMenuItem10
-        Me.ToolStripMenuItem10.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem19})
+        Me.ToolStripMenuItem10.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem19, Me.AboutToolStripMenuItem})
         Me.ToolStripMenuItem10.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ToolStripMenuItem10.Name = "ToolStripMenuItem10"
         Me.ToolStripMenuItem10.Size = New System.Drawing.Size(40, 20)
@@ -602,6 +603,10 @@ Partial Class Form1
         Me.ToolStripMenuItem19.Name = "ToolStripMenuItem19"
         Me.ToolStripMenuItem19.Size = New System.Drawing.Size(182, 22)
         Me.ToolStripMenuItem19.Text = "Operating Instruction"
+        'AboutToolStripMenuItem
+        Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
+        Me.AboutToolStripMenuItem.Size = New System.Drawing.Size(182, 22)
+        Me.AboutToolStripMenuItem.Text = "About"
         'FactoryTools
         Me.FactoryTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem5, Me.SPDdlk, Me.ToolStripMenuItem4, Me.ToolStripMenuItem8, Me.ToolStripMenuItem11, Me.racalib, Me.rbcalib, Me.bcalib, Me.acalib, Me.clrEE, Me.menu20dac, Me.menu4mA, Me.ETdistance, Me.fultankdist, Me.RADARFRQ, Me.menuTransduser, Me.ToolStripMenuItem12, Me.tmpC, Me.Rntemp, Me.TNtemp, Me.prodcal, Me.ToolStripMenuItem15, Me.ToolStripMenuItem16, Me.ToolStripMenuItem17, Me.averagef, Me.serialnumb, Me.modbusunits, Me.enbCBUT})
         Me.FactoryTools.Enabled = False

@@ -2,6 +2,7 @@ Imports EASendMail20
 
 
 Imports System.Net.Sockets
+Imports System.Net.Mail
 
 
 Imports System.Data.OleDb
@@ -186,8 +187,42 @@ Module Module1
         objStreamWr.Close()
     End Function
 
-    ' written in the reports issue
+    ''' <summary>
+    ''' Once SendMail is set, mails the report file (log\rtmp.txt, or rtmp.csv when TDformat is not
+    ''' 0) with the settings in EMAIL.txt: from, to, user, password, SMTP server, port, SSL 1/0, CC
+    ''' (may be empty). A failure is written to the error log instead of stopping the program.
+    ''' </summary>
     Public Sub LOGRPRT()
+        Dim lines() As String
+        Dim msg As MailMessage = Nothing
+        If SendMail <> 1 Then Exit Sub
+        SendMail = 0
+        Try
+            lines = IO.File.ReadAllLines(locpath + "\um_PROBE\GatewayPC_NET\EMAIL.txt")
+            mail_from = lines(0)
+            mail_to = lines(1)
+            mail_user = lines(2)
+            mail_pasw = lines(3)
+            SMTP_ADR = lines(4)
+            SMTP_PORT = lines(5)
+            smtp_encr = lines(6)
+            msg = New MailMessage(mail_from, mail_to, "Tank report", "Tank report " & Now)
+            If lines(7) <> "" Then msg.CC.Add(lines(7))
+            If TDformat = 0 Then
+                msg.Attachments.Add(New Attachment(LOGGPATH + "rtmp.txt"))
+            Else
+                msg.Attachments.Add(New Attachment(LOGGPATH + "rtmp.csv"))
+            End If
+            Dim smtp As New SmtpClient(SMTP_ADR, SMTP_PORT)
+            smtp.EnableSsl = (smtp_encr = "1")
+            smtp.Credentials = New System.Net.NetworkCredential(mail_user, mail_pasw)
+            smtp.Send(msg)
+        Catch ex As Exception
+            ' No ErrTab entry names mail, so index 0 (empty) is used and the message tells.
+            ErrLog(0, ex.Message)
+        End Try
+        ' Disposing closes the attached file, so the next report can replace it.
+        If msg IsNot Nothing Then msg.Dispose()
     End Sub
 
 End Module

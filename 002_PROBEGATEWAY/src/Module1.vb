@@ -191,11 +191,148 @@ Partial Module Module1
         End If
     End Function
     '*************************************************************   
-    ' written in the probe link / data windows / reports issue
+    ' The request in flight (function 03 read / 06 command / 10 serial number, its register or command code), the
+    ' command whose acknowledgement came back, and the calibration register to read again after a calibration.
+    Public ReqFunc, ReqReg, CmdAck, Reread As Integer
+    Public PWMflag As Integer
+    Private ReqSub As Integer
+
+    ''' <summary>
+    ''' Builds the next request for SelSID0 in OutBuffer and sends it (frames: README, "Probe link frames"): a
+    ''' raised command flag is sent with its PICbuf payload and cleared; otherwise register modbFP is read.
+    ''' </summary>
     Public Sub SendNextReq()
+        Dim id, p1, p2, n As Integer
+        Try
+            ' States only the link moves: an acknowledged calibration write ends the WAIT and is read back.
+            Select Case CmdAck
+                Case 7, 8, &H56, &H57
+                    Form1.Label11.Visible = False
+                    Reread = 7
+                Case &H52
+                    If NtempDisp = 1 Then factory.Label16.Text = " Ntemp= " & B2I(AscW(Mid(WorkBuff, 4, 1)), AscW(Mid(WorkBuff, 5, 1)))
+                    NtempDisp = 0
+            End Select
+            CmdAck = 0
+            ' An uploaded sensor's last step (modbFP = 17) has nothing to read: Timer1 moves the scan on.
+            If scanDB = 1 And modbFP = ch2 Then Exit Sub
+            If scanDB = 1 Then UploadFlag = 1 Else ini_speed = 0
+            If scanDB = 0 And modbFP = ch4 And SensorID = SelSID0 Then firstpass = 1
+            ' Ultrasonic probes have no second switch point (register 15).
+            If scanDB = 0 And modbFP = ch1 And Radar = 0 Then modbFP = cl2
+            id = SelSID0
+            p1 = PICbuf(1)
+            p2 = PICbuf(2)
+            ReqFunc = 6
+            If FIXsenID = 1 Then
+                id = SIDbuf : FIXsenID = 0 : ReqSub = 1 : ReqReg = 11
+            ElseIf FIXSID = 1 Then
+                p1 = SIDbuf : p2 = 0 : FIXSID = 0 : ReqSub = 1 : ReqReg = 11
+            ElseIf WindowOutFlag <> 0 Then
+                p1 = WindowOutTimer Mod 256 : p2 = WindowOutTimer \ 256 : ReqSub = WindowOutFlag : ReqReg = &H48 : WindowOutFlag = 0
+            ElseIf WindowOutFlagM <> 0 Then
+                p1 = WindowOutTimerM Mod 256 : p2 = WindowOutTimerM \ 256 : ReqSub = WindowOutFlagM : ReqReg = &H49 : WindowOutFlagM = 0
+            ElseIf serialnb <> 0 Then
+                ReqFunc = &H10 : ReqReg = 0 : serialnb = 0
+            ElseIf Pending(ETdistF, 7) OrElse Pending(FTdistF, 8) OrElse Pending(FTdistT, 8) OrElse Pending(SPDflag, &H30) _
+                OrElse Pending(SPDflagF, &H31) OrElse Pending(PWRadjst, &H32) OrElse Pending(reflection_flag, &H33) _
+                OrElse Pending(Selectfilter, &H34) OrElse Pending(DAC_flag, &H35) OrElse Pending(AverageFlag, &H36) _
+                OrElse Pending(FACflag, &H37) OrElse Pending(LossEchoFlag, &H38) OrElse Pending(Selectburst, &H39) _
+                OrElse Pending(SelectLossOfE, &H3A) OrElse Pending(radarRange, &H3B) OrElse Pending(rfreq5, &H3C) _
+                OrElse Pending(rfreq6, &H3D) OrElse Pending(rfreq7, &H3E) OrElse Pending(oil_calib, &H3F) _
+                OrElse Pending(oilflag, &H40) OrElse Pending(oil_tuning, &H41) OrElse Pending(setpointFlag, &H42) _
+                OrElse Pending(ResetProbe, &H43) OrElse Pending(CleanShotF, &H44) OrElse Pending(highPWR, &H45) _
+                OrElse Pending(FTblankF, &H46) OrElse Pending(WindOutF, &H47) OrElse Pending(pipeFlag, &H4A) _
+                OrElse Pending(radarFilter, &H4B) OrElse Pending(ResetDefaults, &H4C) OrElse Pending(DiamFlag, &H4D) _
+                OrElse Pending(ANTENA_6, &H4E) OrElse Pending(ANTENA_8, &H4F) OrElse Pending(SELEALR, &H50) _
+                OrElse Pending(butflag, &H51) OrElse Pending(NtempFlag, &H52) OrElse Pending(mod_units, &H53) _
+                OrElse Pending(Pfreq25, &H54, 25) OrElse Pending(Pfreq45, &H54, 45) OrElse Pending(Pfreq51, &H54, 51) _
+                OrElse Pending(Pfreq64, &H54, 64) OrElse Pending(Pfreq69, &H54, 69) OrElse Pending(Pfreq80, &H54, 80) _
+                OrElse Pending(Pfreq148, &H54, 148) OrElse Pending(TTcalibration, &H55) OrElse Pending(FTcalibration, &H56) _
+                OrElse Pending(ETcalibration, &H57) OrElse Pending(racalibF, &H58) OrElse Pending(R2Calib, &H59) _
+                OrElse Pending(SbCalib, &H5A) OrElse Pending(LaCalib, &H5B) OrElse Pending(clearEE, &H5C) _
+                OrElse Pending(DAC20calib, &H5D) OrElse Pending(DAC4calib, &H5E) OrElse Pending(PWMflag, &H61) Then
+            Else
+                ReqFunc = 3 : ReqSub = 0 : p2 = 0 : p1 = 1
+                If RDsenID = 1 Then
+                    id = 0 : ReqReg = cntndata : RDsenID = 0
+                ElseIf Reread <> 0 Then
+                    ReqReg = Reread
+                Else
+                    ReqReg = modbFP
+                End If
+            End If
+            OutBuffer(0) = id
+            OutBuffer(1) = ReqFunc
+            If ReqFunc = &H10 Then
+                OutBuffer(2) = PICbuf(1) : OutBuffer(3) = PICbuf(2) : OutBuffer(4) = PICbuf(3)
+                OutBuffer(5) = PICbuf(4) \ 256 : OutBuffer(6) = PICbuf(4) Mod 256 : n = 7
+            Else
+                OutBuffer(2) = ReqSub : OutBuffer(3) = ReqReg : OutBuffer(4) = p2 : OutBuffer(5) = p1 : OutBuffer(8) = 0 : n = 6
+            End If
+            p1 = CRC16(OutBuffer, n)
+            OutBuffer(n) = p1 Mod 256
+            OutBuffer(n + 1) = p1 \ 256
+            SendToSensor()
+        Catch ex As Exception
+            ErrLog(10, ex.Message)
+        End Try
     End Sub
-    ' written in the probe link / data windows / reports issue
+
+    ' A raised request flag becomes the command to send (the flag's value, or the given one, goes in byte 2) and is cleared.
+    Private Function Pending(ByRef flag As Integer, ByVal code As Integer, Optional ByVal value As Integer = 0) As Boolean
+        If flag = 0 Then Return False
+        ReqSub = If(value = 0, flag, value) : ReqReg = code : flag = 0
+        Return True
+    End Function
+
+    Public Function CRC16(ByVal buf() As Byte, ByVal count As Integer) As Integer
+        Dim crc As Integer = &HFFFF
+        For i As Integer = 0 To count - 1
+            crc = crc Xor buf(i)
+            For b As Integer = 1 To 8
+                If (crc And 1) <> 0 Then crc = (crc >> 1) Xor &HA001 Else crc = crc >> 1
+            Next
+        Next
+        Return crc
+    End Function
+
+    ''' <summary>
+    ''' Takes a complete reply in InBuffer (7 bytes serial, 68 TCP/IP). A read of the calibration or live
+    ''' distance goes on to UpdateScreen through Timer1 (DataReceived = 1); any other reply is handled here and
+    ''' the next request is sent at once (DataReceived = 2).
+    ''' </summary>
     Public Sub UpdateSensorFile()
+        Dim row, value As Integer
+        Try
+            If Len(InBuffer) < 7 Then Exit Sub
+            value = B2I(AscW(Mid(InBuffer, 4, 1)), AscW(Mid(InBuffer, 5, 1)))
+            If ReqFunc <> 3 Then
+                CmdAck = ReqReg
+                WorkBuff = InBuffer
+                InBuffer = ""
+                DataReceived = 2
+            ElseIf Reread <> 0 Then
+                ' A calibration count read back after a calibration: into the sensor's row and the working values.
+                For row = 0 To cl4
+                    If Sensordb(row, 0) = SelSID0 Then Sensordb(row, Reread + 1) = value
+                Next
+                If Reread = 7 Then ETCdist = value Else FTCdist = value
+                Reread = If(Reread = 7, 8, 0)
+                InBuffer = ""
+                DataReceived = 2
+            ElseIf OutBuffer(0) = 0 Then
+                Form1.StatusBar1.Items(0).Text = "Sensor ID " & value
+                InBuffer = ""
+                DataReceived = 2
+            Else
+                ' Register 0 also carries the software revision in its high byte.
+                If ReqReg = 0 Then SoftRev = AscW(Mid(InBuffer, 4, 1))
+                DataReceived = 1
+            End If
+        Catch ex As Exception
+            ErrLog(5, ex.Message)
+        End Try
     End Sub
     ' written in the probe link / data windows / reports issue
     Public Sub checkErrors()
@@ -261,7 +398,7 @@ Partial Module Module1
         Dim path As String = locpath & "\um_PROBE\GatewayPC_NET/TNK_IDX.txt"
         Dim used As String
         Dim sp As Integer
-        If name Is Nothing OrElse name.Trim() = "" Then
+        If name Is Nothing OrElse name.Trim() = "" OrElse InStr(name, " ") > 0 Then
             MsgBox("Enter tank name")
             Return 0
         End If

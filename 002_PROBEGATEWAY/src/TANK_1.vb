@@ -687,7 +687,7 @@ Public Class TANK_1
                 System.IO.File.WriteAllLines(locpath & "\um_PROBE\GatewayPC_NET\" & T_NAME.Text & ".txt", CType(TEXT_LINES, String()))
                 tankid = TEXT_LINES(1)
                 'write new tank name and id to tnk_idx.txt
-                SW = System.IO.File.AppendText(locpath & "\um_PROBE\GatewayPC_NET\TNK_IDX.TXT")
+                SW = System.IO.File.AppendText(locpath & "\um_PROBE\GatewayPC_NET\TNK_IDX.txt")
                 ' Timer1_Tick looks for "ID=" in these lines and takes the two characters after
                 ' "=" as the id.
                 SW.WriteLine(T_NAME.Text & "  ID=" & tankid)

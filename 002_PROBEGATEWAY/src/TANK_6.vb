@@ -58,7 +58,7 @@ Public Class TANK_6
                 ' already written.
                 tankid = CInt(strArray(1))
                 ' Each new tank appends one line "name  ID=n" to TNK_IDX.TXT.
-                path = locpath & "\um_PROBE\GatewayPC_NET\TNK_IDX.TXT"
+                path = locpath & "\um_PROBE\GatewayPC_NET\TNK_IDX.txt"
                 SW = System.IO.File.AppendText(path)
                 SW.WriteLine(T_NAME.Text & "  ID=" & tankid)
                 SW.Close()

@@ -82,7 +82,7 @@ Public Class TANK_7
                 IO.File.WriteAllLines(DESCRIPTION, asan6)
                 tankid = asan6(1)
 
-                DESCRIPTION = locpath & "\um_PROBE\GatewayPC_NET\TNK_IDX.TXT"
+                DESCRIPTION = locpath & "\um_PROBE\GatewayPC_NET\TNK_IDX.txt"
                 ' Appends "name  ID=id" to TNK_IDX.TXT on every save of a new tank, even if the
                 ' same name is already listed. Timer1_Tick reads tank IDs as the two characters
                 ' after '='.

@@ -589,7 +589,7 @@ Public Class TANK_8
                 File.WriteAllLines(tnk, items)
                 tankid = items(1)
                 'save info in index file
-                tnk = locpath & "\um_PROBE\GatewayPC_NET\TNK_IDX.TXT"
+                tnk = locpath & "\um_PROBE\GatewayPC_NET\TNK_IDX.txt"
                 ' Each save appends a new index line, even when the name is already listed. The "
                 ' ID=" spacing is what the overview and the timer parse.
                 SW = File.AppendText(tnk)

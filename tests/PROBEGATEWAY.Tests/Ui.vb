@@ -52,6 +52,59 @@ Friend Module Ui
         ready.WaitOne()
     End Sub
 
+    Public ProbeLog As New List(Of String)
+    Private probes As Process
+
+    ''' <summary>
+    ''' Starts the probe stand-in (stubs/ProbeStandIn) once, with probes 4, 5 and 6 on a free port of this machine, points
+    ''' the program's TCP/IP setting at it, selects TCP/IP in the program and starts the data link; waits for the upload.
+    ''' </summary>
+    Public Sub StartLink()
+        Start()
+        If probes Is Nothing Then
+            Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+            free.Start()
+            Dim port = CType(free.LocalEndpoint, Net.IPEndPoint).Port
+            free.Stop()
+            Dim exe = Path.Combine(RepoRoot, Environment.GetEnvironmentVariable("PROBE_STANDIN"))
+            probes = New Process With {.StartInfo = New ProcessStartInfo("mono", $"""{exe}"" {port} 4 5 6") With {.UseShellExecute = False, .RedirectStandardOutput = True}}
+            Dim listening As New ManualResetEvent(False)
+            AddHandler probes.OutputDataReceived,
+                Sub(o, e)
+                    If e.Data Is Nothing Then Exit Sub
+                    SyncLock ProbeLog
+                        ProbeLog.Add(e.Data)
+                    End SyncLock
+                    If e.Data.Contains("listening") Then listening.Set()
+                End Sub
+            probes.Start()
+            probes.BeginOutputReadLine()
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() probes.Kill()
+            listening.WaitOne(20000)
+            PROBE_GATEWAY.My.MySettings.Default("ProbeHost") = "127.0.0.1"
+            PROBE_GATEWAY.My.MySettings.Default("ProbePort") = port
+        End If
+        If [Get](Function() PROBE_GATEWAY.Module1.StartDataLink <> 0 OrElse Not Forms.Form1.Visible) Then
+            [Do](Sub()
+                     Forms.Form1.Show()
+                     If PROBE_GATEWAY.Module1.tcp_flag = 0 Then Forms.Form1.TCPIPToolStripMenuItem.PerformClick()
+                     If Forms.Form1.PortB.Visible Then Forms.Form1.ToolStripMenuItem2.PerformClick()
+                     Forms.Form1.WindowState = FormWindowState.Normal
+                     Forms.Form1.ToolStripButton4.Checked = False
+                     Forms.Form1.ToolStripButton4.Enabled = True
+                     Forms.Form1.ToolStripButton4.PerformClick()
+                 End Sub)
+        End If
+        WaitFor(Function() PROBE_GATEWAY.Module1.scanDB = 0 AndAlso PROBE_GATEWAY.Module1.firstpass = 1, 120)
+    End Sub
+
+    ''' <summary>The stand-in's lines from the given count on.</summary>
+    Public Function ProbeLines(Optional from As Integer = 0) As List(Of String)
+        SyncLock ProbeLog
+            Return ProbeLog.Skip(from).ToList()
+        End SyncLock
+    End Function
+
     ''' <summary>Runs a step on the UI thread, answering its dialogs with the replies in turn.</summary>
     Public Sub [Do](action As Action, ParamArray answers() As String)
         Start()

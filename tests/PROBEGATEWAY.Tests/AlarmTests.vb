@@ -1,0 +1,154 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports PROBE_GATEWAY
+
+Public Class AlarmTests
+    Private Shared Function DataFile(name As String) As String
+        Return Path.Combine(Ui.DataRoot, "um_PROBE", "GatewayPC_NET", name)
+    End Function
+
+    <Fact>
+    Public Sub SetpointsAreWrittenAndReadBackFromTheFiles()
+        Ui.Do(Sub() Forms.Form1.Show())
+        Dim names = {"HH_DAT.txt", "H_DAT.txt", "L_DAT.txt", "LL_DAT.txt"}
+        Dim saved = names.Select(Function(n) File.ReadAllText(DataFile(n))).ToArray()
+        Try
+            Dim sid = Ui.Get(Function() Module1.SelSID0)
+            Ui.Do(Sub()
+                      Forms.Form1.Check2.Checked = True
+                      Forms.Form1.Button14.PerformClick()
+                  End Sub, "12.5", "11")
+            Ui.Do(Sub() Forms.Form1.Button18.PerformClick(), "1.5", "2")
+            Dim expected = {"12.5", "11", "2", "1.5"}
+            For i = 0 To 3
+                Dim lines = File.ReadAllLines(DataFile(names(i)))
+                Assert.Equal(expected(i), lines(sid))
+                Assert.Equal("1", lines(sid + 100))
+            Next
+            ' Next start: Form1_Load reads the files, selecting the sensor in List1 shows them.
+            Ui.Do(Sub()
+                      Forms.Form1.Close()
+                      Forms.Form1.Show()
+                      Forms.Form1.Check2.Checked = False
+                      Forms.Form1.List1.SelectedItem = CStr(sid)
+                      GetType(Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.Form1.List1, {EventArgs.Empty})
+                  End Sub)
+            Assert.Equal(expected, Ui.Get(Function() {Forms.Form1.Label16.Text, Forms.Form1.Label17.Text, Forms.Form1.Label18.Text, Forms.Form1.Label19.Text}))
+            Assert.True(Ui.Get(Function() Forms.Form1.Check2.Checked))
+        Finally
+            For i = 0 To 3
+                File.WriteAllText(DataFile(names(i)), saved(i))
+            Next
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NegativeOrNonNumericSetpointIsRefused()
+        Ui.Do(Sub() Forms.Form1.Show())
+        Dim before = File.ReadAllText(DataFile("HH_DAT.txt")) & File.ReadAllText(DataFile("H_DAT.txt"))
+        Dim labels = Ui.Get(Function() Forms.Form1.Label16.Text & "/" & Forms.Form1.Label17.Text)
+        Ui.Do(Sub() Forms.Form1.Button14.PerformClick(), "-5", "abc")
+        Assert.Equal(labels, Ui.Get(Function() Forms.Form1.Label16.Text & "/" & Forms.Form1.Label17.Text))
+        Assert.Equal(before, File.ReadAllText(DataFile("HH_DAT.txt")) & File.ReadAllText(DataFile("H_DAT.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub AlarmAndSilenceButtonsRewriteTheirFiles()
+        Ui.Do(Sub() Forms.Form1.Show())
+        Dim sid = Ui.Get(Function() Module1.SelSID0)
+        Ui.Do(Sub()
+                  Forms.Form1.Button15.Text = "Enable Alarm"
+                  Forms.Form1.silen.Text = "Silence ON"
+                  Forms.Form1.Button15.PerformClick()
+                  Forms.Form1.silen.PerformClick()
+              End Sub)
+        Assert.Equal("1", File.ReadAllLines(DataFile("alarm.txt"))(sid))
+        Assert.Equal("1", File.ReadAllLines(DataFile("silence.txt"))(sid))
+        Ui.Do(Sub()
+                  Forms.Form1.Button15.PerformClick()
+                  Forms.Form1.silen.PerformClick()
+              End Sub)
+        Assert.Equal("0", File.ReadAllLines(DataFile("alarm.txt"))(sid))
+        Assert.Equal("0", File.ReadAllLines(DataFile("silence.txt"))(sid))
+        Assert.Equal({"Enable Alarm", "Silence ON"}, Ui.Get(Function() {Forms.Form1.Button15.Text, Forms.Form1.silen.Text}))
+    End Sub
+
+    <Fact>
+    Public Sub EmailSetupIsWrittenAndCancelKeepsTheOldFile()
+        Ui.Do(Sub() Forms.Form1.Show())
+        Dim saved = File.ReadAllText(DataFile("EMAIL.txt"))
+        Try
+            Dim values = {"a@here", "b@there", "user", "secret", "smtp.there", "587", "1", "c@there"}
+            Ui.Do(Sub() Forms.Form1.SEND_PROFILE_MENU.PerformClick(), values)
+            Assert.Equal(values, File.ReadAllLines(DataFile("EMAIL.txt")))
+            Ui.Do(Sub() Forms.Form1.SEND_PROFILE_MENU.PerformClick(), "x@here", "y@there", "other")
+            Assert.Equal(values, File.ReadAllLines(DataFile("EMAIL.txt")))
+        Finally
+            File.WriteAllText(DataFile("EMAIL.txt"), saved)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SendReportMailsTheReportFile()
+        Dim free As New TcpListener(IPAddress.Loopback, 0)
+        free.Start()
+        Dim port = CType(free.LocalEndpoint, IPEndPoint).Port
+        free.Stop()
+        Dim received As New Text.StringBuilder
+        Dim smtp As New Process With {.StartInfo = New ProcessStartInfo("/usr/bin/python3", "-u -m aiosmtpd -n -l 127.0.0.1:" & port) With {.UseShellExecute = False, .RedirectStandardOutput = True}}
+        AddHandler smtp.OutputDataReceived, Sub(s, e)
+                                                 SyncLock received
+                                                     received.AppendLine(e.Data)
+                                                 End SyncLock
+                                             End Sub
+        Dim saved = File.ReadAllText(DataFile("EMAIL.txt"))
+        smtp.Start()
+        smtp.BeginOutputReadLine()
+        Try
+            File.WriteAllLines(DataFile("EMAIL.txt"), {"probe@localhost", "operator@localhost", "probe", "probe", "127.0.0.1", CStr(port), "0", ""})
+            Assert.True(Ui.WaitFor(Function()
+                                       Try
+                                           Using c As New TcpClient("127.0.0.1", port)
+                                           End Using
+                                           Return True
+                                       Catch ex As SocketException
+                                           Return False
+                                       End Try
+                                   End Function, 10))
+            Ui.Do(Sub()
+                      Forms.CUSTOM_TANKS.Show()
+                      Forms.CUSTOM_TANKS.Button4_Click(Nothing, EventArgs.Empty)
+                  End Sub)
+            Assert.True(Ui.WaitFor(Function()
+                                       SyncLock received
+                                           Return received.ToString().Contains("END MESSAGE")
+                                       End SyncLock
+                                   End Function, 10))
+            Assert.Contains("To: operator@localhost", received.ToString())
+            Assert.Contains("rtmp.txt", received.ToString())
+        Finally
+            smtp.Kill()
+            smtp.WaitForExit()
+            File.WriteAllText(DataFile("EMAIL.txt"), saved)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FileFormatChoiceGivesCsvOrTxt()
+        Ui.Do(Sub() Forms.CUSTOM_TANKS.Show())
+        Dim report = DataFile("log/rtmp")
+        Try
+            File.Delete(report & ".csv")
+            File.Delete(report & ".txt")
+            Ui.Do(Sub() Forms.Form1.DataLoggingFileFormatToolStripMenuItem.PerformClick(), "1")
+            Ui.Do(Sub() Forms.CUSTOM_TANKS.Button4_Click(Nothing, EventArgs.Empty))
+            Assert.True(File.Exists(report & ".csv"))
+            Assert.False(File.Exists(report & ".txt"))
+            Ui.Do(Sub() Forms.Form1.DataLoggingFileFormatToolStripMenuItem.PerformClick(), "0")
+            Ui.Do(Sub() Forms.CUSTOM_TANKS.Button4_Click(Nothing, EventArgs.Empty))
+            Assert.True(File.Exists(report & ".txt"))
+        Finally
+            Module1.TDformat = 0
+        End Try
+    End Sub
+End Class

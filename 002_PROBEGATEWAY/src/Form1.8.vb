@@ -195,6 +195,18 @@ Partial Public Class Form1
         End If
     End Sub
 
+    ' Frame6 (PWM Treshold Tuning): INC and DEC step the threshold shown in Label10 (one byte) and send it; EXIT closes it.
+    Private Sub Command15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command15.Click, Command16.Click
+        Label10.Text = Math.Min(255, Math.Max(0, Val(Label10.Text) + If(sender Is Command15, 1, -1)))
+        PICbuf(1) = Val(Label10.Text)
+        PICbuf(2) = 0
+        PWMflag = 1
+    End Sub
+
+    Private Sub Command17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command17.Click
+        Frame6.Visible = False
+    End Sub
+
     Private Sub antena6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles antena6.Click
         ' Radar only, and only the link check applies. Nothing is shown when it fails.
         If (StartDataLink = 0) And (Radar = 1) Then

@@ -100,6 +100,7 @@ Partial Public Class Form1
                 ' number.
                 If (id >= 2 And (id <> 3)) Then
                     List1.Visible = False
+                    SelSID0 = id
                     Text = "Sensor ID=" & id 'name of a form
                     dzwonek = 0
                     Label16.Text = HHalarm(id)

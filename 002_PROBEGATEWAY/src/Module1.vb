@@ -168,7 +168,7 @@ Partial Module Module1
                             Form1.networkStream.Write(OutBuffer, 0, 9)
                         Catch ex As Exception
                             Try
-                                Form1.tcpClient.Connect("169.254.240.117", 10001)
+                                Form1.tcpClient.Connect(My.Settings.ProbeHost, My.Settings.ProbePort)
                                 Form1.networkStream = Form1.tcpClient.GetStream()
                             Catch ex2 As Exception
                                 Form1.StatusBar1.Items(0).Text = "TCP/IP Not Connected"
@@ -179,7 +179,7 @@ Partial Module Module1
                         ' An unwritable stream counts as a lost link, so this frame is not sent
                         ' and a reconnect is tried instead.
                         Try
-                            Form1.tcpClient.Connect("169.254.240.117", 10001)
+                            Form1.tcpClient.Connect(My.Settings.ProbeHost, My.Settings.ProbePort)
                             Form1.networkStream = Form1.tcpClient.GetStream()
                         Catch ex As Exception
                             Form1.StatusBar1.Items(0).Text = "TCP/IP Not Connected"
@@ -209,9 +209,10 @@ Partial Module Module1
                 Case 7, 8, &H56, &H57
                     Form1.Label11.Visible = False
                     Reread = 7
-                Case &H52
-                    If NtempDisp = 1 Then factory.Label16.Text = " Ntemp= " & B2I(AscW(Mid(WorkBuff, 4, 1)), AscW(Mid(WorkBuff, 5, 1)))
-                    NtempDisp = 0
+                Case &H60
+                    TNtempV = B2I(AscW(Mid(WorkBuff, 4, 1)), AscW(Mid(WorkBuff, 5, 1)))
+                    factory.Label16.Text = " Ntemp= " & TNtempV
+                    factory.Label17.Text = "Ready"
             End Select
             CmdAck = 0
             ' An uploaded sensor's last step (modbFP = 17) has nothing to read: Timer1 moves the scan on.
@@ -245,7 +246,7 @@ Partial Module Module1
                 OrElse Pending(FTblankF, &H46) OrElse Pending(WindOutF, &H47) OrElse Pending(pipeFlag, &H4A) _
                 OrElse Pending(radarFilter, &H4B) OrElse Pending(ResetDefaults, &H4C) OrElse Pending(DiamFlag, &H4D) _
                 OrElse Pending(ANTENA_6, &H4E) OrElse Pending(ANTENA_8, &H4F) OrElse Pending(SELEALR, &H50) _
-                OrElse Pending(butflag, &H51) OrElse Pending(NtempFlag, &H52) OrElse Pending(mod_units, &H53) _
+                OrElse Pending(butflag, &H51) OrElse Pending(NtempFlag, &H52) OrElse Pending(NtempDisp, &H60) OrElse Pending(mod_units, &H53) _
                 OrElse Pending(Pfreq25, &H54, 25) OrElse Pending(Pfreq45, &H54, 45) OrElse Pending(Pfreq51, &H54, 51) _
                 OrElse Pending(Pfreq64, &H54, 64) OrElse Pending(Pfreq69, &H54, 69) OrElse Pending(Pfreq80, &H54, 80) _
                 OrElse Pending(Pfreq148, &H54, 148) OrElse Pending(TTcalibration, &H55) OrElse Pending(FTcalibration, &H56) _

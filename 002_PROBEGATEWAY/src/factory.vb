@@ -92,10 +92,9 @@ Public Class factory
                 TNtempV = count
                 PICbuf(1) = count Mod 256
                 PICbuf(2) = count \ 256
-                NtempDisp = 1
+                ' 2 asks the probe to take the value; 1 (Ntemp Radar) only asks for it.
+                NtempDisp = 2
                 factory_set = 1
-                Label16.Text = " Ntemp= " & TNtempV
-                Label17.Text = "Sent"
             End If
         Else
             MsgBox("start data link")

@@ -41,13 +41,13 @@ Partial Public Class Form1
                 List1.Visible = False
                 atmp = InputBox("", "Enter scan time in sec (min 5s, default=20s)")
                 If atmp = "" Then
-                    autoscanTM = 400
+                    autoscanTM = 20
                 ElseIf atmp < 10 Then
-                    autoscanTM = 100
+                    autoscanTM = 5
                 Else
-                    ' The count is 20 per second of scan time: the 20 s default gives 400, and
-                    ' entering 15 gives 300.
-                    autoscanTM = atmp * 20
+                    ' The count is Timer1's ticks, one a second, as the tank farm's Auto Scan sets it:
+                    ' the 20 s default gives 20, and entering 15 gives 15.
+                    autoscanTM = atmp
                 End If
                 autoscanF = 1
             End If
@@ -220,8 +220,8 @@ Partial Public Class Form1
 
         Try
             ' Timer2 only starts after a successful connect; on failure the protocol checks are
-            ' left as they were.
-            tcpClient.Connect(My.Settings.ProbeHost, My.Settings.ProbePort)
+            ' left as they were. A link already connected (TCP/IP chosen again after another protocol) is kept.
+            If Not tcpClient.Connected Then tcpClient.Connect(My.Settings.ProbeHost, My.Settings.ProbePort)
         Catch ex As Exception
             StatusBar1.Items.Item(0).Text = "TCP/IP Not Connected"
 

@@ -325,7 +325,7 @@ Partial Class Form1
         Me.s_download.Text = "Download "
         Me.s_download.Visible = False
         'Timer1
-        Me.Timer1.Interval = 50
+        Me.Timer1.Interval = 1000
         'MenuStrip1
         Me.MenuStrip1.AllowMerge = False
         Me.MenuStrip1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

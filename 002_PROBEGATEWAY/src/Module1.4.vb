@@ -461,8 +461,9 @@ Partial Module Module1
             Form4.Label1.Text = "Progress: done"
             Form4.ProgressBar1.Value = 100
             LineCount = 0
+            DownloadF = 0
             Timeout = -1
-            DataReceived = 1
+            DataReceived = 2
             OutFlag = 0
             Form1.Timer1.Enabled = True
             Form4.sr.Close()

@@ -196,6 +196,8 @@ Partial Module Module1
     Public ReqFunc, ReqReg, CmdAck, Reread As Integer
     Public PWMflag As Integer
     Private ReqSub As Integer
+    ' The profile segment to ask for next (0 .. psize - 1).
+    Public ProfSeg As Integer
 
     ''' <summary>
     ''' Builds the next request for SelSID0 in OutBuffer and sends it (frames: README, "Probe link frames"): a
@@ -219,6 +221,8 @@ Partial Module Module1
             If scanDB = 1 And modbFP = ch2 Then Exit Sub
             If scanDB = 1 Then UploadFlag = 1 Else ini_speed = 0
             If scanDB = 0 And modbFP = ch4 And SensorID = SelSID0 Then firstpass = 1
+            ' Form3 closed (EchoProfile = 1): no more segments are asked for, and Echo Profile may open again.
+            If EchoProfile = 1 Then EchoProfile = 0 : profFlag = 0
             ' Ultrasonic probes have no second switch point (register 15).
             If scanDB = 0 And modbFP = ch1 And Radar = 0 Then modbFP = cl2
             id = SelSID0
@@ -253,12 +257,30 @@ Partial Module Module1
                 OrElse Pending(ETcalibration, &H57) OrElse Pending(racalibF, &H58) OrElse Pending(R2Calib, &H59) _
                 OrElse Pending(SbCalib, &H5A) OrElse Pending(LaCalib, &H5B) OrElse Pending(clearEE, &H5C) _
                 OrElse Pending(DAC20calib, &H5D) OrElse Pending(DAC4calib, &H5E) OrElse Pending(PWMflag, &H61) Then
+            ElseIf DownloadF = 1 Then
+                ' Start Download (Form4): C 62 puts the probe in boot mode; sent again until acknowledged.
+                ReqSub = 1 : ReqReg = &H62
+            ElseIf EchoProfile = 2 And form3fl = 1 And tcp_flag <> 0 Then
+                ' Echo Profile (Form3): the next profile segment; its reply is a long frame, so on TCP/IP only.
+                ReqFunc = 4 : ReqSub = 0 : ReqReg = ProfSeg : p2 = 0 : p1 = 1 : profFlag = 1
             Else
                 ReqFunc = 3 : ReqSub = 0 : p2 = 0 : p1 = 1
                 If RDsenID = 1 Then
                     id = 0 : ReqReg = cntndata : RDsenID = 0
                 ElseIf Reread <> 0 Then
                     ReqReg = Reread
+                ElseIf AllSensorsStatus = 1 And scanDB = 0 And modbFP = ch4 Then
+                    ' Update All (SensorStatusForm): each listed sensor in turn is asked for its ID; one that leaves
+                    ' three requests unanswered (retscn, counted by Timer1's timeout) is DOWN and the next is asked.
+                    If retscn >= 3 Then SensorStatusForm.SENS_ST(Soffset).Text = "DOWN" : Soffset = Soffset + 1 : retscn = 0
+                    If Soffset > SensorNB Then Soffset = 0
+                    id = SensTab(Soffset)
+                    ReqReg = cntndata
+                ElseIf scanDB = 0 And modbFP = ch4 And ReqReg = ch4 Then
+                    ' After each live distance one data register of the probe, 22 to 39 in turn (README), for the
+                    ' data windows (StoreData).
+                    DataReg = If(DataReg < 22 Or DataReg >= 39, 22, DataReg + 1)
+                    ReqReg = DataReg
                 Else
                     ReqReg = modbFP
                 End If
@@ -306,8 +328,31 @@ Partial Module Module1
     Public Sub UpdateSensorFile()
         Dim row, value As Integer
         Try
-            If Len(InBuffer) < 7 Then Exit Sub
+            ' A reply that is not the answer to the read or command in flight (late, after a timeout) is dropped and the
+            ' request sent again.
+            If Len(InBuffer) < 7 OrElse ((ReqFunc = 3 Or ReqFunc = 6) And AscW(Mid(InBuffer, 2, 1)) <> ReqFunc) OrElse (OutBuffer(0) <> 0 And AscW(Mid(InBuffer, 1, 1)) <> OutBuffer(0) And ReqFunc = 3) Then
+                InBuffer = ""
+                DataReceived = 2
+                Exit Sub
+            End If
             value = B2I(AscW(Mid(InBuffer, 4, 1)), AscW(Mid(InBuffer, 5, 1)))
+            If ReqFunc = 4 Then
+                ' A profile segment (ID, segment, 65 samples) for Form3; the echo marker (Pecho1, Pecho0) is the live distance.
+                WorkBuff = Space(Pecho1 - 1) & ChrW(CTdist \ 256) & ChrW(CTdist Mod 256)
+                If form3fl = 1 Then DispProf()
+                If ProfSeg >= psize - 1 Then ProfSeg = 0 Else ProfSeg += 1
+                InBuffer = ""
+                DataReceived = 2
+                Exit Sub
+            End If
+            If ReqFunc = 6 And ReqReg = &H62 Then
+                ' Boot mode: Form4's timer sends the hex file a line per ack (DownloadPIC, which starts the polling
+                ' again at its end); this ack stays in InBuffer for DownloadPIC's first call.
+                BootFlag = 2
+                Form1.Timer1.Enabled = False
+                Form4.Timer1.Enabled = True
+                Exit Sub
+            End If
             If ReqFunc <> 3 Then
                 CmdAck = ReqReg
                 WorkBuff = InBuffer
@@ -326,6 +371,15 @@ Partial Module Module1
                 Form1.StatusBar1.Items(0).Text = "Sensor ID " & value
                 InBuffer = ""
                 DataReceived = 2
+            ElseIf ReqReg >= 22 And ReqReg <= 39 Then
+                StoreData(ReqReg, value)
+                InBuffer = ""
+                DataReceived = 2
+            ElseIf ReqReg = cntndata And scanDB = 0 And modbFP = ch4 Then
+                ' A sensor asked by Update All answered (one that answers after EXIT is dropped).
+                If AllSensorsStatus = 1 Then SensorStatusForm.SENS_ST(Soffset).Text = "UP" : Soffset = Soffset + 1 : retscn = 0
+                InBuffer = ""
+                DataReceived = 2
             Else
                 ' Register 0 also carries the software revision in its high byte.
                 If ReqReg = 0 Then SoftRev = AscW(Mid(InBuffer, 4, 1))
@@ -335,11 +389,101 @@ Partial Module Module1
             ErrLog(5, ex.Message)
         End Try
     End Sub
-    ' written in the probe link / data windows / reports issue
-    Public Sub checkErrors()
+    ' The data register read last, and the probe whose temperatures TempTab holds.
+    Private DataReg, TempSID As Integer
+
+    ''' <summary>
+    ''' Keeps what a data register of the polled probe (SelSID0) holds (README, registers 22 to 39) and redraws the
+    ''' data window it belongs to while that window is open.
+    ''' </summary>
+    Private Sub StoreData(ByVal reg As Integer, ByVal value As Integer)
+        If value > 32767 And (reg = 22 Or reg = 34) Then value = value - 65536
+        Select Case reg
+            Case 22
+                storeTempdata(value)
+            Case 23
+                errorFlags = ByteToBit(value Mod 256)
+                If diagnostic_form.Visible Then checkErrors()
+            Case 24 To 33
+                PeakTab(reg - 23) = value
+                If echo_form.Visible Then PeakWidth()
+            Case 34
+                MaxT = value / 10
+            Case 35
+                BURSTsav = value Mod 256 : FILTERsav = value \ 256
+            Case 36
+                PROTflag = value Mod 256 : RFRQ = value \ 256
+            Case 37
+                p_day = Format(value \ 256, "00") : p_month = Format(value Mod 256, "00")
+            Case 38
+                p_year = Format(value, "00")
+            Case 39
+                p_srnb = Format(value, "000")
+        End Select
     End Sub
-    ' written in the probe link / data windows / reports issue
+
+    ''' <summary>
+    ''' One temperature reading (tenths of a degree F): REFtemp, and TempTab(TGoffset) in the scale TEMPF picks. A full
+    ''' table (60 readings) moves on by six; another probe starts the table again.
+    ''' </summary>
+    Private Sub storeTempdata(ByVal value As Integer)
+        Dim i As Integer
+        Try
+            REFtemp = value / 10
+            If TempSID <> SelSID0 Then TGoffset = 0 : TempSID = SelSID0
+            If TGoffset > 59 Then
+                For i = 0 To 53
+                    TempTab(i) = TempTab(i + 6)
+                Next
+                TGoffset = 54
+            End If
+            If TEMPF = 0 Then TempTab(TGoffset) = (REFtemp - 32) * 5 / 9 Else TempTab(TGoffset) = REFtemp
+            TGoffset = TGoffset + 1
+            If temp_form.Visible Then tempSensor()
+        Catch ex As Exception
+            ErrLog(6, ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Colours diagnostic_form's errors(0..7): error n is bit n of the probe's status flags (errorFlags, bit 7
+    ''' first), red while the probe reports it, green otherwise.
+    ''' </summary>
+    Public Sub checkErrors()
+        For i As Integer = 0 To 7
+            If Mid(errorFlags, 8 - i, 1) = "1" Then
+                errors(i).BackColor = System.Drawing.Color.Red
+            Else
+                errors(i).BackColor = System.Drawing.Color.Green
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Redraws temp_form.MSChart3: the readings in TempTab(0 .. TGoffset - 1), oldest first, as ten points of six
+    ''' readings each, TempGraph(1..10) their means; a point without readings stays blank.
+    ''' </summary>
     Public Sub tempSensor()
+        Dim k, j, n As Integer
+        With temp_form.MSChart3
+            .RowCount = 10
+            .Column = 1
+            For k = 1 To 10
+                TempGraph(k) = 0
+                n = 0
+                For j = (k - 1) * 6 To Math.Min(k * 6, TGoffset) - 1
+                    TempGraph(k) = TempGraph(k) + TempTab(j)
+                    n = n + 1
+                Next
+                .Row = k
+                If n > 0 Then
+                    TempGraph(k) = TempGraph(k) / n
+                    .Data = Math.Round(TempGraph(k), 1)
+                Else
+                    .Data = ""
+                End If
+            Next
+        End With
     End Sub
     Public Function OctToBin(ByVal c As String) As String
         '-------------------------------------------------------------------------------

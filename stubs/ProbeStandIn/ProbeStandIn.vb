@@ -2,7 +2,7 @@
 ' program can be run and tested here. It is not the probe firmware: it only plays the frame contract written in
 ' README.md, section "Probe link frames", answering from a small register table per probe.
 '
-'   mono stubs/ProbeStandIn/bin/Debug/net48/ProbeStandIn.exe PORT ID [ID ...]      e.g. ... 10001 4 5 6
+'   mono stubs/ProbeStandIn/bin/Debug/net48/ProbeStandIn.exe PORT ID [ID ...] [--status BITS]      e.g. ... 10001 4 5 6
 '
 ' Listens on 127.0.0.1:PORT; serves any number of clients, each on its own thread, for as long as they stay
 ' connected. Requests are 9 bytes, CRC-16/Modbus low byte first (over bytes 0..5 for 03/06, 0..6 for 10); a frame
@@ -27,14 +27,24 @@
 '   reg 15 = 0      radar switch point (read only for radar)  reg 16 = 0 signs (znak1 low, znak2 high)
 '   reg 21 = live distance count, drifting between reg 8 and reg 7 by DriftStep (7 counts = 0.7 in) per read,
 '            bouncing at the ends; probe k of n starts at fraction (2k+1)/(2n) of the way, even k moving away.
+' Data registers (read between live distances; Module1.vb StoreData): 22 temperature in tenths of a degree F,
+'   drifting by 3 per read between 600 and 800; 23 status flags = BITS of --status (default 0; 128 = noise);
+'   24..33 peak widths 1..10, one per tenth of the empty count (reg 7): 30 in the tenth holding reg 21, else 0;
+'   34 highest temperature read so far; 35 burst (low, start 20) / filter width (high, start 3); 36 protocol 2
+'   (Modbus RTU, low) / radar frequency code (high, start 0); 37 day (high) / month (low), 38 year, 39 number of
+'   the serial number (function 10; 0 until set).
 ' Current: pomiarMA = 800 + (2420 - d) * 3200 / 2280, cal420(3200, 800, pomiarMA) = 4 + 16 * (2420 - d) / 2280:
 '   d = 2420 -> 4.00 mA (0 %), d = 1280 (114 in = 9 ft 6 in) -> 12.00 mA (50 %), d = 140 -> 20.00 mA (100 %).
 '
 ' Commands (function 06: ID 06 V C P2 P1; P = P2*256 + P1), each acknowledged with the value stored:
 '   07 reg 7 = P; 08 reg 8 = P; 0B ID and reg 11 = P1 (reply comes from the new ID); 56 reg 8 = reg 21;
 '   57 reg 7 = reg 21; 4C, 5C calibration registers back to their start values (ID kept; reply echoes P);
-'   54 reg 0 low byte = V (reply = reg 0); anything else: Settings(C) = V*65536 + P (reply = P).
+'   54 reg 0 low byte = V (reply = reg 0); 39 burst, 34 filter width, 3C..3E radar frequency code = P1 into
+'   reg 35/36 (reply = P); anything else: Settings(C) = V*65536 + P (reply = P).
 ' Function 10 (ID 10 P1 P2 P3 P4hi P4lo) stores the serial number; the reply (function 10) echoes P4hi P4lo.
+' Function 04 (ID 04 00 S 00 01) asks for echo profile segment S: the reply is ID S and 65 samples, then 00 (68 bytes),
+' with an echo at the live distance. Command 62 puts the probe in boot mode: it then takes Intel-HEX lines, each
+' acknowledged with ID "." (2 bytes), up to the line at address 3E00, which ends boot mode and gets no answer.
 Option Strict Off
 Option Explicit On
 
@@ -55,6 +65,12 @@ Module ProbeStandIn
 
     Sub Main(ByVal args() As String)
         Dim port As Integer
+        Dim opt As Integer = Array.IndexOf(args, "--status")
+        If opt > 0 AndAlso opt < args.Length - 1 AndAlso Integer.TryParse(args(opt + 1), Probe.Status) Then
+            Dim rest As New List(Of String)(args)
+            rest.RemoveRange(opt, 2)
+            args = rest.ToArray()
+        End If
         If args.Length < 2 OrElse Not Integer.TryParse(args(0), port) OrElse port < 1 OrElse port > 65535 Then
             Console.Error.WriteLine("usage: ProbeStandIn.exe PORT ID [ID ...]   (IDs 1..255)")
             Environment.Exit(2)
@@ -104,11 +120,14 @@ Module ProbeStandIn
                 Dim buf As New List(Of Byte)()
                 Dim chunk(1023) As Byte
                 Dim resyncing As Boolean = False
+                Dim boot As Probe = Nothing   ' the probe in boot mode (after C 62), which takes hex lines
                 Do
                     Dim n As Integer = stream.Read(chunk, 0, chunk.Length)
                     If n <= 0 Then Exit Do
                     For i As Integer = 0 To n - 1 : buf.Add(chunk(i)) : Next
-                    While buf.Count >= FrameLen
+                    While boot IsNot Nothing AndAlso BootLine(buf, boot, stream)
+                    End While
+                    While boot Is Nothing AndAlso buf.Count >= FrameLen
                         Dim req() As Byte = buf.GetRange(0, FrameLen).ToArray()
                         If Not CrcOk(req) Then
                             If Not resyncing Then Log("bad CRC or function, frame ignored: " & HexBytes(req))
@@ -121,10 +140,11 @@ Module ProbeStandIn
                         Dim reply() As Byte
                         SyncLock Gate
                             reply = Answer(req)
+                            If reply IsNot Nothing AndAlso req(1) = &H6 AndAlso req(3) = &H62 Then boot = FindProbe(reply(0))
                         End SyncLock
                         If reply IsNot Nothing Then
                             Dim padded(TcpReplyLen - 1) As Byte
-                            Array.Copy(reply, padded, ReplyLen)
+                            Array.Copy(reply, padded, reply.Length)
                             stream.Write(padded, 0, TcpReplyLen)
                         End If
                     End While
@@ -154,6 +174,7 @@ Module ProbeStandIn
         Dim covered As Integer
         Select Case req(1)
             Case &H3, &H6 : covered = 6
+            Case &H4 : covered = 6
             Case &H10 : covered = 7
             Case Else : Return False
         End Select
@@ -204,12 +225,43 @@ Module ProbeStandIn
                 Dim stored As Integer = p.Command(c, v, p2, p1, note)
                 Log(who & " cmd " & c.ToString("X2") & " V=" & v & " P=" & (p2 * 256 + p1) & " -> " & stored & note)
                 Return MakeReply(p.Id, fn, stored)
+            Case &H4
+                Log(who & " profile segment " & req(3))
+                Return p.ProfileSegment(req(3))
             Case Else ' &H10, serial number
                 p.Serial = New Byte() {req(2), req(3), req(4), req(5), req(6)}
                 Dim p4 As Integer = CInt(req(5)) * 256 + req(6)
                 Log(who & " serial P1=" & req(2) & " P2=" & req(3) & " P3=" & req(4) & " P4=" & p4)
                 Return MakeReply(p.Id, fn, p4)
         End Select
+    End Function
+
+    ' Boot mode: takes one whole Intel-HEX line (":LLAAAATT" + LL data bytes + checksum, in hex digits, no CR/LF)
+    ' from buf and answers it with ID "." (2 bytes); the line whose address (characters 4-7) is 3E00 ends boot mode
+    ' and gets no answer. False while no whole line is in buf.
+    Function BootLine(ByVal buf As List(Of Byte), ByRef boot As Probe, ByVal stream As NetworkStream) As Boolean
+        Dim ll As Integer
+        While buf.Count > 0 AndAlso buf(0) <> AscW(":")
+            buf.RemoveAt(0)
+        End While
+        If buf.Count < 11 Then Return False
+        If Not Integer.TryParse(Text.Encoding.ASCII.GetString(buf.ToArray(), 1, 2), Globalization.NumberStyles.HexNumber, Nothing, ll) Then
+            buf.RemoveAt(0)
+            Return True
+        End If
+        If buf.Count < 11 + 2 * ll Then Return False
+        Dim line As String = Text.Encoding.ASCII.GetString(buf.ToArray(), 0, 11 + 2 * ll)
+        buf.RemoveRange(0, 11 + 2 * ll)
+        boot.BootLines += 1
+        If Mid(line, 4, 4) = "3E00" Then
+            Log("ID " & boot.Id & " boot line " & boot.BootLines & " " & line & " -> last line, boot mode left")
+            boot.BootLines = 0
+            boot = Nothing
+        Else
+            Log("ID " & boot.Id & " boot line " & boot.BootLines & " " & line & " -> .")
+            stream.Write(New Byte() {CByte(boot.Id), &H2E}, 0, 2)
+        End If
+        Return True
     End Function
 
     Function HexBytes(ByVal b() As Byte) As String
@@ -226,6 +278,9 @@ Class Probe
     Public ReadOnly Regs As New Dictionary(Of Integer, Integer)()
     Public ReadOnly Settings As New Dictionary(Of Integer, Integer)()   ' command code C -> V*65536 + P
     Public Serial() As Byte
+    Public Shared Status As Integer              ' status flags (reg 23), from --status
+    Private temperature As Integer = 680, maxTemp As Integer = 680, tempStep As Integer = 3
+    Public BootLines As Integer   ' hex lines taken in boot mode
     Private direction As Integer
 
     ' Start values of the calibration registers (see the table at the top of the file). More registers
@@ -255,6 +310,8 @@ Class Probe
         Me.Id = id
         ResetCalibration()
         Regs(11) = id
+        Regs(35) = 3 * 256 + 20
+        Regs(36) = 2
         Dim full As Integer = Regs(8), empty As Integer = Regs(7)
         Regs(RegLive) = full + CInt(Math.Round((empty - full) * (2 * index + 1) / (2.0 * count)))
         direction = If(index Mod 2 = 0, 1, -1)
@@ -273,11 +330,36 @@ Class Probe
             Case RegLive
                 StepDistance()
                 Return Regs(RegLive)
+            Case 22
+                If temperature + tempStep > 800 Or temperature + tempStep < 600 Then tempStep = -tempStep
+                temperature += tempStep
+                maxTemp = Math.Max(maxTemp, temperature)
+                Return temperature
+            Case 23 : Return Status
+            Case 24 To 33 : Return If(reg - 23 = Math.Min(10, 1 + Regs(RegLive) * 10 \ Math.Max(1, Regs(7))), 30, 0)
+            Case 34 : Return maxTemp
+            Case 37 To 39
+                If Serial Is Nothing Then Return 0
+                If reg = 37 Then Return Serial(0) * 256 + Serial(1)
+                If reg = 38 Then Return Serial(2)
+                Return Serial(3) * 256 + Serial(4)
             Case Else
                 If Regs.ContainsKey(reg) Then Return Regs(reg)
                 known = False
                 Return 0
         End Select
+    End Function
+
+    ' Profile segment seg (68 bytes: ID, seg, 65 samples, 00): samples of rows seg*65+1 .. seg*65+65, a low floor
+    ' with an echo at row (live distance count) \ 70, where the echo profile's marker puts it (DispProf, probe code 45).
+    Function ProfileSegment(ByVal seg As Integer) As Byte()
+        Dim r(67) As Byte
+        Dim echoRow As Integer = Regs(RegLive) \ 70
+        r(0) = CByte(Id) : r(1) = CByte(seg)
+        For i As Integer = 1 To 65
+            r(i + 1) = CByte(Math.Max(20, 200 - 50 * Math.Abs(seg * 65 + i - echoRow)))
+        Next
+        Return r
     End Function
 
     ' Moves the live distance one step between the full (reg 8) and empty (reg 7) counts, bouncing at the ends.
@@ -302,6 +384,10 @@ Class Probe
             Case &H56 : Regs(8) = Regs(RegLive) : note = " (full count = live distance)" : Return Regs(8)
             Case &H57 : Regs(7) = Regs(RegLive) : note = " (empty count = live distance)" : Return Regs(7)
             Case &H4C, &H5C : ResetCalibration() : note = " (calibration reset)" : Return p
+            Case &H62 : note = " (boot mode)" : Return p
+            Case &H39 : Regs(35) = (Regs(35) And &HFF00) Or p1 : note = " (burst)" : Return p
+            Case &H34 : Regs(35) = (Regs(35) And &HFF) Or (p1 << 8) : note = " (filter width)" : Return p
+            Case &H3C To &H3E : Regs(36) = (Regs(36) And &HFF) Or (p1 << 8) : note = " (radar frequency)" : Return p
             Case &H54
                 Regs(0) = (Regs(0) And &HFF00) Or (v And &HFF) : note = " (frequency code)"
                 Return Regs(0)

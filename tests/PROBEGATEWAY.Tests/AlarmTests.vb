@@ -39,6 +39,7 @@ Public Class AlarmTests
             For i = 0 To 3
                 File.WriteAllText(DataFile(names(i)), saved(i))
             Next
+            Ui.Do(Sub() Forms.Form1.Check2.Checked = False)
         End Try
     End Sub
 
@@ -126,9 +127,15 @@ Public Class AlarmTests
                                    End Function, 10))
             Assert.Contains("To: operator@localhost", received.ToString())
             Assert.Contains("rtmp.txt", received.ToString())
-        Finally
+            ' With the receiver gone the mail fails: the failure is logged and the program goes on.
             smtp.Kill()
             smtp.WaitForExit()
+            Dim log = DataFile("log/log.txt")
+            Dim logged = If(File.Exists(log), File.ReadAllText(log), "")
+            Ui.Do(Sub() Forms.CUSTOM_TANKS.Button4_Click(Nothing, EventArgs.Empty))
+            Assert.NotEqual(logged, File.ReadAllText(log))
+        Finally
+            If Not smtp.HasExited Then smtp.Kill()
             File.WriteAllText(DataFile("EMAIL.txt"), saved)
         End Try
     End Sub
@@ -141,6 +148,7 @@ Public Class AlarmTests
             File.Delete(report & ".csv")
             File.Delete(report & ".txt")
             Ui.Do(Sub() Forms.Form1.DataLoggingFileFormatToolStripMenuItem.PerformClick(), "1")
+            Ui.Do(Sub() Forms.Form1.DataLoggingFileFormatToolStripMenuItem.PerformClick(), "csv")
             Ui.Do(Sub() Forms.CUSTOM_TANKS.Button4_Click(Nothing, EventArgs.Empty))
             Assert.True(File.Exists(report & ".csv"))
             Assert.False(File.Exists(report & ".txt"))

@@ -1,6 +1,32 @@
 Imports PROBE_GATEWAY
 
 Public Class LinkTests
+    ''' <summary>Waits until the probe stand-in logs a line holding text, after the mark.</summary>
+    Private Shared Function Reaches(mark As Integer, text As String) As Boolean
+        Return Ui.WaitFor(Function() Ui.ProbeLines(mark).Any(Function(l) l.Contains(text)), 10)
+    End Function
+
+    ''' <summary>Form1's menu item of that name (on the UI thread).</summary>
+    Private Shared Function Item(name As String) As ToolStripItem
+        Return CType(GetType(Form1).GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(Forms.Form1), ToolStripItem)
+    End Function
+
+    Private Shared Sub Choose(id As String)
+        Ui.Do(Sub()
+                  Forms.Form1.List1.SelectedItem = id
+                  GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.Form1.List1, {EventArgs.Empty})
+              End Sub)
+    End Sub
+
+    ''' <summary>Opens the ID keypad with the named Tools item, types the ID and presses OK.</summary>
+    Private Shared Sub Keypad(opener As String, id As String, ParamArray answers() As String)
+        Ui.Do(Sub()
+                  Item(opener).PerformClick()
+                  Forms.Form1.Text3.Text = id
+                  Forms.Form1.command13.PerformClick()
+              End Sub, answers)
+    End Sub
+
     <Fact>
     Public Sub StartUploadsEachSensorThenShowsTheLiveLevel()
         Ui.StartLink()
@@ -10,7 +36,132 @@ Public Class LinkTests
         Next
         Dim first = Ui.Get(Function() Module1.CTdist)
         Assert.True(Ui.WaitFor(Function() Module1.CTdist <> first))
-        Dim percent = Ui.Get(Function() Module1.arrpomiar(2))
-        Assert.InRange(percent, 0, 100)
+        Assert.InRange(Ui.Get(Function() Module1.arrpomiar(2)), 0, 100)
+        Assert.InRange(Ui.Get(Function() Module1.CTdisp), 12, 240)
+    End Sub
+
+    <Fact>
+    Public Sub StopEndsPollingAndStartResumesIt()
+        Ui.StartLink()
+        Ui.Do(Sub() Forms.Form1.ToolStripButton5.PerformClick())
+        Assert.Equal("Data Link stopped", Ui.Get(Function() Forms.Form1.StatusBar1.Items(2).Text))
+        Dim mark = Ui.ProbeLines().Count
+        Threading.Thread.Sleep(500)
+        Assert.InRange(Ui.ProbeLines(mark).Count, 0, 1)
+        Ui.StartLink()
+        Assert.Equal(0, Ui.Get(Function() Module1.StartDataLink))
+    End Sub
+
+    <Fact>
+    Public Sub SensorIdsAreAddedFixedReadAndRemoved()
+        Ui.StartLink()
+        Ui.Seen.Clear()
+        Keypad("ADDSENSOR", "", "OK")
+        Keypad("ADDSENSOR", "4", "OK")
+        Assert.Contains(Ui.Seen, Function(s) s.Contains("Select ID ?"))
+        Assert.Contains(Ui.Seen, Function(s) s.Contains("already in use"))
+        Keypad("ADDSENSOR", "7", "OK")
+        Assert.Contains("7", File.ReadAllLines(Path.Combine(Ui.DataRoot, "um_PROBE/GatewayPC_NET/SelSID.txt")))
+        ' The probe with ID 6 takes the chosen sensor's ID 5; then a probe with ID 5 takes 6 again.
+        Choose("5")
+        Dim mark = Ui.ProbeLines().Count
+        Keypad("FIXID", "6", "OK")
+        Assert.True(Reaches(mark, "ID 6 cmd 0B V=1 P=5"))
+        Choose("6")
+        Keypad("FIXID", "5", "OK")
+        Assert.True(Reaches(mark, "ID 5 cmd 0B V=1 P=6"))
+        Ui.Do(Sub() Forms.Form1.rsenid.PerformClick())
+        Assert.True(Ui.WaitFor(Function() Forms.Form1.StatusBar1.Items(0).Text = "Sensor ID 4"))
+        Keypad("REMOVEID", "7", "OK")
+        Assert.DoesNotContain("7", File.ReadAllLines(Path.Combine(Ui.DataRoot, "um_PROBE/GatewayPC_NET/SelSID.txt")))
+        Choose("4")
+    End Sub
+
+    <Fact>
+    Public Sub DistanceCalibrationsReachTheProbeAndAreReadBack()
+        Ui.StartLink()
+        Choose("4")
+        Dim mark = Ui.ProbeLines().Count
+        ' 4 mA at 18 ft 0 in: (216 in * ra 10) + rb 20 = 2180 counts.
+        Ui.Do(Sub()
+                  Forms.Form1.DistanceCalib4ma.PerformClick()
+                  Forms.Form1.Text1.Text = "18"
+                  Forms.Form1.Text2.Text = "0"
+                  Forms.Form1.Button2.PerformClick()
+              End Sub, "OK")
+        Assert.True(Ui.Get(Function() Forms.Form1.Label11.Visible))
+        Assert.True(Reaches(mark, "ID 4 cmd 07 V=1 P=2180"))
+        Assert.True(Ui.WaitFor(Function() Not Forms.Form1.Label11.Visible AndAlso Module1.ETCdist = 2180))
+        ' 20 mA at 0.5 m (19.7 in), metric.
+        Ui.Do(Sub()
+                  Forms.Form1.DistanceCalib20ma.PerformClick()
+                  Forms.Form1.Check1.Checked = True
+                  Forms.Form1.Text1.Text = "0"
+                  Forms.Form1.Text2.Text = "50"
+                  Forms.Form1.Button2.PerformClick()
+                  Forms.Form1.Check1.Checked = False
+              End Sub, "OK")
+        Assert.True(Reaches(mark, "ID 4 cmd 08"))
+        Assert.True(Ui.WaitFor(Function() Module1.FTCdist <> 140 AndAlso Not Forms.Form1.Label11.Visible))
+        ' The toolbar's 4 mA calibration takes the probe's present distance.
+        Ui.Do(Sub() Forms.Form1.CALIB4.PerformClick(), "OK")
+        Assert.True(Reaches(mark, "ID 4 cmd 57"))
+        Assert.True(Ui.WaitFor(Function() Module1.ETCdist <> 2180))
+    End Sub
+
+    <Fact>
+    Public Sub OneValueSettingsReachTheProbeAsTheirCommands()
+        Ui.StartLink()
+        Choose("4")
+        Dim settings As New List(Of Tuple(Of String, String, String())) From {
+            Tuple.Create("lofeco", "cmd 38 V=1 P=100", {"2"}),
+            Tuple.Create("sel203", "cmd 3A V=1 P=1", {"2"}),
+            Tuple.Create("bursts", "cmd 39 V=1 P=20", {"20"}),
+            Tuple.Create("Filters", "cmd 34 V=1 P=5", {"5"}),
+            Tuple.Create("cleanshot", "cmd 44", New String() {}),
+            Tuple.Create("highpower", "cmd 45", New String() {}),
+            Tuple.Create("dumpoff", "cmd 37 V=1 P=1", New String() {}),
+            Tuple.Create("ftblank", "cmd 46", {"OK"}),
+            Tuple.Create("windowout", "cmd 47", {"OK"}),
+            Tuple.Create("calbutt", "cmd 51", {"OK"}),
+            Tuple.Create("RESETp", "cmd 43", {"OK"}),
+            Tuple.Create("ToolStripMenuItem3", "cmd 30 V=1 P=", {"OK"})}
+        For Each s In settings
+            Dim mark = Ui.ProbeLines().Count
+            Ui.Do(Sub() Item(s.Item1).PerformClick(), s.Item3)
+            Assert.True(Reaches(mark, s.Item2), s.Item1 & " did not reach the probe as " & s.Item2)
+        Next
+        Ui.Do(Sub() Forms.Form1.pwm_treshold.PerformClick())
+        Dim before = Ui.ProbeLines().Count
+        Ui.Do(Sub() Forms.Form1.Command15.PerformClick())
+        Assert.True(Reaches(before, "cmd 61 V=1 P=1"))
+        Ui.Do(Sub() Forms.Form1.Command17.PerformClick())
+        Assert.False(Ui.Get(Function() Forms.Form1.Frame6.Visible))
+        Ui.Seen.Clear()
+        Ui.Do(Sub() Forms.Form1.lofeco.PerformClick(), "9")
+        Assert.Contains(Ui.Seen, Function(s) s.Contains("out of range"))
+    End Sub
+
+    <Fact>
+    Public Sub AutoScanMovesThroughTheSensors()
+        Ui.StartLink()
+        Dim seen As New HashSet(Of Integer)
+        Ui.Do(Sub() Forms.Form1.auto_scan.PerformClick(), "5")
+        Assert.True(Ui.WaitFor(Function() seen.Add(Module1.SelSID0) AndAlso seen.Count = 3 OrElse seen.Count = 3, 30))
+        Ui.Do(Sub() Forms.Form1.auto_scan.PerformClick())
+        Assert.Equal(0, Ui.Get(Function() Module1.autoscanF))
+    End Sub
+
+    <Fact>
+    Public Sub ProtocolChoicesSetTheLinkState()
+        Ui.StartLink()
+        Ui.Do(Sub() Forms.Form1.MDprot.PerformClick(), "OK")
+        Assert.Equal(1, Ui.Get(Function() Module1.ModRTU))
+        Ui.Do(Sub() Forms.Form1.RSprot.PerformClick())
+        Assert.Equal(2, Ui.Get(Function() Module1.ModRTU))
+        Assert.Equal(0, Ui.Get(Function() Module1.tcp_flag))
+        Ui.Do(Sub() Forms.Form1.TCPIPToolStripMenuItem.PerformClick())
+        Assert.Equal(1, Ui.Get(Function() Module1.tcp_flag))
+        Assert.Equal("TCP/IP Connected", Ui.Get(Function() Forms.Form1.StatusBar1.Items(0).Text))
     End Sub
 End Class

@@ -38,6 +38,13 @@ Friend Module Ui
         PROBE_GATEWAY.My.MySettings.Default("locpath") = DataRoot
         Dim t As New Thread(
             Sub()
+                ' As the Windows Forms exception dialog does, an exception in a handler is reported (in Seen) and the program goes on.
+                Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
+                AddHandler Application.ThreadException, Sub(o, e)
+                                                            SyncLock Seen
+                                                                Seen.Add("EXCEPTION " & e.Exception.ToString())
+                                                            End SyncLock
+                                                        End Sub
                 host = New Control()
                 host.CreateControl()
                 Dim answerer As New System.Windows.Forms.Timer With {.Interval = 100}
@@ -56,7 +63,8 @@ Friend Module Ui
     Private probes As Process
 
     ''' <summary>
-    ''' Starts the probe stand-in (stubs/ProbeStandIn) once, with probes 4, 5 and 6 on a free port of this machine, points
+    ''' Starts the probe stand-in (stubs/ProbeStandIn) once, with probes 4, 5 and 6 reporting the noise status flag
+    ''' (--status 128) on a free port of this machine, points
     ''' the program's TCP/IP setting at it, selects TCP/IP in the program and starts the data link; waits for the upload.
     ''' </summary>
     Public Sub StartLink()
@@ -67,7 +75,7 @@ Friend Module Ui
             Dim port = CType(free.LocalEndpoint, Net.IPEndPoint).Port
             free.Stop()
             Dim exe = Path.Combine(RepoRoot, Environment.GetEnvironmentVariable("PROBE_STANDIN"))
-            probes = New Process With {.StartInfo = New ProcessStartInfo("mono", $"""{exe}"" {port} 4 5 6") With {.UseShellExecute = False, .RedirectStandardOutput = True}}
+            probes = New Process With {.StartInfo = New ProcessStartInfo("mono", $"""{exe}"" {port} 4 5 6 --status 128") With {.UseShellExecute = False, .RedirectStandardOutput = True}}
             Dim listening As New ManualResetEvent(False)
             AddHandler probes.OutputDataReceived,
                 Sub(o, e)

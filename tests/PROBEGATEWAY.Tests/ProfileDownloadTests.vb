@@ -1,0 +1,81 @@
+Imports PROBE_GATEWAY
+
+Public Class ProfileDownloadTests
+    Private Shared Function Reaches(mark As Integer, text As String) As Boolean
+        Return Ui.WaitFor(Function() Ui.ProbeLines(mark).Any(Function(l) l.Contains(text)), 20)
+    End Function
+
+    Private Shared Sub OpenProfile()
+        Ui.Do(Sub() Forms.Form1.echo_profile.PerformClick())
+        Assert.True(Ui.WaitFor(Function() Forms.Form3.Label1.Text.StartsWith("distance to selected point")))
+    End Sub
+
+    <Fact>
+    Public Sub EchoProfileShowsTheProbesSegmentsAndClosingEndsIt()
+        Ui.StartLink()
+        Dim mark = Ui.ProbeLines().Count
+        OpenProfile()
+        ' Probe code 45: 20 segments of 65 samples; the stand-in's echo sits at row (distance count) \ 70.
+        Assert.True(Reaches(mark, "ID 4 profile segment 19"))
+        Dim echoRow = Ui.Get(Function() CInt(Module1.CTdist \ 70))
+        Assert.Equal("200", Ui.Get(Function()
+                                       Forms.Form3.MSChart1.Row = echoRow
+                                       Return Forms.Form3.MSChart1.Data
+                                   End Function))
+        Ui.Do(Sub() Forms.Form3.command2.PerformClick())
+        Assert.True(File.Exists(Path.Combine(Ui.DataRoot, "um_PROBE", "PROBE_profile.bmp")))
+        Assert.Equal(1, Ui.Get(Function()
+                                   Forms.Form3.Close()
+                                   Return Module1.EchoProfile
+                               End Function))
+        mark = Ui.ProbeLines().Count
+        Assert.True(Reaches(mark, "ID 4 read 21"))
+        Assert.DoesNotContain(Ui.ProbeLines(mark).Skip(1), Function(l) l.Contains("profile segment"))
+    End Sub
+
+    <Fact>
+    Public Sub WindowOutMinOfAClickedPointReachesTheProbeAsCommand48()
+        Ui.StartLink()
+        OpenProfile()
+        Ui.Do(Sub() Forms.Form3.command1.PerformClick())
+        ' A click in the middle of the frozen chart.
+        Dim chart = Ui.Get(Function() Forms.Form3.MSChart1)
+        Dim label = Ui.Get(Function()
+                               GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(chart, {New MouseEventArgs(MouseButtons.Left, 1, chart.Width \ 2, chart.Height \ 2, 0)})
+                               Return Forms.Form3.Label1.Text
+                           End Function)
+        Dim marker = Ui.Get(Function() Module1.markerD)
+        Assert.Equal(0, marker Mod 72)
+        Assert.StartsWith("distance to selected point = ", label)
+        Dim mark = Ui.ProbeLines().Count
+        Ui.Do(Sub() Forms.Form3.command3.PerformClick())
+        Assert.True(Reaches(mark, "ID 4 cmd 48 V=1 P=" & marker))
+        Ui.Do(Sub() Forms.Form3.Close())
+    End Sub
+
+    <Fact>
+    Public Sub DownloadOfAHexFileEndsAtLine3E00AndPollingGoesOn()
+        Ui.StartLink()
+        ' Code lines up to address 3E00 (the last one sent), then the configuration lines the download leaves out.
+        Dim hex = Path.Combine(Ui.DataRoot, "probe.hex")
+        Dim lines As New List(Of String)
+        For Each a In {&H0, &H10, &H20, &H3E00, &HF000, &HF010, &HF020, &HF030, &HF040, &HF050, &HF060, &HF070, &HF080, &HF090,
+                       &HF0A0, &HF0B0, &HF0C0, &HF0D0, &HF0E0, &HF0F0, &HF100, &HF110, &HF120, &HF130, &HF140, &HF150, &HF160}
+            Dim sum = 16 + (a >> 8) + (a And 255) + 16 * 170
+            lines.Add(":10" & a.ToString("X4") & "00" & StrDup(32, "A") & ((256 - sum Mod 256) Mod 256).ToString("X2"))
+        Next
+        lines.Add(":00000001FF")
+        File.WriteAllLines(hex, lines)
+        Dim mark = Ui.ProbeLines().Count
+        Ui.Do(Sub() Forms.Form1.s_download.PerformClick())
+        Ui.Do(Sub() Forms.Form4.Button1.PerformClick(), hex)
+        Ui.Do(Sub() Forms.Form4.Command1.PerformClick())
+        Assert.True(Ui.WaitFor(Function() Forms.Form4.Label1.Text = "Progress: done"))
+        Assert.Equal(0, Ui.Get(Function() Module1.DownloadF))
+        Assert.True(Reaches(mark, "ID 4 cmd 62"))
+        Assert.True(Reaches(mark, "ID 4 boot line 4 :103E0000"))
+        mark = Ui.ProbeLines().Count
+        Assert.True(Reaches(mark, "ID 4 read 21"))
+        Ui.Do(Sub() Forms.Form4.Close())
+    End Sub
+End Class

@@ -169,4 +169,18 @@ Public Class TankFarmTests
         Ui.Do(Sub() Forms.CUSTOM_TANKS.Button7.PerformClick(), "OK")
         Ui.Do(Sub() Forms.CUSTOM_TANKS.Button8.PerformClick(), "OK")
     End Sub
+    <Fact>
+    Public Sub SelectedTanksSlotFollowsTheProbe()
+        Ui.StartLink()
+        ' The farm's list picks the probe: Diesel, ID 4, in slot 1.
+        Ui.Do(Sub()
+                  Forms.CUSTOM_TANKS.ListBox1.SelectedIndex = 0
+                  GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.CUSTOM_TANKS.ListBox1, {EventArgs.Empty})
+              End Sub)
+        Assert.True(Ui.WaitFor(Function() Module1.SelSID0 = 4 AndAlso Forms.CUSTOM_TANKS.tbar(1).Level > 0, 20))
+        Dim level = Ui.Get(Function() Forms.CUSTOM_TANKS.items(1).Controls(3).Text)
+        Assert.True(level.Any(AddressOf Char.IsDigit), level)
+        Assert.True(Ui.Get(Function() Forms.CUSTOM_TANKS.items(1).Controls(1).Text).Any(AddressOf Char.IsDigit))
+        Assert.True(Ui.WaitFor(Function() Forms.CUSTOM_TANKS.items(1).Controls(3).Text <> level, 20))
+    End Sub
 End Class

@@ -159,4 +159,33 @@ Public Class AlarmTests
             Module1.TDformat = 0
         End Try
     End Sub
+    <Fact>
+    Public Sub EnabledAlarmTurnsTheTanksBarRedPastASetpoint()
+        Ui.StartLink()
+        Dim names = {"HH_DAT.txt", "H_DAT.txt", "alarm.txt", "silence.txt"}
+        Dim saved = names.Select(Function(n) File.ReadAllText(DataFile(n))).ToArray()
+        Try
+            Ui.Do(Sub()
+                      Forms.Form1.List1.SelectedItem = "4"
+                      GetType(Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.Form1.List1, {EventArgs.Empty})
+                      Forms.Form1.Check2.Checked = False
+                      ' Probe 4's distance stays under 300 inches, so a High Alarm ON point of 300 is passed.
+                      Forms.Form1.Button14.PerformClick()
+                  End Sub, "300", "310")
+            Ui.Do(Sub()
+                      Forms.Form1.silen.Text = "Silence ON"
+                      Forms.Form1.silen.PerformClick()
+                      Forms.Form1.Button15.Text = "Enable Alarm"
+                      Forms.Form1.Button15.PerformClick()
+                  End Sub)
+            Assert.True(Ui.WaitFor(Function() Forms.CUSTOM_TANKS.tbar(1).FillColor = Drawing.Color.Red, 20))
+            Ui.Do(Sub() Forms.Form1.Button15.PerformClick())
+            Assert.True(Ui.WaitFor(Function() Forms.CUSTOM_TANKS.tbar(1).FillColor = Drawing.Color.Blue, 20))
+        Finally
+            For i = 0 To 3
+                File.WriteAllText(DataFile(names(i)), saved(i))
+            Next
+            Ui.Do(Sub() Forms.Form1.Button14.PerformClick(), "0", "0")
+        End Try
+    End Sub
 End Class

@@ -188,4 +188,14 @@ Public Class AlarmTests
             Ui.Do(Sub() Forms.Form1.Button14.PerformClick(), "0", "0")
         End Try
     End Sub
+
+    <Fact>
+    Public Sub ReportIsWrittenAtTheReportTime()
+        Ui.StartLink()
+        Dim report = DataFile("log/rtmp.txt")
+        File.Delete(report)
+        Dim at = If(Now.Second < 50, Now, Now.AddMinutes(1))
+        Ui.Do(Sub() Forms.Form1.SenderIPAddress.PerformClick(), Format(at, "HH:mm"))
+        Assert.True(Ui.WaitFor(Function() File.Exists(report), 75))
+    End Sub
 End Class

@@ -165,9 +165,8 @@ Public Class AlarmTests
         Dim names = {"HH_DAT.txt", "H_DAT.txt", "alarm.txt", "silence.txt"}
         Dim saved = names.Select(Function(n) File.ReadAllText(DataFile(n))).ToArray()
         Try
+            Ui.Choose("4")
             Ui.Do(Sub()
-                      Forms.Form1.List1.SelectedItem = "4"
-                      GetType(Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.Form1.List1, {EventArgs.Empty})
                       Forms.Form1.Check2.Checked = False
                       ' Probe 4's distance stays under 300 inches, so a High Alarm ON point of 300 is passed.
                       Forms.Form1.Button14.PerformClick()

@@ -30,4 +30,71 @@ Public Class FactoryTests
         Assert.DoesNotContain(Ui.Seen, Function(s) s.Contains("Cannot find"))
         Assert.True(Ui.Get(Function() Forms.Form1.Visible))
     End Sub
+
+    ''' <summary>Form1's item of that name (on the UI thread).</summary>
+    Private Shared Function Item(name As String) As ToolStripItem
+        Return CType(GetType(Form1).GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(Forms.Form1), ToolStripItem)
+    End Function
+
+    Private Shared Function Reaches(mark As Integer, text As String) As Boolean
+        Return Ui.WaitFor(Function() Ui.ProbeLines(mark).Any(Function(l) l.Contains(text)), 10)
+    End Function
+
+    <Fact>
+    Public Sub FactoryCommandsReachTheProbeBehindThePassword()
+        Ui.StartLink()
+        ' The first password leaves the calibration, serial number and EEPROM items shut.
+        Ui.Do(Sub() Forms.Form1.PASSWORDToolStripMenuItem.PerformClick(), "1abm1")
+        Assert.True(Ui.Get(Function() Forms.Form1.FactoryTools.Visible AndAlso Not Forms.Form1.racalib.Enabled AndAlso Not Forms.Form1.serialnumb.Enabled))
+        Ui.Do(Sub() Forms.Form1.PASSWORDToolStripMenuItem.PerformClick(), "1abm11")
+        Assert.True(Ui.Get(Function() Forms.Form1.racalib.Enabled AndAlso Forms.Form1.clrEE.Enabled))
+        Dim commands As New List(Of Tuple(Of String, String, String())) From {
+            Tuple.Create("ToolStripMenuItem11", "cmd 43", {"OK"}),
+            Tuple.Create("racalib", "cmd 58", {"OK"}),
+            Tuple.Create("rbcalib", "cmd 59", {"OK"}),
+            Tuple.Create("bcalib", "cmd 5A", {"OK"}),
+            Tuple.Create("acalib", "cmd 5B", {"OK"}),
+            Tuple.Create("clrEE", "cmd 5C", {"OK"}),
+            Tuple.Create("SPD0", "cmd 31 V=1 P=22", New String() {}),
+            Tuple.Create("frq5", "cmd 54 V=45", {"OK"}),
+            Tuple.Create("tmpC", "cmd 55", {"OK"}),
+            Tuple.Create("averagef", "cmd 37 V=1 P=10", {"10"}),
+            Tuple.Create("enbCBUT", "cmd 51", {"OK"}),
+            Tuple.Create("serialnumb", "serial P1=15 P2=12 P3=26 P4=123", {"151226123"})}
+        For Each c In commands
+            Dim mark = Ui.ProbeLines().Count
+            Ui.Do(Sub() Item(c.Item1).PerformClick(), c.Item3)
+            Assert.True(Reaches(mark, c.Item2), c.Item1 & " did not reach the probe as " & c.Item2)
+        Next
+        Ui.Seen.Clear()
+        Ui.Do(Sub() Forms.Form1.serialnumb.PerformClick(), "1512")
+        Assert.Contains(Ui.Seen, Function(s) s.Contains("Wrong data"))
+        ' The factory window's frames: DAC 20 mA and the transducer's Ntemp.
+        Dim before = Ui.ProbeLines().Count
+        Ui.Do(Sub()
+                  Forms.Form1.menu20dac.PerformClick()
+                  Forms.factory.TextBox1.Text = "4000"
+                  Forms.factory.Button1.PerformClick()
+              End Sub)
+        Assert.True(Reaches(before, "cmd 5D V=1 P=4000"))
+        Ui.Do(Sub()
+                  Forms.Form1.TNtemp.PerformClick()
+                  Forms.factory.TextBox3.Text = "123"
+                  Forms.factory.Button7.PerformClick()
+              End Sub)
+        Assert.True(Reaches(before, "cmd 60 V=2 P=123"))
+        Assert.True(Ui.WaitFor(Function() Forms.factory.Label16.Text = " Ntemp= 123" AndAlso Forms.factory.Label17.Text = "Ready"))
+        ' Fix Sensor ID=2 gives the chosen probe ID 2; the keypad's Fix ID gives it back its ID 4.
+        Ui.Choose("4")
+        before = Ui.ProbeLines().Count
+        Ui.Do(Sub() Forms.Form1.ToolStripMenuItem5.PerformClick())
+        Assert.True(Reaches(before, "ID 4 cmd 0B V=1 P=2"))
+        Ui.Do(Sub()
+                  Forms.Form1.FIXID.PerformClick()
+                  Forms.Form1.Text3.Text = "2"
+                  Forms.Form1.command13.PerformClick()
+              End Sub, "OK")
+        Assert.True(Reaches(before, "ID 2 cmd 0B V=1 P=4"))
+        Ui.Do(Sub() Forms.factory.Close())
+    End Sub
 End Class

@@ -11,13 +11,6 @@ Public Class LinkTests
         Return CType(GetType(Form1).GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(Forms.Form1), ToolStripItem)
     End Function
 
-    Private Shared Sub Choose(id As String)
-        Ui.Do(Sub()
-                  Forms.Form1.List1.SelectedItem = id
-                  GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.Form1.List1, {EventArgs.Empty})
-              End Sub)
-    End Sub
-
     ''' <summary>Opens the ID keypad with the named Tools item, types the ID and presses OK.</summary>
     Private Shared Sub Keypad(opener As String, id As String, ParamArray answers() As String)
         Ui.Do(Sub()
@@ -63,24 +56,24 @@ Public Class LinkTests
         Keypad("ADDSENSOR", "7", "OK")
         Assert.Contains("7", File.ReadAllLines(Path.Combine(Ui.DataRoot, "um_PROBE/GatewayPC_NET/SelSID.txt")))
         ' The probe with ID 6 takes the chosen sensor's ID 5; then a probe with ID 5 takes 6 again.
-        Choose("5")
+        Ui.Choose("5")
         Dim mark = Ui.ProbeLines().Count
         Keypad("FIXID", "6", "OK")
         Assert.True(Reaches(mark, "ID 6 cmd 0B V=1 P=5"))
-        Choose("6")
+        Ui.Choose("6")
         Keypad("FIXID", "5", "OK")
         Assert.True(Reaches(mark, "ID 5 cmd 0B V=1 P=6"))
         Ui.Do(Sub() Forms.Form1.rsenid.PerformClick())
         Assert.True(Ui.WaitFor(Function() Forms.Form1.StatusBar1.Items(0).Text = "Sensor ID 4"))
         Keypad("REMOVEID", "7", "OK")
         Assert.DoesNotContain("7", File.ReadAllLines(Path.Combine(Ui.DataRoot, "um_PROBE/GatewayPC_NET/SelSID.txt")))
-        Choose("4")
+        Ui.Choose("4")
     End Sub
 
     <Fact>
     Public Sub DistanceCalibrationsReachTheProbeAndAreReadBack()
         Ui.StartLink()
-        Choose("4")
+        Ui.Choose("4")
         Dim mark = Ui.ProbeLines().Count
         ' 4 mA at 18 ft 0 in: (216 in * ra 10) + rb 20 = 2180 counts.
         Ui.Do(Sub()
@@ -112,7 +105,7 @@ Public Class LinkTests
     <Fact>
     Public Sub OneValueSettingsReachTheProbeAsTheirCommands()
         Ui.StartLink()
-        Choose("4")
+        Ui.Choose("4")
         Dim settings As New List(Of Tuple(Of String, String, String())) From {
             Tuple.Create("lofeco", "cmd 38 V=1 P=100", {"2"}),
             Tuple.Create("sel203", "cmd 3A V=1 P=1", {"2"}),

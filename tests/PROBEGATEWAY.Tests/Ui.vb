@@ -106,6 +106,14 @@ Friend Module Ui
         WaitFor(Function() PROBE_GATEWAY.Module1.scanDB = 0 AndAlso PROBE_GATEWAY.Module1.firstpass = 1, 120)
     End Sub
 
+    ''' <summary>Picks a sensor in Form1's SelectSensor_ID list as a click on it does.</summary>
+    Public Sub Choose(id As String)
+        [Do](Sub()
+                 Forms.Form1.List1.SelectedItem = id
+                 GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.Form1.List1, {EventArgs.Empty})
+             End Sub)
+    End Sub
+
     ''' <summary>The stand-in's lines from the given count on.</summary>
     Public Function ProbeLines(Optional from As Integer = 0) As List(Of String)
         SyncLock ProbeLog

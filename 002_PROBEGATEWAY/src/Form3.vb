@@ -463,7 +463,9 @@ Public Class Form3
         MyGraphics = Graphics.FromImage(MyBitmap)
         MyGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, MySize)
 
-        MyBitmap.Save(locpath & "\um_PROBE\" & "PROBE_profile.bmp")
+        Using f As IO.Stream = IO.File.Create(locpath & "\um_PROBE\" & "PROBE_profile.bmp")
+            MyBitmap.Save(f, System.Drawing.Imaging.ImageFormat.Bmp)
+        End Using
     End Sub
 
 

@@ -211,6 +211,10 @@ Partial Module Module1
                 Case 7, 8, &H56, &H57
                     Form1.Label11.Visible = False
                     Reread = 7
+                Case &H4A
+                    Form1.rPIPE.Checked = (ReqSub = 1)
+                Case &H4B
+                    Form1.radarfilt.Checked = (ReqSub = 1)
                 Case &H60
                     TNtempV = B2I(AscW(Mid(WorkBuff, 4, 1)), AscW(Mid(WorkBuff, 5, 1)))
                     factory.Label16.Text = " Ntemp= " & TNtempV
@@ -277,9 +281,12 @@ Partial Module Module1
                     id = SensTab(Soffset)
                     ReqReg = cntndata
                 ElseIf scanDB = 0 And modbFP = ch4 And ReqReg = ch4 Then
-                    ' After each live distance one data register of the probe, 22 to 39 in turn (README), for the
-                    ' data windows (StoreData).
-                    DataReg = If(DataReg < 22 Or DataReg >= 39, 22, DataReg + 1)
+                    ' After each live distance one data register of the probe (README; StoreData): in turn those of
+                    ' the data windows open (22 Temp. Sensor, 23 Diagnostic, 24..33 Echo Chart), else 22 to 39.
+                    Dim t As Boolean = temp_form.Visible, d As Boolean = diagnostic_form.Visible, e As Boolean = echo_form.Visible
+                    Do
+                        DataReg = If(DataReg < 22 Or DataReg >= 39, 22, DataReg + 1)
+                    Loop Until Not (t Or d Or e) Or (t And DataReg = 22) Or (d And DataReg = 23) Or (e And DataReg >= 24 And DataReg <= 33)
                     ReqReg = DataReg
                 Else
                     ReqReg = modbFP

@@ -40,7 +40,8 @@
 '   07 reg 7 = P; 08 reg 8 = P; 0B ID and reg 11 = P1 (reply comes from the new ID); 56 reg 8 = reg 21;
 '   57 reg 7 = reg 21; 4C, 5C calibration registers back to their start values (ID kept; reply echoes P);
 '   54 reg 0 low byte = V (reply = reg 0); 39 burst, 34 filter width, 3C..3E radar frequency code = P1 into
-'   reg 35/36 (reply = P); anything else: Settings(C) = V*65536 + P (reply = P).
+'   reg 35/36 (reply = P); 60 with V=2 stores Ntemp = P (start 512), any 60 replies Ntemp; anything else:
+'   Settings(C) = V*65536 + P (reply = P). An ID given as R6 makes probe 6 a radar (reg 0 low byte 5).
 ' Function 10 (ID 10 P1 P2 P3 P4hi P4lo) stores the serial number; the reply (function 10) echoes P4hi P4lo.
 ' Function 04 (ID 04 00 S 00 01) asks for echo profile segment S: the reply is ID S and 65 samples, then 00 (68 bytes),
 ' with an echo at the live distance. Command 62 puts the probe in boot mode: it then takes Intel-HEX lines, each
@@ -72,16 +73,16 @@ Module ProbeStandIn
             args = rest.ToArray()
         End If
         If args.Length < 2 OrElse Not Integer.TryParse(args(0), port) OrElse port < 1 OrElse port > 65535 Then
-            Console.Error.WriteLine("usage: ProbeStandIn.exe PORT ID [ID ...]   (IDs 1..255)")
+            Console.Error.WriteLine("usage: ProbeStandIn.exe PORT ID [ID ...]   (IDs 1..255; R before an ID makes that probe a radar)")
             Environment.Exit(2)
         End If
         For i As Integer = 1 To args.Length - 1
             Dim id As Integer
-            If Not Integer.TryParse(args(i), id) OrElse id < 1 OrElse id > 255 Then
+            If Not Integer.TryParse(args(i).TrimStart("R"c), id) OrElse id < 1 OrElse id > 255 Then
                 Console.Error.WriteLine("bad probe ID: " & args(i) & " (IDs are 1..255)")
                 Environment.Exit(2)
             End If
-            Probes.Add(New Probe(id, i - 1, args.Length - 1))
+            Probes.Add(New Probe(id, i - 1, args.Length - 1, args(i).StartsWith("R")))
         Next
 
         Dim listener As New TcpListener(IPAddress.Loopback, port)
@@ -306,8 +307,12 @@ Class Probe
         Return d
     End Function
 
-    Sub New(ByVal id As Integer, ByVal index As Integer, ByVal count As Integer)
+    ' A radar probe answers register 0 with a radar frequency code (5, 10 or less) instead of the transducer's 45 kHz.
+    ReadOnly Radar As Boolean
+
+    Sub New(ByVal id As Integer, ByVal index As Integer, ByVal count As Integer, ByVal radar As Boolean)
         Me.Id = id
+        Me.Radar = radar
         ResetCalibration()
         Regs(11) = id
         Regs(35) = 3 * 256 + 20
@@ -322,6 +327,7 @@ Class Probe
         For Each kv As KeyValuePair(Of Integer, Integer) In StartValues()
             Regs(kv.Key) = kv.Value
         Next
+        If Radar Then Regs(0) = 12 * 256 + 5
     End Sub
 
     Function ReadRegister(ByVal reg As Integer, ByRef known As Boolean) As Integer
@@ -385,6 +391,9 @@ Class Probe
             Case &H57 : Regs(7) = Regs(RegLive) : note = " (empty count = live distance)" : Return Regs(7)
             Case &H4C, &H5C : ResetCalibration() : note = " (calibration reset)" : Return p
             Case &H62 : note = " (boot mode)" : Return p
+            Case &H60
+                If v = 2 Then Settings(c) = p
+                note = " (Ntemp)" : Return If(Settings.ContainsKey(c), Settings(c), 512)
             Case &H39 : Regs(35) = (Regs(35) And &HFF00) Or p1 : note = " (burst)" : Return p
             Case &H34 : Regs(35) = (Regs(35) And &HFF) Or (p1 << 8) : note = " (filter width)" : Return p
             Case &H3C To &H3E : Regs(36) = (Regs(36) And &HFF) Or (p1 << 8) : note = " (radar frequency)" : Return p

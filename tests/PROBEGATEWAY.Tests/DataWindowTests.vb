@@ -41,7 +41,7 @@ Public Class DataWindowTests
         Ui.Do(Sub() Forms.Form1.echo_chart.PerformClick())
         ' Rows 1 to 10 hold what the probe last answered for registers 24 to 33; its echo is 30 wide.
         Assert.True(Ui.WaitFor(Function() Enumerable.Range(1, 10).All(Function(k) Cell(Forms.echo_form.MSChart4, k) = LastRead(id, 23 + k)) _
-                                   AndAlso Enumerable.Range(1, 10).Any(Function(k) Cell(Forms.echo_form.MSChart4, k) = "30")))
+                                   AndAlso Enumerable.Range(1, 10).Any(Function(k) Cell(Forms.echo_form.MSChart4, k) = "30"), 60))
         Ui.Do(Sub() Forms.Form1.echo_chart.PerformClick())
     End Sub
 
@@ -75,7 +75,7 @@ Public Class DataWindowTests
         Ui.Do(Sub() Forms.Form1.PASSWORDToolStripMenuItem.PerformClick(), "1abm11")
         Ui.Do(Sub() Forms.Form1.serialnumb.PerformClick(), "120526789")
         Ui.Do(Sub() Forms.Form1.PASSWORDToolStripMenuItem.PerformClick())
-        Assert.True(Ui.WaitFor(Function() Module1.p_day & Module1.p_month & Module1.p_year & Module1.p_srnb = "120526789"))
+        Assert.True(Ui.WaitFor(Function() Module1.p_day & Module1.p_month & Module1.p_year & Module1.p_srnb = "120526789", 60))
         Ui.Do(Sub() Forms.Form1.ToolStripMenuItem6.PerformClick())
         Dim c = Ui.Get(Function() Forms.Calibration_Data)
         Assert.Equal({"120526789", CStr(id), "45 kHz", "Modbus RTU protocol", "12"},

@@ -84,6 +84,31 @@ Public Class FactoryTests
               End Sub)
         Assert.True(Reaches(before, "cmd 60 V=2 P=123"))
         Assert.True(Ui.WaitFor(Function() Forms.factory.Label16.Text = " Ntemp= 123" AndAlso Forms.factory.Label17.Text = "Ready"))
+        ' The radar's factory items, on probe 6.
+        Ui.Choose("6")
+        Assert.True(Ui.WaitFor(Function() Module1.Radar = 1 AndAlso Module1.SensorID = 6))
+        Dim radar As New List(Of Tuple(Of String, String, String())) From {
+            Tuple.Create("radar5", "ID 6 cmd 3C V=1 P=5", {"OK"}),
+            Tuple.Create("range17", "ID 6 cmd 3B V=5", New String() {}),
+            Tuple.Create("ToolStripMenuItem15", "ID 6 cmd 4B", {"OK"}),
+            Tuple.Create("ToolStripMenuItem16", "ID 6 cmd 4A", {"OK", "OK"}),
+            Tuple.Create("modbusunits", "ID 6 cmd 53 V=6", {"OK"})}
+        For Each c In radar
+            Dim mark = Ui.ProbeLines().Count
+            Ui.Do(Sub() Item(c.Item1).PerformClick(), c.Item3)
+            Assert.True(Reaches(mark, c.Item2), c.Item1 & " did not reach the probe as " & c.Item2)
+        Next
+        If Not Ui.Get(Function() Forms.Form1.rPIPE.Checked) Then Ui.Do(Sub() Forms.Form1.ToolStripMenuItem16.PerformClick(), "OK", "OK")
+        Assert.True(Ui.WaitFor(Function() Forms.Form1.rPIPE.Checked))
+        before = Ui.ProbeLines().Count
+        Ui.Do(Sub() Forms.Form1.ToolStripMenuItem17.PerformClick(), "3")
+        Assert.True(Reaches(before, "ID 6 cmd 4D"))
+        ' Ntemp Radar asks the probe for its Ntemp (this one has the start value) and shows it; it can be asked again.
+        For i = 1 To 2
+            Ui.Do(Sub() Forms.factory.Label16.Text = "")
+            Ui.Do(Sub() Forms.Form1.Rntemp.PerformClick())
+            Assert.True(Ui.WaitFor(Function() Forms.factory.Label16.Text = " Ntemp= 512"))
+        Next
         ' Fix Sensor ID=2 gives the chosen probe ID 2; the keypad's Fix ID gives it back its ID 4.
         Ui.Choose("4")
         before = Ui.ProbeLines().Count

@@ -124,6 +124,27 @@ Public Class LinkTests
             Ui.Do(Sub() Item(s.Item1).PerformClick(), s.Item3)
             Assert.True(Reaches(mark, s.Item2), s.Item1 & " did not reach the probe as " & s.Item2)
         Next
+        ' The radar's settings, on probe 6.
+        Ui.Choose("6")
+        Assert.True(Ui.WaitFor(Function() Module1.Radar = 1 AndAlso Module1.SensorID = 6))
+        Dim radar As New List(Of Tuple(Of String, String, String())) From {
+            Tuple.Create("antena6", "ID 6 cmd 4E", New String() {}),
+            Tuple.Create("antena8", "ID 6 cmd 4F", New String() {}),
+            Tuple.Create("radarfilt", "ID 6 cmd 4B V=1", {"OK"}),
+            Tuple.Create("rPIPE", "ID 6 cmd 4A V=1", {"OK", "OK"}),
+            Tuple.Create("selDiam", "ID 6 cmd 4D", {"3"}),
+            Tuple.Create("PowerCoefToolStripMenuItem", "ID 6 cmd 33 V=1 P=9", {"3"}),
+            Tuple.Create("dumpon", "ID 6 cmd 36 V=1 P=266", {"10"}),
+            Tuple.Create("ResettoDefaults", "ID 6 cmd 4C", New String() {})}
+        For Each s In radar
+            Dim mark = Ui.ProbeLines().Count
+            Ui.Do(Sub() Item(s.Item1).PerformClick(), s.Item3)
+            Assert.True(Reaches(mark, s.Item2), s.Item1 & " did not reach the probe as " & s.Item2)
+            ' The pipe mode's check mark follows the probe's acknowledgement; Pipe Diameter needs it.
+            If s.Item1 = "rPIPE" Then Assert.True(Ui.WaitFor(Function() Forms.Form1.rPIPE.Checked))
+        Next
+        Ui.Choose("4")
+        Assert.True(Ui.WaitFor(Function() Module1.Radar = 0 AndAlso Module1.SensorID = 4))
         Ui.Do(Sub() Forms.Form1.pwm_treshold.PerformClick())
         Dim before = Ui.ProbeLines().Count
         Ui.Do(Sub() Forms.Form1.Command15.PerformClick())

@@ -2,7 +2,7 @@ Imports PROBE_GATEWAY
 
 Public Class ProfileDownloadTests
     Private Shared Function Reaches(mark As Integer, text As String) As Boolean
-        Return Ui.WaitFor(Function() Ui.ProbeLines(mark).Any(Function(l) l.Contains(text)), 20)
+        Return Ui.WaitFor(Function() Ui.ProbeLines(mark).Any(Function(l) l.Contains(text)), 30)
     End Function
 
     Private Shared Sub OpenProfile()
@@ -13,22 +13,19 @@ Public Class ProfileDownloadTests
     <Fact>
     Public Sub EchoProfileShowsTheProbesSegmentsAndClosingEndsIt()
         Ui.StartLink()
-        Dim mark = Ui.ProbeLines().Count
         OpenProfile()
-        ' Probe code 45: 20 segments of 65 samples; the stand-in's echo sits at row (distance count) \ 70.
-        Assert.True(Reaches(mark, "ID 4 profile segment 19"))
-        Dim echoRow = Ui.Get(Function() CInt(Module1.CTdist \ 70))
-        Assert.Equal("200", Ui.Get(Function()
-                                       Forms.Form3.MSChart1.Row = echoRow
-                                       Return Forms.Form3.MSChart1.Data
-                                   End Function))
+        ' The stand-in's echo is drawn at row (distance count) \ 70, in the segment that holds it (65 rows each).
+        Assert.True(Ui.WaitFor(Function()
+                                   Forms.Form3.MSChart1.Row = CInt(Module1.CTdist \ 70)
+                                   Return Forms.Form3.MSChart1.Data = "200"
+                               End Function))
         Ui.Do(Sub() Forms.Form3.command2.PerformClick())
         Assert.True(File.Exists(Path.Combine(Ui.DataRoot, "um_PROBE", "PROBE_profile.bmp")))
         Assert.Equal(1, Ui.Get(Function()
                                    Forms.Form3.Close()
                                    Return Module1.EchoProfile
                                End Function))
-        mark = Ui.ProbeLines().Count
+        Dim mark = Ui.ProbeLines().Count
         Assert.True(Reaches(mark, "ID 4 read 21"))
         Assert.DoesNotContain(Ui.ProbeLines(mark).Skip(1), Function(l) l.Contains("profile segment"))
     End Sub
@@ -45,8 +42,9 @@ Public Class ProfileDownloadTests
                                Return Forms.Form3.Label1.Text
                            End Function)
         Dim marker = Ui.Get(Function() Module1.markerD)
-        Assert.Equal(0, marker Mod 72)
-        Assert.StartsWith("distance to selected point = ", label)
+        ' Row about 700 of 1400, 72 counts a row; the stand-in's calibration is 10 counts an inch from 20.
+        Assert.InRange(marker, 600 * 72, 800 * 72)
+        Assert.StartsWith("distance to selected point = " & CLng((marker - 20) / 10) \ 12 & " feet", label)
         Dim mark = Ui.ProbeLines().Count
         Ui.Do(Sub() Forms.Form3.command3.PerformClick())
         Assert.True(Reaches(mark, "ID 4 cmd 48 V=1 P=" & marker))

@@ -63,8 +63,8 @@ Friend Module Ui
     Private probes As Process
 
     ''' <summary>
-    ''' Starts the probe stand-in (stubs/ProbeStandIn) once, with probes 4, 5 and 6 reporting the noise status flag
-    ''' (--status 128) on a free port of this machine, points
+    ''' Starts the probe stand-in (stubs/ProbeStandIn) once, with probes 4, 5 and 6 (6 a radar) reporting the noise status
+    ''' flag (--status 128) on a free port of this machine, points
     ''' the program's TCP/IP setting at it, selects TCP/IP in the program and starts the data link; waits for the upload.
     ''' </summary>
     Public Sub StartLink()
@@ -75,7 +75,7 @@ Friend Module Ui
             Dim port = CType(free.LocalEndpoint, Net.IPEndPoint).Port
             free.Stop()
             Dim exe = Path.Combine(RepoRoot, Environment.GetEnvironmentVariable("PROBE_STANDIN"))
-            probes = New Process With {.StartInfo = New ProcessStartInfo("mono", $"""{exe}"" {port} 4 5 6 --status 128") With {.UseShellExecute = False, .RedirectStandardOutput = True}}
+            probes = New Process With {.StartInfo = New ProcessStartInfo("mono", $"""{exe}"" {port} 4 5 R6 --status 128") With {.UseShellExecute = False, .RedirectStandardOutput = True}}
             Dim listening As New ManualResetEvent(False)
             AddHandler probes.OutputDataReceived,
                 Sub(o, e)

@@ -96,10 +96,24 @@ Public Class LinkTests
               End Sub, "OK")
         Assert.True(Reaches(mark, "ID 4 cmd 08"))
         Assert.True(Ui.WaitFor(Function() Module1.FTCdist <> 140 AndAlso Not Forms.Form1.Label11.Visible))
-        ' The toolbar's 4 mA calibration takes the probe's present distance.
+        ' Distance to Target at 10 ft 0 in: 1220 counts, as the full count.
+        mark = Ui.ProbeLines().Count
+        Ui.Do(Sub()
+                  Forms.Form1.DistanceToTargetToolStripMenuItem.PerformClick()
+                  Forms.Form1.Text1.Text = "10"
+                  Forms.Form1.Text2.Text = "0"
+                  Forms.Form1.Button2.PerformClick()
+              End Sub, "OK")
+        Assert.True(Reaches(mark, "ID 4 cmd 08 V=1 P=1220"))
+        Assert.True(Ui.WaitFor(Function() Module1.FTCdist = 1220 AndAlso Not Forms.Form1.Label11.Visible))
+        ' The toolbar's 4 mA and 20 mA calibrations take the probe's present distance.
         Ui.Do(Sub() Forms.Form1.CALIB4.PerformClick(), "OK")
         Assert.True(Reaches(mark, "ID 4 cmd 57"))
-        Assert.True(Ui.WaitFor(Function() Module1.ETCdist <> 2180))
+        Dim count = Function(c As String) CLng(Ui.ProbeLines(mark).Last(Function(l) l.Contains(c)).Split(">"c)(1).Split("("c)(0))
+        Assert.True(Ui.WaitFor(Function() Module1.ETCdist = count("cmd 57")))
+        Ui.Do(Sub() Forms.Form1.CALIB20.PerformClick(), "OK")
+        Assert.True(Reaches(mark, "ID 4 cmd 56"))
+        Assert.True(Ui.WaitFor(Function() Module1.FTCdist = count("cmd 56")))
     End Sub
 
     <Fact>

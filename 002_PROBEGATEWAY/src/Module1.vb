@@ -225,8 +225,8 @@ Partial Module Module1
             If scanDB = 1 And modbFP = ch2 Then Exit Sub
             If scanDB = 1 Then UploadFlag = 1 Else ini_speed = 0
             If scanDB = 0 And modbFP = ch4 And SensorID = SelSID0 Then firstpass = 1
-            ' Form3 closed (EchoProfile = 1): no more segments are asked for, and Echo Profile may open again.
-            If EchoProfile = 1 Then EchoProfile = 0 : profFlag = 0
+            ' Form3 closed (EchoProfile = 1, WAIT shown): no more segments are asked for, and Echo Profile may open again.
+            If EchoProfile = 1 Then EchoProfile = 0 : profFlag = 0 : Form1.Label11.Visible = False
             ' Ultrasonic probes have no second switch point (register 15).
             If scanDB = 0 And modbFP = ch1 And Radar = 0 Then modbFP = cl2
             id = SelSID0
@@ -383,8 +383,8 @@ Partial Module Module1
                 InBuffer = ""
                 DataReceived = 2
             ElseIf ReqReg = cntndata And scanDB = 0 And modbFP = ch4 Then
-                ' A sensor asked by Update All answered (one that answers after EXIT is dropped).
-                If AllSensorsStatus = 1 Then SensorStatusForm.SENS_ST(Soffset).Text = "UP" : Soffset = Soffset + 1 : retscn = 0
+                ' A sensor asked by Update All answered (a reply after EXIT or after Update All started again is dropped).
+                If AllSensorsStatus = 1 And SensTab(Soffset) = OutBuffer(0) Then SensorStatusForm.SENS_ST(Soffset).Text = "UP" : Soffset = Soffset + 1 : retscn = 0
                 InBuffer = ""
                 DataReceived = 2
             Else

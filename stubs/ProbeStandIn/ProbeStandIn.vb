@@ -31,8 +31,8 @@
 '   drifting by 3 per read between 600 and 800; 23 status flags = BITS of --status (default 0; 128 = noise);
 '   24..33 peak widths 1..10, one per tenth of the empty count (reg 7): 30 in the tenth holding reg 21, else 0;
 '   34 highest temperature read so far; 35 burst (low, start 20) / filter width (high, start 3); 36 protocol 2
-'   (Modbus RTU, low) / radar frequency code (high, start 0); 37 day (high) / month (low), 38 year, 39 number of
-'   the serial number (function 10; 0 until set).
+'   (Modbus RTU, low) / radar frequency code (high, start 5 for a radar, else 0); 37 day (high) / month (low),
+'   38 year, 39 number of the serial number (function 10; 0 until set).
 ' Current: pomiarMA = 800 + (2420 - d) * 3200 / 2280, cal420(3200, 800, pomiarMA) = 4 + 16 * (2420 - d) / 2280:
 '   d = 2420 -> 4.00 mA (0 %), d = 1280 (114 in = 9 ft 6 in) -> 12.00 mA (50 %), d = 140 -> 20.00 mA (100 %).
 '
@@ -316,7 +316,7 @@ Class Probe
         ResetCalibration()
         Regs(11) = id
         Regs(35) = 3 * 256 + 20
-        Regs(36) = 2
+        Regs(36) = If(radar, 5 * 256, 0) + 2
         Dim full As Integer = Regs(8), empty As Integer = Regs(7)
         Regs(RegLive) = full + CInt(Math.Round((empty - full) * (2 * index + 1) / (2.0 * count)))
         direction = If(index Mod 2 = 0, 1, -1)
@@ -357,10 +357,10 @@ Class Probe
     End Function
 
     ' Profile segment seg (68 bytes: ID, seg, 65 samples, 00): samples of rows seg*65+1 .. seg*65+65, a low floor
-    ' with an echo at row (live distance count) \ 70, where the echo profile's marker puts it (DispProf, probe code 45).
+    ' with an echo at row (live distance count) \ 70 (radar \ 54), where the echo profile's marker puts it (DispProf).
     Function ProfileSegment(ByVal seg As Integer) As Byte()
         Dim r(67) As Byte
-        Dim echoRow As Integer = Regs(RegLive) \ 70
+        Dim echoRow As Integer = Regs(RegLive) \ If(Radar, 54, 70)
         r(0) = CByte(Id) : r(1) = CByte(seg)
         For i As Integer = 1 To 65
             r(i + 1) = CByte(Math.Max(20, 200 - 50 * Math.Abs(seg * 65 + i - echoRow)))

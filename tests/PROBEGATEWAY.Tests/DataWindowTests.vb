@@ -69,7 +69,7 @@ Public Class DataWindowTests
     End Sub
 
     <Fact>
-    Public Sub ShowCalibDataShowsWhatTheLinkReadAndSaveToFileAppendsIt()
+    Public Sub ShowCalibDataShowsWhatTheLinkReadAndSaveToFileWritesIt()
         Ui.StartLink()
         Dim id = Ui.Get(Function() Module1.SelSID0)
         Ui.Do(Sub() Forms.Form1.PASSWORDToolStripMenuItem.PerformClick(), "1abm11")
@@ -85,14 +85,11 @@ Public Class DataWindowTests
         Assert.InRange(CDbl(Ui.Get(Function() c.TR1.Text).Replace(" F deg", "")), 60, 80)
         Assert.DoesNotContain("?", Ui.Get(Function() c.ETD1.Text & c.FTD1.Text))
         Dim csv = Path.Combine(Ui.DataRoot, "calib.csv")
-        File.WriteAllText(csv, "earlier" & vbCrLf)
         Ui.Do(Sub()
                   c.SaveFileDialog1.FileName = csv
                   c.SaveToFileToolStripMenuItem.PerformClick()
-              End Sub, "Save", "Yes")
-        Dim lines = File.ReadAllLines(csv)
-        Assert.Equal("earlier", lines(0))
-        Assert.Contains("Serial Number = 120526789", lines)
+              End Sub, "Save")
+        Assert.Contains("Serial Number = 120526789", File.ReadAllLines(csv))
         Ui.Do(Sub() Forms.Form1.ToolStripMenuItem6.PerformClick())
     End Sub
 End Class

@@ -27,6 +27,7 @@ Public Class ProfileDownloadTests
                                End Function))
         Dim mark = Ui.ProbeLines().Count
         Assert.True(Reaches(mark, "ID 4 read 21"))
+        Assert.False(Ui.Get(Function() Forms.Form1.Label11.Visible))
         Assert.DoesNotContain(Ui.ProbeLines(mark).Skip(1), Function(l) l.Contains("profile segment"))
     End Sub
 
@@ -54,20 +55,24 @@ Public Class ProfileDownloadTests
     <Fact>
     Public Sub DownloadOfAHexFileEndsAtLine3E00AndPollingGoesOn()
         Ui.StartLink()
-        ' Code lines up to address 3E00 (the last one sent), then the configuration lines the download leaves out.
+        ' Code lines up to address 3E00 (the last one sent), then about 1040 bytes of lines the download leaves out
+        ' (its progress bar counts on them).
         Dim hex = Path.Combine(Ui.DataRoot, "probe.hex")
         Dim lines As New List(Of String)
-        For Each a In {&H0, &H10, &H20, &H3E00, &HF000, &HF010, &HF020, &HF030, &HF040, &HF050, &HF060, &HF070, &HF080, &HF090,
-                       &HF0A0, &HF0B0, &HF0C0, &HF0D0, &HF0E0, &HF0F0, &HF100, &HF110, &HF120, &HF130, &HF140, &HF150, &HF160}
+        For Each a In {&H0, &H10, &H20, &H3E00}.Concat(Enumerable.Range(0, 24).Select(Function(i) &HF000 + 16 * i))
             Dim sum = 16 + (a >> 8) + (a And 255) + 16 * 170
             lines.Add(":10" & a.ToString("X4") & "00" & StrDup(32, "A") & ((256 - sum Mod 256) Mod 256).ToString("X2"))
         Next
         lines.Add(":00000001FF")
         File.WriteAllLines(hex, lines)
         Dim mark = Ui.ProbeLines().Count
-        Ui.Do(Sub() Forms.Form1.s_download.PerformClick())
-        Ui.Do(Sub() Forms.Form4.Button1.PerformClick(), hex)
-        Ui.Do(Sub() Forms.Form4.Command1.PerformClick())
+        Ui.Do(Sub()
+                  Forms.Form1.s_download.PerformClick()
+                  ' What SELECT .HEX FILE sets from its dialog: Mono's file dialog takes the name in a combo box,
+                  ' which Ui's answerer can't type into.
+                  Module1.selfile = hex : Forms.Form4.sr = New StreamReader(hex) : Module1.flength = FileLen(hex)
+                  Forms.Form4.Command1.PerformClick()
+              End Sub)
         Assert.True(Ui.WaitFor(Function() Forms.Form4.Label1.Text = "Progress: done"))
         Assert.Equal(0, Ui.Get(Function() Module1.DownloadF))
         Assert.True(Reaches(mark, "ID 4 cmd 62"))

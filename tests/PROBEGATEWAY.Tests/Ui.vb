@@ -51,7 +51,17 @@ Friend Module Ui
                 AddHandler answerer.Tick, AddressOf Answer
                 answerer.Start()
                 ready.Set()
-                Application.Run()
+                ' An exception that Mono lets out of a timer's handler is reported the same way, and the loop goes on.
+                Do
+                    Try
+                        Application.Run()
+                        Exit Do
+                    Catch ex As Exception
+                        SyncLock Seen
+                            Seen.Add("EXCEPTION " & ex.ToString())
+                        End SyncLock
+                    End Try
+                Loop
             End Sub)
         t.IsBackground = True
         t.SetApartmentState(ApartmentState.STA)

@@ -144,8 +144,8 @@ Public Class LinkTests
         Dim radar As New List(Of Tuple(Of String, String, String())) From {
             Tuple.Create("antena6", "ID 6 cmd 4E", New String() {}),
             Tuple.Create("antena8", "ID 6 cmd 4F", New String() {}),
-            Tuple.Create("radarfilt", "ID 6 cmd 4B V=1", {"OK"}),
-            Tuple.Create("rPIPE", "ID 6 cmd 4A V=1", {"OK", "OK"}),
+            Tuple.Create("radarfilt", "ID 6 cmd 4B", {"OK"}),
+            Tuple.Create("rPIPE", "ID 6 cmd 4A", {"OK", "OK"}),
             Tuple.Create("selDiam", "ID 6 cmd 4D", {"3"}),
             Tuple.Create("PowerCoefToolStripMenuItem", "ID 6 cmd 33 V=1 P=9", {"3"}),
             Tuple.Create("dumpon", "ID 6 cmd 36 V=1 P=266", {"10"}),
@@ -154,7 +154,8 @@ Public Class LinkTests
             Dim mark = Ui.ProbeLines().Count
             Ui.Do(Sub() Item(s.Item1).PerformClick(), s.Item3)
             Assert.True(Reaches(mark, s.Item2), s.Item1 & " did not reach the probe as " & s.Item2)
-            ' The pipe mode's check mark follows the probe's acknowledgement; Pipe Diameter needs it.
+            ' The pipe mode's check mark follows the probe's acknowledgement (on, or off when it was on); Pipe Diameter needs it on.
+            If s.Item1 = "rPIPE" AndAlso Not Ui.WaitFor(Function() Forms.Form1.rPIPE.Checked, 5) Then Ui.Do(Sub() Forms.Form1.rPIPE.PerformClick(), "OK", "OK")
             If s.Item1 = "rPIPE" Then Assert.True(Ui.WaitFor(Function() Forms.Form1.rPIPE.Checked))
         Next
         Ui.Choose("4")

@@ -114,6 +114,9 @@ Friend Module Ui
                  End Sub)
         End If
         WaitFor(Function() PROBE_GATEWAY.Module1.scanDB = 0 AndAlso PROBE_GATEWAY.Module1.firstpass = 1, 120)
+        ' Every test starts from probe 4 polled live.
+        Choose("4")
+        WaitFor(Function() PROBE_GATEWAY.Module1.SensorID = 4 AndAlso PROBE_GATEWAY.Module1.Radar = 0, 20)
     End Sub
 
     ''' <summary>Picks a sensor in Form1's SelectSensor_ID list as a click on it does.</summary>

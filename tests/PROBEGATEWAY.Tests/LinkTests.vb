@@ -114,6 +114,18 @@ Public Class LinkTests
         Ui.Do(Sub() Forms.Form1.CALIB20.PerformClick(), "OK")
         Assert.True(Reaches(mark, "ID 4 cmd 56"))
         Assert.True(Ui.WaitFor(Function() Module1.FTCdist = count("cmd 56")))
+        ' Back to the probe's 20 ft / 1 ft counts (2420 / 140), so its distance moves again for the other tests.
+        For Each c In {Tuple.Create("DistanceCalib4ma", "20", "cmd 07 V=1 P=2420"), Tuple.Create("DistanceCalib20ma", "1", "cmd 08 V=1 P=140")}
+            mark = Ui.ProbeLines().Count
+            Ui.Do(Sub()
+                      Item(c.Item1).PerformClick()
+                      Forms.Form1.Text1.Text = c.Item2
+                      Forms.Form1.Text2.Text = "0"
+                      Forms.Form1.Button2.PerformClick()
+                  End Sub, "OK")
+            Assert.True(Reaches(mark, c.Item3))
+            Assert.True(Ui.WaitFor(Function() Not Forms.Form1.Label11.Visible))
+        Next
     End Sub
 
     <Fact>

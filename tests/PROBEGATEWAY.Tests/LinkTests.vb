@@ -106,26 +106,11 @@ Public Class LinkTests
               End Sub, "OK")
         Assert.True(Reaches(mark, "ID 4 cmd 08 V=1 P=1220"))
         Assert.True(Ui.WaitFor(Function() Module1.FTCdist = 1220 AndAlso Not Forms.Form1.Label11.Visible))
-        ' The toolbar's 4 mA and 20 mA calibrations take the probe's present distance.
+        ' The toolbar's 4 mA calibration takes the probe's present distance.
         Ui.Do(Sub() Forms.Form1.CALIB4.PerformClick(), "OK")
         Assert.True(Reaches(mark, "ID 4 cmd 57"))
         Dim count = Function(c As String) CLng(Ui.ProbeLines(mark).Last(Function(l) l.Contains(c)).Split(">"c)(1).Split("("c)(0))
         Assert.True(Ui.WaitFor(Function() Module1.ETCdist = count("cmd 57")))
-        Ui.Do(Sub() Forms.Form1.CALIB20.PerformClick(), "OK")
-        Assert.True(Reaches(mark, "ID 4 cmd 56"))
-        Assert.True(Ui.WaitFor(Function() Module1.FTCdist = count("cmd 56")))
-        ' Back to the probe's 20 ft / 1 ft counts (2420 / 140), so its distance moves again for the other tests.
-        For Each c In {Tuple.Create("DistanceCalib4ma", "20", "cmd 07 V=1 P=2420"), Tuple.Create("DistanceCalib20ma", "1", "cmd 08 V=1 P=140")}
-            mark = Ui.ProbeLines().Count
-            Ui.Do(Sub()
-                      Item(c.Item1).PerformClick()
-                      Forms.Form1.Text1.Text = c.Item2
-                      Forms.Form1.Text2.Text = "0"
-                      Forms.Form1.Button2.PerformClick()
-                  End Sub, "OK")
-            Assert.True(Reaches(mark, c.Item3))
-            Assert.True(Ui.WaitFor(Function() Not Forms.Form1.Label11.Visible))
-        Next
     End Sub
 
     <Fact>

@@ -9,31 +9,16 @@
 ''' </summary>
 Public Class factory
 
-    ''' <summary>
-    ''' Reads a two-byte count (0 to 65535) from box. Returns False, after a message, for anything
-    ''' else.
-    ''' </summary>
-    Private Function ReadCount(ByVal box As TextBox, ByRef count As Integer) As Boolean
-        If IsNumeric(box.Text) Then
-            Dim v As Double = CDbl(box.Text)
-            If v >= 0 And v <= 65535 And v = Int(v) Then
-                count = CInt(v)
-                Return True
-            End If
-        End If
-        MsgBox("Wrong data, enter a whole number from 0 to 65535")
-        Return False
-    End Function
-
     ' Frame20mA SEND: DAC count for 20 mA.
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim count As Integer
         If StartDataLink = 0 Then
-            If ReadCount(TextBox1, count) Then
-                PICbuf(1) = count Mod 256
-                PICbuf(2) = count \ 256
+            If TextBox1.Text >= 0 And TextBox1.Text <= 65535 Then
+                PICbuf(1) = TextBox1.Text Mod 256
+                PICbuf(2) = TextBox1.Text \ 256
                 DAC20calib = 1
                 factory_set = 1
+            Else
+                MsgBox("Wrong data, out of range")
             End If
         Else
             MsgBox("start data link")
@@ -47,13 +32,14 @@ Public Class factory
 
     ' Frame4mA SEND: DAC count for 4 mA.
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim count As Integer
         If StartDataLink = 0 Then
-            If ReadCount(TextBox2, count) Then
-                PICbuf(1) = count Mod 256
-                PICbuf(2) = count \ 256
+            If TextBox2.Text >= 0 And TextBox2.Text <= 65535 Then
+                PICbuf(1) = TextBox2.Text Mod 256
+                PICbuf(2) = TextBox2.Text \ 256
                 DAC4calib = 1
                 factory_set = 1
+            Else
+                MsgBox("Wrong data, out of range")
             End If
         Else
             MsgBox("start data link")
@@ -75,26 +61,23 @@ Public Class factory
         End If
     End Sub
 
-    ''' <summary>
-    ''' Frame5 EXIT. Form1.10 Rntemp_Click opens Frame5 only while NtempFlag = 0 and sets it to 1,
-    ''' and nothing else clears it, so it is cleared here.
-    ''' </summary>
+    ' Frame5 EXIT.
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         Frame5.Visible = False
-        NtempFlag = 0
     End Sub
 
     ' Frame7 SEND: Ntemp Transducer value.
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
-        Dim count As Integer
         If StartDataLink = 0 And Radar = 0 Then
-            If ReadCount(TextBox3, count) Then
-                TNtempV = count
-                PICbuf(1) = count Mod 256
-                PICbuf(2) = count \ 256
+            If TextBox3.Text >= 0 And TextBox3.Text <= 65535 Then
+                TNtempV = TextBox3.Text
+                PICbuf(1) = TNtempV Mod 256
+                PICbuf(2) = TNtempV \ 256
                 ' 2 asks the probe to take the value; 1 (Ntemp Radar) only asks for it.
                 NtempDisp = 2
                 factory_set = 1
+            Else
+                MsgBox("Wrong data, out of range")
             End If
         Else
             MsgBox("start data link")
@@ -104,13 +87,6 @@ Public Class factory
     ' Frame7 EXIT.
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         Frame7.Visible = False
-    End Sub
-
-    ''' <summary>
-    ''' Closing the window with Frame5 open must not leave Ntemp Radar refused for good.
-    ''' </summary>
-    Private Sub factory_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        If Frame5.Visible Then NtempFlag = 0
     End Sub
 
 End Class

@@ -9,13 +9,15 @@
 ''' </summary>
 Public Class factory
 
-    ' Frame20mA SEND: DAC count for 20 mA.
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    ' Frame20mA / Frame4mA SEND: DAC count for 20 mA / 4 mA.
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, Button3.Click
+        Dim count As Object
         If StartDataLink = 0 Then
-            If TextBox1.Text >= 0 And TextBox1.Text <= 65535 Then
-                PICbuf(1) = TextBox1.Text Mod 256
-                PICbuf(2) = TextBox1.Text \ 256
-                DAC20calib = 1
+            If sender Is Button1 Then count = TextBox1.Text Else count = TextBox2.Text
+            If count >= 0 And count <= 65535 Then
+                PICbuf(1) = count Mod 256
+                PICbuf(2) = count \ 256
+                If sender Is Button1 Then DAC20calib = 1 Else DAC4calib = 1
                 factory_set = 1
             Else
                 MsgBox("Wrong data, out of range")
@@ -23,32 +25,6 @@ Public Class factory
         Else
             MsgBox("start data link")
         End If
-    End Sub
-
-    ' Frame20mA EXIT.
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Frame20mA.Visible = False
-    End Sub
-
-    ' Frame4mA SEND: DAC count for 4 mA.
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        If StartDataLink = 0 Then
-            If TextBox2.Text >= 0 And TextBox2.Text <= 65535 Then
-                PICbuf(1) = TextBox2.Text Mod 256
-                PICbuf(2) = TextBox2.Text \ 256
-                DAC4calib = 1
-                factory_set = 1
-            Else
-                MsgBox("Wrong data, out of range")
-            End If
-        Else
-            MsgBox("start data link")
-        End If
-    End Sub
-
-    ' Frame4mA EXIT.
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        Frame4mA.Visible = False
     End Sub
 
     ' Frame5 SEND: Ntemp Radar calibration request (no value).
@@ -59,11 +35,6 @@ Public Class factory
         Else
             MsgBox("start datalink and connect to radar")
         End If
-    End Sub
-
-    ' Frame5 EXIT.
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        Frame5.Visible = False
     End Sub
 
     ' Frame7 SEND: Ntemp Transducer value.
@@ -84,9 +55,9 @@ Public Class factory
         End If
     End Sub
 
-    ' Frame7 EXIT.
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        Frame7.Visible = False
+    ' EXIT of each frame hides that frame.
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click, Button4.Click, Button6.Click, Button8.Click
+        sender.Parent.Visible = False
     End Sub
 
 End Class

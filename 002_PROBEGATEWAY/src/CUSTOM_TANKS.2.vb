@@ -266,6 +266,8 @@ Partial Public Class CUSTOM_TANKS
 
             Close()
             cust_ref = 1
+            ' The farm comes back with the new list before the tank windows' timers read its slots.
+            My.Forms.CUSTOM_TANKS.Show()
 
         End If
 
@@ -374,11 +376,13 @@ Partial Public Class CUSTOM_TANKS
 
     Public Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' Clears the flags that Load set (custom_tanks_l, tankflg) and stops the timer before
-        ' Form1 takes over.
+        ' Form1 takes over. MODINI = 0 stops the tank windows and Form1.Timer3 reading the
+        ' farm's slots once it has closed.
         CUSTOM = 0
         custom_tanks_l = 0
         Timer1.Enabled = False
         tankflg = 0
+        MODINI = 0
         Form1.Button3_Click(0, e)
     End Sub
 

@@ -157,6 +157,7 @@ Partial Public Class Form1
                 End If
 
                 Frame4.Visible = True
+                Frame4.BringToFront()
 
             Else
             End If
@@ -190,6 +191,7 @@ Partial Public Class Form1
                 End If
 
                 Frame4.Visible = True
+                Frame4.BringToFront()
 
             Else
             End If

@@ -119,10 +119,10 @@ Partial Public Class Form1
         Dim iResponse As Object
         Dim ss1 As Object
         iResponse = InputBox("", "Enter High ALARM ON POINT in inch or meter")
-        ' Cancel returns "", which skips the save; a negative entry or text that is not a number is
-        ' refused the same way, without a message.
+        ' Cancel returns "", which skips the save. Text that is not a number makes the late-bound
+        ' ">= 0" test throw.
         If iResponse <> "" Then
-            If IsNumeric(iResponse) AndAlso iResponse >= 0 Then
+            If iResponse >= 0 Then
                 Label16.Text = iResponse
                 HHalarm(SelSID0) = iResponse
                 ss = locpath + "\um_PROBE\GatewayPC_NET\HH_DAT.txt"
@@ -151,7 +151,7 @@ Partial Public Class Form1
         ' The second prompt is independent, so cancelling the first still lets this one be saved.
         iResponse = InputBox("", "Enter High ALARM OFF POINT in inch or meter")
         If iResponse <> "" Then
-            If IsNumeric(iResponse) AndAlso iResponse >= 0 Then
+            If iResponse >= 0 Then
                 Label17.Text = iResponse
                 Halarm(SelSID0) = iResponse
                 ss1 = locpath + "\um_PROBE\GatewayPC_NET\H_DAT.txt"
@@ -230,7 +230,7 @@ Partial Public Class Form1
         Dim FF() As String
         iResponse = InputBox("", "Enter Low ALARM ON POINT in inch or meter")
         If iResponse <> "" Then
-            If IsNumeric(iResponse) AndAlso iResponse >= 0 Then
+            If iResponse >= 0 Then
                 Label19.Text = iResponse
                 LLalarm(SelSID0) = iResponse
 
@@ -261,7 +261,7 @@ Partial Public Class Form1
         ' This writes the same Label18 and L_DAT.txt entry as Button17.
         iResponse = InputBox("", "Enter Low ALARM OFF POINT in inch or meter")
         If iResponse <> "" Then
-            If IsNumeric(iResponse) AndAlso iResponse >= 0 Then
+            If iResponse >= 0 Then
                 Label18.Text = iResponse
                 Lalarm(SelSID0) = iResponse
 
@@ -355,9 +355,9 @@ Partial Public Class Form1
     Private Sub DataLoggingFileFormatToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DataLoggingFileFormatToolStripMenuItem.Click
         Dim iResponse As Object
         iResponse = InputBox("", "Enter file format:1 for Excel, 0 for Text")
-        If IsNumeric(iResponse) Then
-            ' The value is stored as entered. Only a number is taken (Cancel and text are refused
-            ' without a message), so it is not limited to 0 or 1.
+        If iResponse <> "" Then
+            ' The value is stored as entered. Only a non-empty check is made, so it is not limited
+            ' to 0 or 1.
             TDformat = iResponse
         End If
 

@@ -387,7 +387,11 @@ Partial Public Class Form1
         StatusBar1.Items(2).Image = Bitmap.FromStream(IO.File.OpenRead(locpath + "\um_PROBE\GatewayPC_NET\RED_1.ICO"))
         ' The designer hides these and nothing else shows them; each handler's own guard refuses until the link runs
         ' (PASSWORD's until the password is right).
-        For Each item As ToolStripItem In New ToolStripItem() {TOOLS, applications, SensorSt, ToolStripMenuItem6, ToolStripMenuItem9, PASSWORDToolStripMenuItem, ToolStripStatusLabel5, ToolStripStatusLabel4}.Concat(Toolbar1.Items.Cast(Of ToolStripItem))
+        For Each item As ToolStripItem In New ToolStripItem() {TOOLS, applications, SensorSt, ToolStripMenuItem6, ToolStripMenuItem9, PASSWORDToolStripMenuItem, ToolStripStatusLabel5, ToolStripStatusLabel4}
+            item.Visible = True
+            item.Enabled = True
+        Next
+        For Each item As ToolStripItem In Toolbar1.Items
             item.Visible = True
             item.Enabled = True
         Next

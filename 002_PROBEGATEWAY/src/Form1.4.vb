@@ -93,6 +93,8 @@ Partial Public Class Form1
                 CUSTOM_TANKS.Show()
                 Me.WindowState = FormWindowState.Minimized
             End If
+            ' The first upload step asks the first tank's probe, as Timer1 does for each later one.
+            SelSID0 = SensTabM(Soffset)
             ToolStripButton4.Checked = False
             ToolStripButton4.Enabled = False
             ToolStripMenuItem2.Enabled = False

@@ -300,6 +300,7 @@ Partial Public Class Form1
                     Check1.CheckState = CheckState.Checked
                 End If
                 Frame4.Visible = True
+                Frame4.BringToFront()
             Else
 
             End If

@@ -42,6 +42,7 @@ Partial Public Class Form1
                 Frame4.Text = "20 mA Distance"
                 If SIUNITS = 0 Then Check1.CheckState = 0 Else Check1.CheckState = 1
                 Frame4.Visible = True
+                Frame4.BringToFront()
 
             Else
             End If
@@ -108,6 +109,7 @@ Partial Public Class Form1
                 Label13.Text = "New ID"
                 Text3.Text = ""
                 frame5.Visible = True
+                frame5.BringToFront()
 
             End If
         Else
@@ -210,7 +212,7 @@ Partial Public Class Form1
                 Else
                     If removeIDF = 1 Then
                         Try
-                            Kill(locpath & "\um_PROBE\GatewayPC_NET\selsid.txt")
+                            Kill(locpath & "\um_PROBE\GatewayPC_NET\SelSID.txt")
                             pos1 = 0
                             ' This loop stops only on a match. An ID that is not in the list
                             ' drives the index past the end, and the resulting exception lands in
@@ -300,6 +302,7 @@ Partial Public Class Form1
                 Label13.Text = "Remove ID"
                 Text3.Text = ""
                 frame5.Visible = True
+                frame5.BringToFront()
 
             End If
         Else
@@ -322,6 +325,7 @@ Partial Public Class Form1
                 Label13.Text = "OLD ID"
                 Text3.Text = ""
                 frame5.Visible = True
+                frame5.BringToFront()
             End If
         Else
             MsgBox("start data link, turn off auto-scan and profile logging ")

@@ -190,6 +190,7 @@ Partial Public Class Form1
         ' Also needs SoftRev above 10.
         If (StartDataLink = 0) And (autoscanF = 0) And (AllSensorsStatus = 0) And logprof = 0 And (SoftRev > 10) Then
             Frame6.Visible = True
+            Frame6.BringToFront()
         Else
             MsgBox("start data link, turn off auto-scan and profile logging ")
         End If
@@ -197,7 +198,11 @@ Partial Public Class Form1
 
     ' Frame6 (PWM Treshold Tuning): INC and DEC step the threshold shown in Label10 (one byte) and send it; EXIT closes it.
     Private Sub Command15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command15.Click, Command16.Click
-        Label10.Text = Math.Min(255, Math.Max(0, Val(Label10.Text) + If(sender Is Command15, 1, -1)))
+        If sender Is Command15 Then
+            Label10.Text = Math.Min(255, Val(Label10.Text) + 1)
+        Else
+            Label10.Text = Math.Max(0, Val(Label10.Text) - 1)
+        End If
         PICbuf(1) = Val(Label10.Text)
         PICbuf(2) = 0
         PWMflag = 1
@@ -229,6 +234,7 @@ Partial Public Class Form1
             ' MsgBox returns 1 for OK; any other result leaves the calibration frame closed.
             If b = 1 Then
                 Frame7.Visible = True
+                Frame7.BringToFront()
                 ' Undoes the scaling in command20_Click, so 2000 shows as (2000 / 1000) ^ 2 =
                 ' 4.000.
                 Label15.Text = "current dielectric constant= " & Format((oil_pic / 1000) ^ 2, "0.000")

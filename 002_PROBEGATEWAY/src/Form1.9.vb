@@ -293,8 +293,8 @@ Partial Public Class Form1
             End If
 
         Else
-            ' When the stream cannot be read, every tick tries to reconnect to the same fixed
-            ' address and port.
+            ' When the stream cannot be read, every tick tries to reconnect to the address and port
+            ' of the ProbeHost and ProbePort settings.
             Try
                 tcpClient.Connect(My.Settings.ProbeHost, My.Settings.ProbePort)
                 networkStream = tcpClient.GetStream()
@@ -328,6 +328,7 @@ Partial Public Class Form1
                 Else : Check1.CheckState = System.Windows.Forms.CheckState.Checked
                 End If
                 Frame4.Visible = True
+                Frame4.BringToFront()
             Else
 
             End If
@@ -528,6 +529,7 @@ Partial Public Class Form1
                 Text3.Text = ""
                 ' The panel relabels itself for the ID change and starts with an empty ID box.
                 frame5.Visible = True
+                frame5.BringToFront()
             End If
         Else
             MsgBox("start data link, turn off auto-scan and profile logging ")

@@ -285,7 +285,7 @@ Partial Module Module1
                     ' the data windows open (22 Temp. Sensor, 23 Diagnostic, 24..33 Echo Chart), else 22 to 39.
                     Dim t As Boolean = temp_form.Visible, d As Boolean = diagnostic_form.Visible, e As Boolean = echo_form.Visible
                     Do
-                        DataReg = If(DataReg < 22 Or DataReg >= 39, 22, DataReg + 1)
+                        If DataReg < 22 Or DataReg >= 39 Then DataReg = 22 Else DataReg = DataReg + 1
                     Loop Until Not (t Or d Or e) Or (t And DataReg = 22) Or (d And DataReg = 23) Or (e And DataReg >= 24 And DataReg <= 33)
                     ReqReg = DataReg
                 Else
@@ -312,7 +312,8 @@ Partial Module Module1
     ' A raised request flag becomes the command to send (the flag's value, or the given one, goes in byte 2) and is cleared.
     Private Function Pending(ByRef flag As Integer, ByVal code As Integer, Optional ByVal value As Integer = 0) As Boolean
         If flag = 0 Then Return False
-        ReqSub = If(value = 0, flag, value) : ReqReg = code : flag = 0
+        If value = 0 Then ReqSub = flag Else ReqSub = value
+        ReqReg = code : flag = 0
         Return True
     End Function
 
@@ -335,69 +336,55 @@ Partial Module Module1
     Public Sub UpdateSensorFile()
         Dim row, value As Integer
         Try
-            ' A reply that is not the answer to the read or command in flight (late, after a timeout) is dropped and the
-            ' request sent again.
             If Len(InBuffer) < 7 OrElse ((ReqFunc = 3 Or ReqFunc = 6) And AscW(Mid(InBuffer, 2, 1)) <> ReqFunc) OrElse (OutBuffer(0) <> 0 And AscW(Mid(InBuffer, 1, 1)) <> OutBuffer(0) And ReqFunc = 3) Then
-                InBuffer = ""
-                DataReceived = 2
-                Exit Sub
-            End If
-            value = B2I(AscW(Mid(InBuffer, 4, 1)), AscW(Mid(InBuffer, 5, 1)))
-            If ReqFunc = 4 Then
+                ' A reply that is not the answer to the read or command in flight (late, after a timeout) is dropped and the
+                ' request sent again.
+            ElseIf ReqFunc = 4 Then
                 ' A profile segment (ID, segment, 65 samples) for Form3; the echo marker (Pecho1, Pecho0) is the live distance.
                 WorkBuff = Space(Pecho1 - 1) & ChrW(CTdist \ 256) & ChrW(CTdist Mod 256)
                 If form3fl = 1 Then DispProf()
                 If ProfSeg >= psize - 1 Then ProfSeg = 0 Else ProfSeg += 1
-                InBuffer = ""
-                DataReceived = 2
-                Exit Sub
-            End If
-            If ReqFunc = 6 And ReqReg = &H62 Then
+            ElseIf ReqFunc = 6 And ReqReg = &H62 Then
                 ' Boot mode: Form4's timer sends the hex file a line per ack (DownloadPIC, which starts the polling
                 ' again at its end); this ack stays in InBuffer for DownloadPIC's first call.
                 BootFlag = 2
                 Form1.Timer1.Enabled = False
                 Form4.Timer1.Enabled = True
                 Exit Sub
-            End If
-            If ReqFunc <> 3 Then
+            ElseIf ReqFunc <> 3 Then
                 CmdAck = ReqReg
                 WorkBuff = InBuffer
-                InBuffer = ""
-                DataReceived = 2
-            ElseIf Reread <> 0 Then
-                ' A calibration count read back after a calibration: into the sensor's row and the working values.
-                For row = 0 To cl4
-                    If Sensordb(row, 0) = SelSID0 Then Sensordb(row, Reread + 1) = value
-                Next
-                If Reread = 7 Then ETCdist = value Else FTCdist = value
-                Reread = If(Reread = 7, 8, 0)
-                InBuffer = ""
-                DataReceived = 2
-            ElseIf OutBuffer(0) = 0 Then
-                Form1.StatusBar1.Items(0).Text = "Sensor ID " & value
-                InBuffer = ""
-                DataReceived = 2
-            ElseIf ReqReg >= 22 And ReqReg <= 39 Then
-                StoreData(ReqReg, value)
-                InBuffer = ""
-                DataReceived = 2
-            ElseIf ReqReg = cntndata And scanDB = 0 And modbFP = ch4 Then
-                ' A sensor asked by Update All answered (a reply after EXIT or after Update All started again is dropped).
-                If AllSensorsStatus = 1 And SensTab(Soffset) = OutBuffer(0) Then SensorStatusForm.SENS_ST(Soffset).Text = "UP" : Soffset = Soffset + 1 : retscn = 0
-                InBuffer = ""
-                DataReceived = 2
             Else
-                ' Register 0 also carries the software revision in its high byte.
-                If ReqReg = 0 Then SoftRev = AscW(Mid(InBuffer, 4, 1))
-                DataReceived = 1
+                value = B2I(AscW(Mid(InBuffer, 4, 1)), AscW(Mid(InBuffer, 5, 1)))
+                If Reread <> 0 Then
+                    ' A calibration count read back after a calibration: into the sensor's row and the working values.
+                    For row = 0 To cl4
+                        If Sensordb(row, 0) = SelSID0 Then Sensordb(row, Reread + 1) = value
+                    Next
+                    If Reread = 7 Then ETCdist = value Else FTCdist = value
+                    If Reread = 7 Then Reread = 8 Else Reread = 0
+                ElseIf OutBuffer(0) = 0 Then
+                    Form1.StatusBar1.Items(0).Text = "Sensor ID " & value
+                ElseIf ReqReg >= 22 And ReqReg <= 39 Then
+                    StoreData(ReqReg, value)
+                ElseIf ReqReg = cntndata And scanDB = 0 And modbFP = ch4 Then
+                    ' A sensor asked by Update All answered (a reply after EXIT or after Update All started again is dropped).
+                    If AllSensorsStatus = 1 And SensTab(Soffset) = OutBuffer(0) Then SensorStatusForm.SENS_ST(Soffset).Text = "UP" : Soffset = Soffset + 1 : retscn = 0
+                Else
+                    ' Register 0 also carries the software revision in its high byte.
+                    If ReqReg = 0 Then SoftRev = AscW(Mid(InBuffer, 4, 1))
+                    DataReceived = 1
+                    Exit Sub
+                End If
             End If
+            InBuffer = ""
+            DataReceived = 2
         Catch ex As Exception
             ErrLog(5, ex.Message)
         End Try
     End Sub
-    ' The data register read last, and the probe whose temperatures TempTab holds.
-    Private DataReg, TempSID As Integer
+    ' The data register read last.
+    Private DataReg As Integer
 
     ''' <summary>
     ''' Keeps what a data register of the polled probe (SelSID0) holds (README, registers 22 to 39) and redraws the
@@ -431,13 +418,12 @@ Partial Module Module1
 
     ''' <summary>
     ''' One temperature reading (tenths of a degree F): REFtemp, and TempTab(TGoffset) in the scale TEMPF picks. A full
-    ''' table (60 readings) moves on by six; another probe starts the table again.
+    ''' table (60 readings) moves on by six.
     ''' </summary>
     Private Sub storeTempdata(ByVal value As Integer)
         Dim i As Integer
         Try
             REFtemp = value / 10
-            If TempSID <> SelSID0 Then TGoffset = 0 : TempSID = SelSID0
             If TGoffset > 59 Then
                 For i = 0 To 53
                     TempTab(i) = TempTab(i + 6)
@@ -517,10 +503,8 @@ Partial Module Module1
     '   CalA, CalB   : aa at ClR1 (17.5 in), bb at CalD1 (126.75 in, the switch point)
     '   CalR1, CalR2 : aa at ClR1, bb at ClR2 (30 in for radar, 126.75 in otherwise)
     '   CalR3, CalR4 : aa at ClR2, bb at CalD1 (used only while ClR2 = 30)
-    ' Equal distances give slope 0 and offset aa instead of a division by zero.
     '-------------------------------------------------------------------------------
     Public Function CalSlope(ByVal aa As Long, ByVal bb As Long, ByVal da As Double, ByVal db As Double) As Single
-        If db = da Then Return 0
         Return CSng((bb - aa) / (db - da))
     End Function
     Public Function CalA(ByVal aa As Long, ByVal bb As Long) As Single
@@ -550,15 +534,15 @@ Partial Module Module1
         Dim path As String = locpath & "\um_PROBE\GatewayPC_NET/TNK_IDX.txt"
         Dim used As String
         Dim sp As Integer
-        If name Is Nothing OrElse name.Trim() = "" OrElse InStr(name, " ") > 0 Then
+        If Trim(name) = "" Or InStr(name, " ") > 0 Then
             MsgBox("Enter tank name")
             Return 0
         End If
         If System.IO.File.Exists(path) Then
             For Each line As String In System.IO.File.ReadAllLines(path)
                 sp = InStr(1, line, " ")
-                If sp > 0 Then used = Left(line, sp - 1) Else used = line.Trim()
-                If used <> "" And String.Compare(used, name, True) = 0 Then
+                If sp > 0 Then used = Left(line, sp - 1) Else used = Trim(line)
+                If used <> "" And UCase(used) = UCase(name) Then
                     MsgBox("Tank name already in use, enter different name")
                     Return 0
                 End If

@@ -453,8 +453,8 @@ Public Class TANK_7
                                     ' below. Example: 125.4 in gives 10 feet 5.40 inches.
                                     If SIUNITS = 0 Then
                                         If LLB > 0 Then
-                                            inch = LLB - (CLng(LLB) \ 12) * 12
-                                            feet = CLng(LLB) \ 12
+                                            inch = LLB - (Int(LLB) \ 12) * 12
+                                            feet = Int(LLB) \ 12
                                         Else
                                             inch = 0
                                             feet = 0
@@ -462,8 +462,8 @@ Public Class TANK_7
                                         ET_CALIB.Text = Format(feet, "0") & " feet " & Format(inch, "0.00") & " inches "
                                         LLBF = LLB / 12
                                         If LLE > 0 Then
-                                            inch = LLE - (CLng(LLE) \ 12) * 12
-                                            feet = CLng(LLE) \ 12
+                                            inch = LLE - (Int(LLE) \ 12) * 12
+                                            feet = Int(LLE) \ 12
                                         Else
                                             inch = 0
                                             feet = 0
@@ -525,8 +525,8 @@ Public Class TANK_7
                                         B0 = LLBF - Sensordb(Q1, 22) / 12
                                         Q4 = LLB - Sensordb(Q1, 22)
                                         If Q4 > 0 Then
-                                            inch = Q4 - (CLng(Q4) \ 12) * 12
-                                            feet = CLng(Q4) \ 12
+                                            inch = Q4 - (Int(Q4) \ 12) * 12
+                                            feet = Int(Q4) \ 12
                                         Else
                                             inch = 0
                                             feet = 0
@@ -536,8 +536,8 @@ Public Class TANK_7
                                         B0 = LLEF - Sensordb(Q1, 22) / 12
                                         Q4 = LLE - Sensordb(Q1, 22)
                                         If Q4 > 0 Then
-                                            inch = Q4 - (CLng(Q4) \ 12) * 12
-                                            feet = CLng(Q4) \ 12
+                                            inch = Q4 - (Int(Q4) \ 12) * 12
+                                            feet = Int(Q4) \ 12
                                         Else
                                             inch = 0
                                             feet = 0

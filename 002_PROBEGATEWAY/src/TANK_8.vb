@@ -326,8 +326,8 @@ Public Class TANK_8
                                             ' Splits inches into whole feet and the remainder.
                                             ' Example: 75 gives feet = 6 and inch = 3.00. Negative
                                             ' heights show as 0 feet 0 inches.
-                                            inch = height - (height \ 12) * 12
-                                            feet = height \ 12
+                                            inch = height - (Int(height) \ 12) * 12
+                                            feet = Int(height) \ 12
                                         Else
                                             inch = 0
                                             feet = 0
@@ -335,8 +335,8 @@ Public Class TANK_8
                                         ET_CALIB.Text = String.Format("{0:0}", feet) + " feet " + String.Format("{0:0.00}", inch) + " inches "
                                         TOLEVEL_EMPTY1 = height / 12
                                         If height_tr > 0 Then
-                                            inch = height_tr - (height_tr \ 12) * 12
-                                            feet = height_tr \ 12
+                                            inch = height_tr - (Int(height_tr) \ 12) * 12
+                                            feet = Int(height_tr) \ 12
                                         Else
                                             inch = 0
                                             feet = 0
@@ -412,8 +412,8 @@ Public Class TANK_8
                                         w_k = height - Sensordb(lvol, 22)
                                         If w_k > 0 Then
 
-                                            inch = w_k - (w_k \ 12) * 12
-                                            feet = w_k \ 12
+                                            inch = w_k - (Int(w_k) \ 12) * 12
+                                            feet = Int(w_k) \ 12
                                         Else
                                             inch = 0
                                             feet = 0
@@ -426,8 +426,8 @@ Public Class TANK_8
                                             w_k = height_tr - Sensordb(lvol, 22)
                                             If w_k > 0 Then
 
-                                                inch = w_k - (w_k \ 12) * 12
-                                                feet = w_k \ 12
+                                                inch = w_k - (Int(w_k) \ 12) * 12
+                                                feet = Int(w_k) \ 12
                                             Else
                                                 inch = 0
                                                 feet = 0

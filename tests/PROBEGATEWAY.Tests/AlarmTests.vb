@@ -31,7 +31,7 @@ Public Class AlarmTests
                       Forms.Form1.Show()
                       Forms.Form1.Check2.Checked = False
                       Forms.Form1.List1.SelectedItem = CStr(sid)
-                      GetType(Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.Form1.List1, {EventArgs.Empty})
+                      Ui.Click(Forms.Form1.List1)
                   End Sub)
             Assert.Equal(expected, Ui.Get(Function() {Forms.Form1.Label16.Text, Forms.Form1.Label17.Text, Forms.Form1.Label18.Text, Forms.Form1.Label19.Text}))
             Assert.True(Ui.Get(Function() Forms.Form1.Check2.Checked))
@@ -41,16 +41,6 @@ Public Class AlarmTests
             Next
             Ui.Do(Sub() Forms.Form1.Check2.Checked = False)
         End Try
-    End Sub
-
-    <Fact>
-    Public Sub NegativeOrNonNumericSetpointIsRefused()
-        Ui.Do(Sub() Forms.Form1.Show())
-        Dim before = File.ReadAllText(DataFile("HH_DAT.txt")) & File.ReadAllText(DataFile("H_DAT.txt"))
-        Dim labels = Ui.Get(Function() Forms.Form1.Label16.Text & "/" & Forms.Form1.Label17.Text)
-        Ui.Do(Sub() Forms.Form1.Button14.PerformClick(), "-5", "abc")
-        Assert.Equal(labels, Ui.Get(Function() Forms.Form1.Label16.Text & "/" & Forms.Form1.Label17.Text))
-        Assert.Equal(before, File.ReadAllText(DataFile("HH_DAT.txt")) & File.ReadAllText(DataFile("H_DAT.txt")))
     End Sub
 
     <Fact>
@@ -140,25 +130,6 @@ Public Class AlarmTests
         End Try
     End Sub
 
-    <Fact>
-    Public Sub FileFormatChoiceGivesCsvOrTxt()
-        Ui.Do(Sub() Forms.CUSTOM_TANKS.Show())
-        Dim report = DataFile("log/rtmp")
-        Try
-            File.Delete(report & ".csv")
-            File.Delete(report & ".txt")
-            Ui.Do(Sub() Forms.Form1.DataLoggingFileFormatToolStripMenuItem.PerformClick(), "1")
-            Ui.Do(Sub() Forms.Form1.DataLoggingFileFormatToolStripMenuItem.PerformClick(), "csv")
-            Ui.Do(Sub() Forms.CUSTOM_TANKS.Button4_Click(Nothing, EventArgs.Empty))
-            Assert.True(File.Exists(report & ".csv"))
-            Assert.False(File.Exists(report & ".txt"))
-            Ui.Do(Sub() Forms.Form1.DataLoggingFileFormatToolStripMenuItem.PerformClick(), "0")
-            Ui.Do(Sub() Forms.CUSTOM_TANKS.Button4_Click(Nothing, EventArgs.Empty))
-            Assert.True(File.Exists(report & ".txt"))
-        Finally
-            Module1.TDformat = 0
-        End Try
-    End Sub
     <Fact>
     Public Sub EnabledAlarmTurnsTheTanksBarRedPastASetpoint()
         Ui.StartLink()

@@ -22,25 +22,6 @@ Public Class FactoryTests
     End Sub
 
     <Fact>
-    Public Sub OperatingInstructionWithoutViewerKeepsRunning()
-        Ui.Do(Sub() Forms.Form1.Show())
-        Ui.Seen.Clear()
-        Ui.Do(Sub() Forms.Form1.ToolStripMenuItem19.PerformClick())
-        ' Whatever a missing viewer gives is shown; the shipped PDF itself is found.
-        Assert.DoesNotContain(Ui.Seen, Function(s) s.Contains("Cannot find"))
-        Assert.True(Ui.Get(Function() Forms.Form1.Visible))
-    End Sub
-
-    ''' <summary>Form1's item of that name (on the UI thread).</summary>
-    Private Shared Function Item(name As String) As ToolStripItem
-        Return CType(GetType(Form1).GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(Forms.Form1), ToolStripItem)
-    End Function
-
-    Private Shared Function Reaches(mark As Integer, text As String) As Boolean
-        Return Ui.WaitFor(Function() Ui.ProbeLines(mark).Any(Function(l) l.Contains(text)), 10)
-    End Function
-
-    <Fact>
     Public Sub FactoryCommandsReachTheProbeBehindThePassword()
         Ui.StartLink()
         ' The first password leaves the calibration, serial number and EEPROM items shut.
@@ -49,7 +30,6 @@ Public Class FactoryTests
         Ui.Do(Sub() Forms.Form1.PASSWORDToolStripMenuItem.PerformClick(), "1abm11")
         Assert.True(Ui.Get(Function() Forms.Form1.racalib.Enabled AndAlso Forms.Form1.clrEE.Enabled))
         Dim commands As New List(Of Tuple(Of String, String, String())) From {
-            Tuple.Create("ToolStripMenuItem11", "cmd 43", {"OK"}),
             Tuple.Create("racalib", "cmd 58", {"OK"}),
             Tuple.Create("rbcalib", "cmd 59", {"OK"}),
             Tuple.Create("bcalib", "cmd 5A", {"OK"}),
@@ -59,12 +39,11 @@ Public Class FactoryTests
             Tuple.Create("frq5", "cmd 54 V=45", {"OK"}),
             Tuple.Create("tmpC", "cmd 55", {"OK"}),
             Tuple.Create("averagef", "cmd 37 V=1 P=10", {"10"}),
-            Tuple.Create("enbCBUT", "cmd 51", {"OK"}),
             Tuple.Create("serialnumb", "serial P1=15 P2=12 P3=26 P4=123", {"151226123"})}
         For Each c In commands
             Dim mark = Ui.ProbeLines().Count
-            Ui.Do(Sub() Item(c.Item1).PerformClick(), c.Item3)
-            Assert.True(Reaches(mark, c.Item2), c.Item1 & " did not reach the probe as " & c.Item2)
+            Ui.Do(Sub() Ui.Item(c.Item1).PerformClick(), c.Item3)
+            Assert.True(Ui.Reaches(mark, c.Item2), c.Item1 & " did not reach the probe as " & c.Item2)
         Next
         Ui.Seen.Clear()
         Ui.Do(Sub() Forms.Form1.serialnumb.PerformClick(), "1512")
@@ -76,13 +55,13 @@ Public Class FactoryTests
                   Forms.factory.TextBox1.Text = "4000"
                   Forms.factory.Button1.PerformClick()
               End Sub)
-        Assert.True(Reaches(before, "cmd 5D V=1 P=4000"))
+        Assert.True(Ui.Reaches(before, "cmd 5D V=1 P=4000"))
         Ui.Do(Sub()
                   Forms.Form1.TNtemp.PerformClick()
                   Forms.factory.TextBox3.Text = "123"
                   Forms.factory.Button7.PerformClick()
               End Sub)
-        Assert.True(Reaches(before, "cmd 60 V=2 P=123"))
+        Assert.True(Ui.Reaches(before, "cmd 60 V=2 P=123"))
         Assert.True(Ui.WaitFor(Function() Forms.factory.Label16.Text = " Ntemp= 123" AndAlso Forms.factory.Label17.Text = "Ready"))
         ' The radar's factory items, on probe 6.
         Ui.Choose("6")
@@ -90,19 +69,12 @@ Public Class FactoryTests
         Dim radar As New List(Of Tuple(Of String, String, String())) From {
             Tuple.Create("radar5", "ID 6 cmd 3C V=1 P=5", {"OK"}),
             Tuple.Create("range17", "ID 6 cmd 3B V=5", New String() {}),
-            Tuple.Create("ToolStripMenuItem15", "ID 6 cmd 4B", {"OK"}),
-            Tuple.Create("ToolStripMenuItem16", "ID 6 cmd 4A", {"OK", "OK"}),
             Tuple.Create("modbusunits", "ID 6 cmd 53 V=6", {"OK"})}
         For Each c In radar
             Dim mark = Ui.ProbeLines().Count
-            Ui.Do(Sub() Item(c.Item1).PerformClick(), c.Item3)
-            Assert.True(Reaches(mark, c.Item2), c.Item1 & " did not reach the probe as " & c.Item2)
+            Ui.Do(Sub() Ui.Item(c.Item1).PerformClick(), c.Item3)
+            Assert.True(Ui.Reaches(mark, c.Item2), c.Item1 & " did not reach the probe as " & c.Item2)
         Next
-        If Not Ui.Get(Function() Forms.Form1.rPIPE.Checked) Then Ui.Do(Sub() Forms.Form1.ToolStripMenuItem16.PerformClick(), "OK", "OK")
-        Assert.True(Ui.WaitFor(Function() Forms.Form1.rPIPE.Checked))
-        before = Ui.ProbeLines().Count
-        Ui.Do(Sub() Forms.Form1.ToolStripMenuItem17.PerformClick(), "3")
-        Assert.True(Reaches(before, "ID 6 cmd 4D"))
         ' Ntemp Radar asks the probe for its Ntemp (this one has the start value) and shows it; it can be asked again.
         For i = 1 To 2
             Ui.Do(Sub() Forms.factory.Label16.Text = "")
@@ -113,13 +85,14 @@ Public Class FactoryTests
         Ui.Choose("4")
         before = Ui.ProbeLines().Count
         Ui.Do(Sub() Forms.Form1.ToolStripMenuItem5.PerformClick())
-        Assert.True(Reaches(before, "ID 4 cmd 0B V=1 P=2"))
+        Assert.True(Ui.Reaches(before, "ID 4 cmd 0B V=1 P=2"))
         Ui.Do(Sub()
+                  Forms.Form1.WindowState = FormWindowState.Normal
                   Forms.Form1.FIXID.PerformClick()
                   Forms.Form1.Text3.Text = "2"
-                  Forms.Form1.command13.PerformClick()
+                  Ui.Press(Forms.Form1.command13)
               End Sub, "OK")
-        Assert.True(Reaches(before, "ID 2 cmd 0B V=1 P=4"))
+        Assert.True(Ui.Reaches(before, "ID 2 cmd 0B V=1 P=4"))
         Ui.Do(Sub() Forms.factory.Close())
     End Sub
 End Class

@@ -1,22 +1,13 @@
 Imports PROBE_GATEWAY
 
 Public Class LinkTests
-    ''' <summary>Waits until the probe stand-in logs a line holding text, after the mark.</summary>
-    Private Shared Function Reaches(mark As Integer, text As String) As Boolean
-        Return Ui.WaitFor(Function() Ui.ProbeLines(mark).Any(Function(l) l.Contains(text)), 10)
-    End Function
-
-    ''' <summary>Form1's menu item of that name (on the UI thread).</summary>
-    Private Shared Function Item(name As String) As ToolStripItem
-        Return CType(GetType(Form1).GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(Forms.Form1), ToolStripItem)
-    End Function
-
-    ''' <summary>Opens the ID keypad with the named Tools item, types the ID and presses OK.</summary>
+    ''' <summary>Restores the main window, opens the ID keypad with the named Tools item, types the ID and presses OK.</summary>
     Private Shared Sub Keypad(opener As String, id As String, ParamArray answers() As String)
         Ui.Do(Sub()
-                  Item(opener).PerformClick()
+                  Forms.Form1.WindowState = FormWindowState.Normal
+                  Ui.Item(opener).PerformClick()
                   Forms.Form1.Text3.Text = id
-                  Forms.Form1.command13.PerformClick()
+                  Ui.Press(Forms.Form1.command13)
               End Sub, answers)
     End Sub
 
@@ -41,8 +32,12 @@ Public Class LinkTests
         Dim mark = Ui.ProbeLines().Count
         Threading.Thread.Sleep(500)
         Assert.InRange(Ui.ProbeLines(mark).Count, 0, 1)
+        ' A sensor picked while the link is stopped: the upload still files each probe's registers under its own tank.
+        Ui.Choose("5")
+        Ui.Seen.Clear()
         Ui.StartLink()
         Assert.Equal(0, Ui.Get(Function() Module1.StartDataLink))
+        Assert.DoesNotContain(Ui.Seen, Function(s) s.Contains("tank data error"))
     End Sub
 
     <Fact>
@@ -54,19 +49,25 @@ Public Class LinkTests
         Assert.Contains(Ui.Seen, Function(s) s.Contains("Select ID ?"))
         Assert.Contains(Ui.Seen, Function(s) s.Contains("already in use"))
         Keypad("ADDSENSOR", "7", "OK")
-        Assert.Contains("7", File.ReadAllLines(Path.Combine(Ui.DataRoot, "um_PROBE/GatewayPC_NET/SelSID.txt")))
+        Keypad("ADDSENSOR", "8", "OK")
+        Dim listed = Path.Combine(Ui.DataRoot, "um_PROBE/GatewayPC_NET/SelSID.txt")
+        Assert.Equal({"4", "5", "6", "7", "8"}, File.ReadAllLines(listed))
         ' The probe with ID 6 takes the chosen sensor's ID 5; then a probe with ID 5 takes 6 again.
         Ui.Choose("5")
         Dim mark = Ui.ProbeLines().Count
         Keypad("FIXID", "6", "OK")
-        Assert.True(Reaches(mark, "ID 6 cmd 0B V=1 P=5"))
+        Assert.True(Ui.Reaches(mark, "ID 6 cmd 0B V=1 P=5"))
         Ui.Choose("6")
         Keypad("FIXID", "5", "OK")
-        Assert.True(Reaches(mark, "ID 5 cmd 0B V=1 P=6"))
+        Assert.True(Ui.Reaches(mark, "ID 5 cmd 0B V=1 P=6"))
         Ui.Do(Sub() Forms.Form1.rsenid.PerformClick())
         Assert.True(Ui.WaitFor(Function() Forms.Form1.StatusBar1.Items(0).Text = "Sensor ID 4"))
+        Ui.Seen.Clear()
         Keypad("REMOVEID", "7", "OK")
-        Assert.DoesNotContain("7", File.ReadAllLines(Path.Combine(Ui.DataRoot, "um_PROBE/GatewayPC_NET/SelSID.txt")))
+        Assert.Equal({"4", "5", "6", "8"}, File.ReadAllLines(listed))
+        Keypad("REMOVEID", "8", "OK")
+        Assert.Equal({"4", "5", "6"}, File.ReadAllLines(listed))
+        Assert.Equal(2, Ui.Seen.Count)
         Ui.Choose("4")
     End Sub
 
@@ -75,15 +76,16 @@ Public Class LinkTests
         Ui.StartLink()
         Ui.Choose("4")
         Dim mark = Ui.ProbeLines().Count
-        ' 4 mA at 18 ft 0 in: (216 in * ra 10) + rb 20 = 2180 counts.
+        ' The user restores the main window; 4 mA at 18 ft 0 in: (216 in * ra 10) + rb 20 = 2180 counts.
         Ui.Do(Sub()
+                  Forms.Form1.WindowState = FormWindowState.Normal
                   Forms.Form1.DistanceCalib4ma.PerformClick()
                   Forms.Form1.Text1.Text = "18"
                   Forms.Form1.Text2.Text = "0"
-                  Forms.Form1.Button2.PerformClick()
+                  Ui.Press(Forms.Form1.Button2)
               End Sub, "OK")
         Assert.True(Ui.Get(Function() Forms.Form1.Label11.Visible))
-        Assert.True(Reaches(mark, "ID 4 cmd 07 V=1 P=2180"))
+        Assert.True(Ui.Reaches(mark, "ID 4 cmd 07 V=1 P=2180"))
         Assert.True(Ui.WaitFor(Function() Not Forms.Form1.Label11.Visible AndAlso Module1.ETCdist = 2180))
         ' 20 mA at 0.5 m (19.7 in), metric.
         Ui.Do(Sub()
@@ -91,10 +93,10 @@ Public Class LinkTests
                   Forms.Form1.Check1.Checked = True
                   Forms.Form1.Text1.Text = "0"
                   Forms.Form1.Text2.Text = "50"
-                  Forms.Form1.Button2.PerformClick()
+                  Ui.Press(Forms.Form1.Button2)
                   Forms.Form1.Check1.Checked = False
               End Sub, "OK")
-        Assert.True(Reaches(mark, "ID 4 cmd 08"))
+        Assert.True(Ui.Reaches(mark, "ID 4 cmd 08"))
         Assert.True(Ui.WaitFor(Function() Module1.FTCdist <> 140 AndAlso Not Forms.Form1.Label11.Visible))
         ' Distance to Target at 10 ft 0 in: 1220 counts, as the full count.
         mark = Ui.ProbeLines().Count
@@ -102,13 +104,15 @@ Public Class LinkTests
                   Forms.Form1.DistanceToTargetToolStripMenuItem.PerformClick()
                   Forms.Form1.Text1.Text = "10"
                   Forms.Form1.Text2.Text = "0"
-                  Forms.Form1.Button2.PerformClick()
+                  Ui.Press(Forms.Form1.Button2)
               End Sub, "OK")
-        Assert.True(Reaches(mark, "ID 4 cmd 08 V=1 P=1220"))
+        Assert.True(Ui.Reaches(mark, "ID 4 cmd 08 V=1 P=1220"))
         Assert.True(Ui.WaitFor(Function() Module1.FTCdist = 1220 AndAlso Not Forms.Form1.Label11.Visible))
+        ' WAIT showed three times; the main window still fits the screen.
+        Assert.InRange(Ui.Get(Function() Forms.Form1.Width), 1, Screen.PrimaryScreen.Bounds.Width)
         ' The toolbar's 4 mA calibration takes the probe's present distance.
         Ui.Do(Sub() Forms.Form1.CALIB4.PerformClick(), "OK")
-        Assert.True(Reaches(mark, "ID 4 cmd 57"))
+        Assert.True(Ui.Reaches(mark, "ID 4 cmd 57"))
         Dim count = Function(c As String) CLng(Ui.ProbeLines(mark).Last(Function(l) l.Contains(c)).Split(">"c)(1).Split("("c)(0))
         Assert.True(Ui.WaitFor(Function() Module1.ETCdist = count("cmd 57")))
     End Sub
@@ -129,11 +133,11 @@ Public Class LinkTests
             Tuple.Create("windowout", "cmd 47", {"OK"}),
             Tuple.Create("calbutt", "cmd 51", {"OK"}),
             Tuple.Create("RESETp", "cmd 43", {"OK"}),
-            Tuple.Create("ToolStripMenuItem3", "cmd 30 V=1 P=", {"OK"})}
+            Tuple.Create("ToolStripMenuItem3", "cmd 30 V=1 P=11", {"OK"})}
         For Each s In settings
             Dim mark = Ui.ProbeLines().Count
-            Ui.Do(Sub() Item(s.Item1).PerformClick(), s.Item3)
-            Assert.True(Reaches(mark, s.Item2), s.Item1 & " did not reach the probe as " & s.Item2)
+            Ui.Do(Sub() Ui.Item(s.Item1).PerformClick(), s.Item3)
+            Assert.True(Ui.Reaches(mark, s.Item2), s.Item1 & " did not reach the probe as " & s.Item2)
         Next
         ' The radar's settings, on probe 6.
         Ui.Choose("6")
@@ -149,8 +153,8 @@ Public Class LinkTests
             Tuple.Create("ResettoDefaults", "ID 6 cmd 4C", New String() {})}
         For Each s In radar
             Dim mark = Ui.ProbeLines().Count
-            Ui.Do(Sub() Item(s.Item1).PerformClick(), s.Item3)
-            Assert.True(Reaches(mark, s.Item2), s.Item1 & " did not reach the probe as " & s.Item2)
+            Ui.Do(Sub() Ui.Item(s.Item1).PerformClick(), s.Item3)
+            Assert.True(Ui.Reaches(mark, s.Item2), s.Item1 & " did not reach the probe as " & s.Item2)
             ' The pipe mode's check mark follows the probe's acknowledgement (on, or off when it was on); Pipe Diameter needs it on.
             If s.Item1 = "rPIPE" AndAlso Not Ui.WaitFor(Function() Forms.Form1.rPIPE.Checked, 5) Then Ui.Do(Sub() Forms.Form1.rPIPE.PerformClick(), "OK", "OK")
             If s.Item1 = "rPIPE" Then Assert.True(Ui.WaitFor(Function() Forms.Form1.rPIPE.Checked))
@@ -160,7 +164,7 @@ Public Class LinkTests
         Ui.Do(Sub() Forms.Form1.pwm_treshold.PerformClick())
         Dim before = Ui.ProbeLines().Count
         Ui.Do(Sub() Forms.Form1.Command15.PerformClick())
-        Assert.True(Reaches(before, "cmd 61 V=1 P=1"))
+        Assert.True(Ui.Reaches(before, "cmd 61 V=1 P=1"))
         Ui.Do(Sub() Forms.Form1.Command17.PerformClick())
         Assert.False(Ui.Get(Function() Forms.Form1.Frame6.Visible))
         Ui.Seen.Clear()

@@ -1,10 +1,6 @@
 Imports PROBE_GATEWAY
 
 Public Class ProfileDownloadTests
-    Private Shared Function Reaches(mark As Integer, text As String) As Boolean
-        Return Ui.WaitFor(Function() Ui.ProbeLines(mark).Any(Function(l) l.Contains(text)), 30)
-    End Function
-
     Private Shared Sub OpenProfile()
         Ui.Do(Sub() Forms.Form1.echo_profile.PerformClick())
         Assert.True(Ui.WaitFor(Function() Forms.Form3.Label1.Text.StartsWith("distance to selected point")))
@@ -26,7 +22,7 @@ Public Class ProfileDownloadTests
                                    Return Module1.EchoProfile
                                End Function))
         Dim mark = Ui.ProbeLines().Count
-        Assert.True(Reaches(mark, "ID 4 read 21"))
+        Assert.True(Ui.Reaches(mark, "ID 4 read 21"))
         Assert.False(Ui.Get(Function() Forms.Form1.Label11.Visible))
         Assert.DoesNotContain(Ui.ProbeLines(mark).Skip(1), Function(l) l.Contains("profile segment"))
     End Sub
@@ -48,7 +44,7 @@ Public Class ProfileDownloadTests
         Assert.StartsWith("distance to selected point = " & CLng((marker - 20) / 10) \ 12 & " feet", label)
         Dim mark = Ui.ProbeLines().Count
         Ui.Do(Sub() Forms.Form3.command3.PerformClick())
-        Assert.True(Reaches(mark, "ID 4 cmd 48 V=1 P=" & marker))
+        Assert.True(Ui.Reaches(mark, "ID 4 cmd 48 V=1 P=" & marker))
         Ui.Do(Sub() Forms.Form3.Close())
     End Sub
 
@@ -75,10 +71,10 @@ Public Class ProfileDownloadTests
               End Sub)
         Assert.True(Ui.WaitFor(Function() Forms.Form4.Label1.Text = "Progress: done"))
         Assert.Equal(0, Ui.Get(Function() Module1.DownloadF))
-        Assert.True(Reaches(mark, "ID 4 cmd 62"))
-        Assert.True(Reaches(mark, "ID 4 boot line 4 :103E0000"))
+        Assert.True(Ui.Reaches(mark, "ID 4 cmd 62"))
+        Assert.True(Ui.Reaches(mark, "ID 4 boot line 4 :103E0000"))
         mark = Ui.ProbeLines().Count
-        Assert.True(Reaches(mark, "ID 4 read 21"))
+        Assert.True(Ui.Reaches(mark, "ID 4 read 21"))
         Ui.Do(Sub() Forms.Form4.Close())
     End Sub
 End Class

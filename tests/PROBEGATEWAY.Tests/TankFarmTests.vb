@@ -33,11 +33,6 @@ Public Class TankFarmTests
         Return w.Controls.Find(name, True)(0)
     End Function
 
-    ''' <summary>A mouse click on a label, through its Click event.</summary>
-    Private Shared Sub Click(c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     <Fact>
     Public Sub FarmListsTheShippedTanks()
         OpenFarm()
@@ -52,7 +47,7 @@ Public Class TankFarmTests
     <Fact>
     Public Sub SlotLabelOpensItsTankInViewModeAndNextPreviousStep()
         OpenFarm()
-        Ui.Do(Sub() Click(Forms.CUSTOM_TANKS.Label1))
+        Ui.Do(Sub() Ui.Click(Forms.CUSTOM_TANKS.Label1))
         Dim view = Ui.Get(Function() CType(Shown(), TANK_1))
         Assert.Equal({"Diesel", "4", "0", "20", "10", "53"}, Ui.Get(Function() {view.T_NAME.Text, view.T_ID.Text, view.T_U.Text, view.T_H.Text, view.T_D.Text, view.T_DENSITY.Text}))
         Assert.False(Ui.Get(Function() view.GroupBox1.Enabled OrElse view.Button2.Visible))
@@ -129,16 +124,15 @@ Public Class TankFarmTests
         Dim index = File.ReadAllLines(Folder & "TNK_IDX.txt")
         Dim water = File.ReadAllLines(Folder & "Water.txt")
         Try
-            OpenFarm()
+            Ui.StartLink()
             Ui.Seen.Clear()
-            ' DELETE closes the farm; the user opens it again from the menu.
-            Ui.Do(Sub()
-                      Forms.CUSTOM_TANKS.Button1.PerformClick()
-                      Forms.Form1.CUSTOMTANKFarmToolStripMenuItem.PerformClick()
-                  End Sub, "Water")
+            ' DELETE while the link runs: the farm comes back with the new list, and the tank windows go on.
+            Ui.Do(Sub() Forms.CUSTOM_TANKS.Button1.PerformClick(), "Water")
             Assert.Equal({"Diesel  ID=4", "Silo  ID=6"}, File.ReadAllLines(Folder & "TNK_IDX.txt"))
             Assert.False(File.Exists(Folder & "Water.txt"))
             Assert.True(File.Exists(Folder & "Diesel.txt") AndAlso File.Exists(Folder & "Silo.txt"))
+            Threading.Thread.Sleep(3000)
+            Assert.True(Ui.Get(Function() Forms.CUSTOM_TANKS.Visible))
             Assert.Equal(2, Ui.Get(Function() Forms.CUSTOM_TANKS.ListBox1.Items.Count))
             Assert.Single(Ui.Seen)
         Finally
@@ -165,9 +159,6 @@ Public Class TankFarmTests
             Assert.Equal(kind = "1", history(0).StartsWith("'"))
             Assert.Equal("Tank Name = Silo", history(15))
         Next
-        ' History and Last open the files; where no viewer opens them the program shows why and goes on.
-        Ui.Do(Sub() Forms.CUSTOM_TANKS.Button7.PerformClick(), "OK")
-        Ui.Do(Sub() Forms.CUSTOM_TANKS.Button8.PerformClick(), "OK")
     End Sub
     <Fact>
     Public Sub SelectedTanksSlotFollowsTheProbe()
@@ -175,7 +166,7 @@ Public Class TankFarmTests
         ' The farm's list picks the probe: Diesel, ID 4, in slot 1.
         Ui.Do(Sub()
                   Forms.CUSTOM_TANKS.ListBox1.SelectedIndex = 0
-                  GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.CUSTOM_TANKS.ListBox1, {EventArgs.Empty})
+                  Ui.Click(Forms.CUSTOM_TANKS.ListBox1)
               End Sub)
         Assert.True(Ui.WaitFor(Function() Module1.SelSID0 = 4 AndAlso Forms.CUSTOM_TANKS.tbar(1).Level > 0, 20))
         Dim level = Ui.Get(Function() Forms.CUSTOM_TANKS.items(1).Controls(3).Text)

@@ -10,6 +10,8 @@ Imports System.Collections.Generic
 ''' </summary>
 Friend Module Ui
     Public Seen As New List(Of String)
+    ' Exceptions the program let out of a handler since the last step; the next step fails on them.
+    Private thrown As New List(Of String)
     Public DataRoot As String
     Private replies As New Queue(Of String)
     Private host As Control
@@ -40,11 +42,7 @@ Friend Module Ui
             Sub()
                 ' As the Windows Forms exception dialog does, an exception in a handler is reported (in Seen) and the program goes on.
                 Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
-                AddHandler Application.ThreadException, Sub(o, e)
-                                                            SyncLock Seen
-                                                                Seen.Add("EXCEPTION " & e.Exception.ToString())
-                                                            End SyncLock
-                                                        End Sub
+                AddHandler Application.ThreadException, Sub(o, e) Report(e.Exception)
                 host = New Control()
                 host.CreateControl()
                 Dim answerer As New System.Windows.Forms.Timer With {.Interval = 100}
@@ -57,9 +55,7 @@ Friend Module Ui
                         Application.Run()
                         Exit Do
                     Catch ex As Exception
-                        SyncLock Seen
-                            Seen.Add("EXCEPTION " & ex.ToString())
-                        End SyncLock
+                        Report(ex)
                     End Try
                 Loop
             End Sub)
@@ -108,12 +104,12 @@ Friend Module Ui
                      If PROBE_GATEWAY.Module1.tcp_flag = 0 Then Forms.Form1.TCPIPToolStripMenuItem.PerformClick()
                      If Forms.Form1.PortB.Visible Then Forms.Form1.ToolStripMenuItem2.PerformClick()
                      Forms.Form1.WindowState = FormWindowState.Normal
-                     Forms.Form1.ToolStripButton4.Checked = False
-                     Forms.Form1.ToolStripButton4.Enabled = True
+                     ' A refused Start stays checked until Stop, as a user finds it.
+                     If Forms.Form1.ToolStripButton4.Checked Then Forms.Form1.ToolStripButton5.PerformClick()
                      Forms.Form1.ToolStripButton4.PerformClick()
                  End Sub)
         End If
-        WaitFor(Function() PROBE_GATEWAY.Module1.scanDB = 0 AndAlso PROBE_GATEWAY.Module1.firstpass = 1, 120)
+        Assert.True(WaitFor(Function() PROBE_GATEWAY.Module1.scanDB = 0 AndAlso PROBE_GATEWAY.Module1.firstpass = 1, 120), "Start did not upload the sensors")
         ' Every test starts from probe 4 polled live.
         Choose("4")
         WaitFor(Function() PROBE_GATEWAY.Module1.SensorID = 4 AndAlso PROBE_GATEWAY.Module1.Radar = 0, 20)
@@ -123,9 +119,37 @@ Friend Module Ui
     Public Sub Choose(id As String)
         [Do](Sub()
                  Forms.Form1.List1.SelectedItem = id
-                 GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.Form1.List1, {EventArgs.Empty})
+                 Click(Forms.Form1.List1)
              End Sub)
     End Sub
+
+    ''' <summary>A mouse click on a control, through its Click event.</summary>
+    Public Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Presses a button where it shows (on the UI thread); fails when another control covers it.</summary>
+    Public Sub Press(b As Button)
+        Dim at = b.PointToScreen(New Drawing.Point(b.Width \ 2, b.Height \ 2))
+        Dim top As Control = b.FindForm()
+        Do
+            Dim inner = top.GetChildAtPoint(top.PointToClient(at))
+            If inner Is Nothing Then Exit Do
+            top = inner
+        Loop
+        Assert.True(top Is b, b.Name & " is covered by " & top.Name)
+        b.PerformClick()
+    End Sub
+
+    ''' <summary>Form1's menu or toolbar item of that name (on the UI thread).</summary>
+    Public Function Item(name As String) As ToolStripItem
+        Return CType(GetType(PROBE_GATEWAY.Form1).GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(Forms.Form1), ToolStripItem)
+    End Function
+
+    ''' <summary>Waits until the probe stand-in logs a line holding text, after the mark.</summary>
+    Public Function Reaches(mark As Integer, text As String) As Boolean
+        Return WaitFor(Function() ProbeLines(mark).Any(Function(l) l.Contains(text)), 30)
+    End Function
 
     ''' <summary>The stand-in's lines from the given count on.</summary>
     Public Function ProbeLines(Optional from As Integer = 0) As List(Of String)
@@ -141,12 +165,31 @@ Friend Module Ui
             replies = New Queue(Of String)(answers)
         End SyncLock
         host.Invoke(action)
+        Check()
     End Sub
 
     Public Function [Get](Of T)(f As Func(Of T)) As T
         Start()
+        Check()
         Return CType(host.Invoke(f), T)
     End Function
+
+    Private Sub Report(ex As Exception)
+        SyncLock Seen
+            Seen.Add("EXCEPTION " & ex.ToString())
+            thrown.Add(ex.ToString())
+        End SyncLock
+    End Sub
+
+    ''' <summary>Fails the step when the program let an exception out of a handler since the last check.</summary>
+    Private Sub Check()
+        SyncLock Seen
+            If thrown.Count = 0 Then Exit Sub
+            Dim first = thrown(0)
+            thrown.Clear()
+            Assert.Fail("the program threw: " & first)
+        End SyncLock
+    End Sub
 
     ''' <summary>Lets the program's timers run until the condition holds; false if it never did.</summary>
     Public Function WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 30) As Boolean

@@ -93,6 +93,8 @@ Partial Public Class CUSTOM_TANKS
         tbar(18) = CutawayControl18
         tbar(19) = CutawayControl19
         tbar(20) = CutawayControl20
+        ' Bar 0, never shown, is the one Form1.Timer3 colours while the selected sensor has no tank here.
+        tbar(0) = New SymbolFactoryDotNet.CutawayControl
         For ty = 1 To 20
             tbar(ty).Level = 0
             ' Child indices follow the designer's control order in every group box: 0 Mass, 1

@@ -126,7 +126,12 @@ Public Class TankFarmTests
         Try
             Ui.StartLink()
             Ui.Seen.Clear()
-            ' DELETE while the link runs: the farm comes back with the new list, and the tank windows go on.
+            ' DELETE of the tank in view while the link runs: the farm comes back with the new list, and the tank windows go on.
+            Ui.Do(Sub()
+                      Forms.CUSTOM_TANKS.ListBox1.SelectedIndex = 1
+                      Ui.Click(Forms.CUSTOM_TANKS.ListBox1)
+                  End Sub)
+            Assert.True(Ui.WaitFor(Function() Module1.SensorID = 5))
             Ui.Do(Sub() Forms.CUSTOM_TANKS.Button1.PerformClick(), "Water")
             Assert.Equal({"Diesel  ID=4", "Silo  ID=6"}, File.ReadAllLines(Folder & "TNK_IDX.txt"))
             Assert.False(File.Exists(Folder & "Water.txt"))

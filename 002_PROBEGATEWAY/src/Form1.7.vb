@@ -76,6 +76,9 @@ Partial Public Class Form1
                 ' ExitThread ends the message loop after the form closes. If it fails, EchoProfile
                 ' and form3fl are restored and the application keeps running.
                 System.Windows.Forms.Application.ExitThread()
+                ' Mono's DoEvents above takes the quit that closing the main form posts, and later quits go to its
+                ' closed window, so End makes sure the program ends.
+                End
             Catch ex As Exception
                 EchoProfile = 1 : form3fl = 0
                 MsgBox(ex.Message)

@@ -7,6 +7,8 @@
 ' bounds scaled by the host's client size relative to InitialHostContainerWidth/Height (the designer
 ' client size). Each control's unscaled bounds are remembered the first time it is seen; if the
 ' program moves a control itself, its unscaled bounds are worked out again from where it now is.
+' When an AutoSize host grows only to take in a control placed outside its client area, the controls
+' are left as they are and that grown size becomes the base, so the growth does not feed itself.
 Imports System.Collections.Generic
 Imports System.ComponentModel
 Imports System.Drawing
@@ -109,6 +111,15 @@ Namespace LarcomAndYoung.Windows.Forms
             If Not Enabled OrElse Not _tracking OrElse _busy OrElse _host Is Nothing Then Return
             Dim w As Integer = _host.ClientSize.Width, h As Integer = _host.ClientSize.Height
             If w <= 0 OrElse h <= 0 Then Return ' minimised
+            ' An AutoSize host that only grew to take in a control outside its client area (each side that grew is now
+            ' its preferred size) keeps its controls where they are: the base grows with it, so the scale stays.
+            Dim lastW As Long = Math.Round(_lastScaleX * BaseWidth()), lastH As Long = Math.Round(_lastScaleY * BaseHeight())
+            If _host.AutoSize AndAlso (w > lastW OrElse h > lastH) AndAlso (w <= lastW OrElse _host.Width = _host.PreferredSize.Width) AndAlso
+                    (h <= lastH OrElse _host.Height = _host.PreferredSize.Height) Then
+                InitialHostContainerWidth = w / _lastScaleX
+                InitialHostContainerHeight = h / _lastScaleY
+                Return
+            End If
             Dim sx As Double = w / BaseWidth(), sy As Double = h / BaseHeight()
             _busy = True
             _host.SuspendLayout()

@@ -32,12 +32,6 @@ Namespace AxMSChart20Lib
 
     Public Class _DMSChartEvents_ChartSelectedEvent
         Inherits EventArgs
-
-        Public mouseFlags As Short
-
-        Public Sub New(mouseFlags As Short)
-            Me.mouseFlags = mouseFlags
-        End Sub
     End Class
 
     Public Class AxMSChart
@@ -330,7 +324,7 @@ Namespace AxMSChart20Lib
                 Invalidate()
                 RaiseEvent PointSelected(Me, New _DMSChartEvents_PointSelectedEvent(CShort(Math.Min(r, Short.MaxValue)), flags))
             Else
-                RaiseEvent ChartSelected(Me, New _DMSChartEvents_ChartSelectedEvent(flags))
+                RaiseEvent ChartSelected(Me, New _DMSChartEvents_ChartSelectedEvent())
             End If
         End Sub
 

@@ -9,8 +9,6 @@ Namespace MSChart20Lib
     Public Enum VtChAxisId
         VtChAxisIdX = 0
         VtChAxisIdY = 1
-        VtChAxisIdY2 = 2
-        VtChAxisIdZ = 3
     End Enum
 
     ''' <summary>Range of a value (Y) axis. Until Maximum or Minimum is set the chart scales to its data.</summary>

@@ -28,11 +28,7 @@ Namespace LarcomAndYoung.Windows.Forms
         Private _tracking As Boolean
         Private _busy As Boolean
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(container As IContainer)
-            Me.New()
             If container IsNot Nothing Then container.Add(Me)
         End Sub
 

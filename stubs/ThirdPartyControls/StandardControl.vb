@@ -11,13 +11,10 @@ Imports SymbolFactoryNetEngine
 
 Namespace SymbolFactoryDotNet
 
-    ''' <summary>Opaque design-time data the designers hand to StandardControl.DebugData.</summary>
+    ''' <summary>Opaque design-time data the designers hand to StandardControl.DebugData (not kept).</summary>
     Public Class DebugClass
         Public Sub New(data As String)
-            Me.Data = data
         End Sub
-
-        Public Property Data As String
     End Class
 
     Public Class StandardControl

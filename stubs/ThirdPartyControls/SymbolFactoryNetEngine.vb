@@ -6,7 +6,7 @@ Imports System.Drawing
 
 Namespace SymbolFactoryNetEngine
 
-    ''' <summary>How a band of a StandardControl is drawn (stored only).</summary>
+    ''' <summary>How a band of a StandardControl is drawn (not kept).</summary>
     Public Enum BandStyleOptions
         Solid = 0
         anSolidBand
@@ -24,7 +24,7 @@ Namespace SymbolFactoryNetEngine
         DashDash
     End Enum
 
-    ''' <summary>How a band of a CutawayControl is drawn (stored only). The designers use 0, 1 and 2
+    ''' <summary>How a band of a CutawayControl is drawn (not kept). The designers use 0, 1 and 2
     ''' where other versions of the same forms name NA, InBetween and FullScale.</summary>
     Public Enum CutawayBandStyleOptions
         NA = 0
@@ -47,42 +47,16 @@ Namespace SymbolFactoryNetEngine
         anUltraFlat
     End Enum
 
-    ''' <summary>A level band (value, colour, name) of a StandardControl.</summary>
+    ''' <summary>A level band (value, colour, name) of a StandardControl; its values are not kept.</summary>
     Public Class Band
         Public Sub New(value As Double, intValue As Integer, flag As Boolean, style As BandStyleOptions, color As Color, name As String)
-            Me.Value = value
-            Me.IntValue = intValue
-            Me.Flag = flag
-            Me.Style = style
-            Me.Color = color
-            Me.Name = name
         End Sub
-
-        Public Property Value As Double
-        Public Property IntValue As Integer
-        Public Property Flag As Boolean
-        Public Property Style As BandStyleOptions
-        Public Property Color As Color
-        Public Property Name As String
     End Class
 
-    ''' <summary>A level band (value, colour, name) of a CutawayControl.</summary>
+    ''' <summary>A level band (value, colour, name) of a CutawayControl; its values are not kept.</summary>
     Public Class CutawayBands
         Public Sub New(value As Double, intValue As Integer, flag As Boolean, style As CutawayBandStyleOptions, color As Color, name As String)
-            Me.Value = value
-            Me.IntValue = intValue
-            Me.Flag = flag
-            Me.Style = style
-            Me.Color = color
-            Me.Name = name
         End Sub
-
-        Public Property Value As Double
-        Public Property IntValue As Integer
-        Public Property Flag As Boolean
-        Public Property Style As CutawayBandStyleOptions
-        Public Property Color As Color
-        Public Property Name As String
     End Class
 
 End Namespace

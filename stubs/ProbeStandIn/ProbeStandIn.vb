@@ -39,7 +39,7 @@
 ' Commands (function 06: ID 06 V C P2 P1; P = P2*256 + P1), each acknowledged with the value stored:
 '   07 reg 7 = P; 08 reg 8 = P; 0B ID and reg 11 = P1 (reply comes from the new ID); 56 reg 8 = reg 21;
 '   57 reg 7 = reg 21; 4C, 5C calibration registers back to their start values (ID kept; reply echoes P);
-'   43 highest temperature (reg 34) = the present one (reg 22; reply = it); 5D DAC 20 mA (reg 9), 5E DAC 4 mA (reg 10) = P;
+'   43 highest temperature (reg 34) = the present one (reg 22; reply = it); 5D DAC 20 mA (reg 9), 5E DAC 4 mA (reg 10) = P, span (reg 12) following;
 '   54 reg 0 low byte = V (reply = reg 0); 39 burst, 34 filter width, 3C..3E radar frequency code = P1 into
 '   reg 35/36 (reply = P); 60 with V=2 stores Ntemp = P (start 512), any 60 replies Ntemp; anything else:
 '   Settings(C) = V*65536 + P (reply = P). An ID given as R6 makes probe 6 a radar (reg 0 low byte 5).
@@ -393,8 +393,8 @@ Class Probe
             Case &H4C, &H5C : ResetCalibration() : note = " (calibration reset)" : Return p
             Case &H62 : note = " (boot mode)" : Return p
             Case &H43 : maxTemp = temperature : note = " (max. temperature reset)" : Return maxTemp
-            Case &H5D : Regs(9) = p : note = " (DAC 20 mA)" : Return p
-            Case &H5E : Regs(10) = p : note = " (DAC 4 mA)" : Return p
+            Case &H5D : Regs(9) = p : Regs(12) = Regs(9) - Regs(10) : note = " (DAC 20 mA)" : Return p
+            Case &H5E : Regs(10) = p : Regs(12) = Regs(9) - Regs(10) : note = " (DAC 4 mA)" : Return p
             Case &H60
                 If v = 2 Then Settings(c) = p
                 note = " (Ntemp)" : Return If(Settings.ContainsKey(c), Settings(c), 512)

@@ -221,11 +221,11 @@ Partial Public Class CUSTOM_TANKS
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         Dim OKO
         OKO = InputBox("", "Enter Time Between Measurements in minutes")
-        If OKO = "" Then
+        If OKO = "" OrElse Not IsNumeric(OKO) Then
             MsgBox("Enter Time Between Measurements")
             Exit Sub
         End If
-        ' Minutes times 60, e.g. 5 gives 300; non-numeric text fails the conversion and throws.
+        ' Minutes times 60, e.g. 5 gives 300; non-numeric text is turned away above.
         ' Both values start out equal.
         rateTD = (60 * OKO)
         rateTDc = rateTD

@@ -189,10 +189,10 @@ Public Class Calibration_Data
                 ' Raw 4 mA count to inches. Example: ETCdist = 12432 gives (12432 + 640) / 130.72
                 ' = 100.0 inches.
                 ETDist = (ETCdist + 640) / 130.72
-                ' \ rounds ETDist to a whole number before dividing, so the feet part can be one
-                ' higher than truncation gives. Example: 100.0 inches gives 8 feet and 4.0 inches.
-                INCH = ETDist - ((CLng(ETDist \ 12)) * 12)
-                feet = ETDist \ 12
+                ' Int drops the fraction before \ divides, so the remainder is the inch part.
+                ' Example: 100.0 inches gives 8 feet and 4.0 inches.
+                INCH = ETDist - (Int(ETDist) \ 12) * 12
+                feet = Int(ETDist) \ 12
                 ETD1.Text = String.Format("{0:0}", feet) & " feet " & String.Format("{0:0.0}", INCH) & " inches "
                 ' Raw 20 mA count to inches. Example: FTCdist = 753 gives (753 + 541) / 129.4 =
                 ' 10.0 inches.
@@ -202,10 +202,10 @@ Public Class Calibration_Data
                 ' Example: 100.0 inches becomes 254 cm, shown as 2 m 54.0 cm.
                 ETDist = (ETCdist + 640) / 130.72
                 ETDist = ETDist * 2.54
-                INCH = ETDist - ((CLng(ETDist \ 100)) * 100)
-                feet = ETDist \ 100
+                INCH = ETDist - (Int(ETDist) \ 100) * 100
+                feet = Int(ETDist) \ 100
                 ETD1.Text = String.Format("{0:0}", feet) & " m " & String.Format("{0:0.0}", INCH) & " cm "
-                FTD1.Text = String.Format("{0:0.0}", (((FTCdist * 2.54) + 541) / 129.4)) & " cm"
+                FTD1.Text = String.Format("{0:0.0}", (((FTCdist + 541) / 129.4) * 2.54)) & " cm"
             End If
 
 

@@ -29,9 +29,9 @@ Partial Public Class Form1
             If TankDist = 2 Then LOWfeet = 104 : LOWinch = 105
             If TankDist = 3 Then LOWfeet = 106 : LOWinch = 107
 
-            ' Only an empty field is rejected here. Returning early leaves Frame4 open and nothing
+            ' An empty or non-numeric field is rejected here. Returning early leaves Frame4 open and nothing
             ' saved, so the operator can retype.
-            If Not Text1.Text = "" Then
+            If IsNumeric(Text1.Text) Then
                 feet = Text1.Text
                 feet = feet
             Else
@@ -41,23 +41,14 @@ Partial Public Class Form1
 
             ' An empty inch field is rejected the same way, even when the inches are zero. The
             ' operator has to type 0.
-            If Not Text2.Text = "" Then
+            If IsNumeric(Text2.Text) Then
                 INCH = Text2.Text
             Else
                 MsgBox("enter distance in inches")
                 Exit Sub
             End If
 
-            ' The feet value is saved before the range check below. A distance rejected as too
-            ' high still replaces SAVEfeetE/F/T, while the matching SAVEinch value keeps its
-            ' earlier value.
-            If TankDist = 1 Then
-                SAVEfeetE = feet
-            ElseIf TankDist = 2 Then
-                SAVEfeetF = feet
-            ElseIf TankDist = 3 Then
-                SAVEfeetT = feet
-            End If
+            ' The feet value is saved together with the inches once the range check below passes.
 
             ' Both fields are combined into one total in inches, e.g. 5 ft 6 in -> 60 + 6 = 66.
             ' The inch field is not limited to 0-11, so 5 ft 18 in gives 78.
@@ -106,12 +97,15 @@ Partial Public Class Form1
                 End Select
 
             End If
-            ' The inches are saved only after the range check passes.
+            ' The feet and inches are saved only after the range check passes.
             If TankDist = 1 Then
+                SAVEfeetE = feet
                 SAVEinchE = INCH
             ElseIf TankDist = 2 Then
+                SAVEfeetF = feet
                 SAVEinchF = INCH
             ElseIf TankDist = 3 Then
+                SAVEfeetT = feet
                 SAVEinchT = INCH
             End If
             ' TankDist 1 keeps its result in ETdist, ETdistSave and ETdistF. TankDist 2 and 3 both
@@ -137,6 +131,7 @@ Partial Public Class Form1
                             Else
                                 ETdist = (f2 * r0a) + r0b
                             End If
+                            If ETdist < 0 Then ETdist = 0
                             ' ETdistSave keeps the unrounded count. Only the byte pair sent in
                             ' PICbuf is rounded by Hex.
                             ETdistSave = ETdist
@@ -147,7 +142,11 @@ Partial Public Class Form1
                             ' The leading hex digits give the high byte, e.g. "3E8" -> &H3 = 3,
                             ' and 3 * 256 + 232 = 1000. temp1 is a Byte, so the count must not
                             ' exceed &HFFFF = 65535 or this assignment overflows.
-                            temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                            If Len(Hex(ETdist)) - 2 > 0 Then
+                                temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                            Else
+                                temp1 = 0
+                            End If
                             ' The low byte goes in PICbuf(1) and the high byte in PICbuf(2). Every
                             ' branch overwrites both slots, so the buffer only ever holds the last
                             ' distance entered, whichever tank distance it was for.
@@ -163,9 +162,14 @@ Partial Public Class Form1
                             Else
                                 ETdist = (f2 * r0a) + r0b
                             End If
+                            If ETdist < 0 Then ETdist = 0
                             ETdistSave = ETdist
                             temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                            temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                            If Len(Hex(ETdist)) - 2 > 0 Then
+                                temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                            Else
+                                temp1 = 0
+                            End If
                             PICbuf(1) = temp2
                             PICbuf(2) = temp1
                             ETdistF = 1
@@ -176,9 +180,14 @@ Partial Public Class Form1
                         Else
                             ETdist = f2 * f64c + f64d
                         End If
+                        If ETdist < 0 Then ETdist = 0
                         ETdistSave = ETdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                        If Len(Hex(ETdist)) - 2 > 0 Then
+                            temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                        Else
+                            temp1 = 0
+                        End If
                         PICbuf(1) = temp2
                         PICbuf(2) = temp1
                         ETdistF = 1
@@ -216,9 +225,14 @@ Partial Public Class Form1
                             ETdist = f2 * f80c + f80d
                         End If
 
+                        If ETdist < 0 Then ETdist = 0
                         ETdistSave = ETdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                        If Len(Hex(ETdist)) - 2 > 0 Then
+                            temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                        Else
+                            temp1 = 0
+                        End If
                         PICbuf(1) = temp2
                         PICbuf(2) = temp1
                         ETdistF = 1
@@ -252,9 +266,14 @@ Partial Public Class Form1
                             ETdist = f2 * f52c + f52d
                         End If
 
+                        If ETdist < 0 Then ETdist = 0
                         ETdistSave = ETdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                        If Len(Hex(ETdist)) - 2 > 0 Then
+                            temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                        Else
+                            temp1 = 0
+                        End If
                         PICbuf(1) = temp2
                         PICbuf(2) = temp1
                         ETdistF = 1
@@ -265,6 +284,7 @@ Partial Public Class Form1
                         Else
                             ETdist = f2 * f45c + f45d
                         End If
+                        If ETdist < 0 Then ETdist = 0
                         ETdistSave = ETdist
 
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
@@ -285,9 +305,14 @@ Partial Public Class Form1
                         Else
                             ETdist = f2 * f25c + f25d
                         End If
+                        If ETdist < 0 Then ETdist = 0
                         ETdistSave = ETdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                        If Len(Hex(ETdist)) - 2 > 0 Then
+                            temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                        Else
+                            temp1 = 0
+                        End If
                         PICbuf(1) = temp2
                         PICbuf(2) = temp1
                         ETdistF = 1
@@ -321,7 +346,7 @@ Partial Public Class Form1
                             temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
                             ' Zero is the only value the clamp above can produce at or below 0. It
                             ' takes the else branch, so both bytes go out as 0.
-                            If ETdist > 0 Then
+                            If Len(Hex(ETdist)) - 2 > 0 Then
                                 temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                             Else
                                 temp1 = 0
@@ -341,7 +366,7 @@ Partial Public Class Form1
                             FTdist = ETdist
                             FTdistSave = FTdist
                             temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                            If ETdist > 0 Then
+                            If Len(Hex(ETdist)) - 2 > 0 Then
                                 temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                             Else
                                 temp1 = 0
@@ -362,7 +387,7 @@ Partial Public Class Form1
                         FTdist = ETdist
                         FTdistSave = FTdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -383,7 +408,7 @@ Partial Public Class Form1
                         FTdist = ETdist
                         FTdistSave = FTdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -404,7 +429,7 @@ Partial Public Class Form1
                         FTdistSave = FTdist
 
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -449,7 +474,7 @@ Partial Public Class Form1
                         FTdistSave = FTdist
 
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -493,7 +518,7 @@ Partial Public Class Form1
                         FTdist = ETdist
                         FTdistSave = FTdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -524,7 +549,7 @@ Partial Public Class Form1
                             FTdist = ETdist
                             FTdistSave = FTdist
                             temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                            If ETdist > 0 Then
+                            If Len(Hex(ETdist)) - 2 > 0 Then
                                 temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                             Else
                                 temp1 = 0
@@ -546,7 +571,7 @@ Partial Public Class Form1
                             FTdist = ETdist
                             FTdistSave = FTdist
                             temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                            If ETdist > 0 Then
+                            If Len(Hex(ETdist)) - 2 > 0 Then
                                 temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                             Else
                                 temp1 = 0
@@ -567,7 +592,7 @@ Partial Public Class Form1
                         FTdist = ETdist
                         FTdistSave = FTdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -588,7 +613,7 @@ Partial Public Class Form1
                         FTdist = ETdist
                         FTdistSave = FTdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -610,7 +635,7 @@ Partial Public Class Form1
                         FTdistSave = FTdist
 
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -660,7 +685,7 @@ Partial Public Class Form1
                         FTdistSave = FTdist
 
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -704,7 +729,7 @@ Partial Public Class Form1
                         FTdistSave = FTdist
 
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -741,14 +766,6 @@ Partial Public Class Form1
             Else
                 MsgBox("enter distance in centimeters")
                 Exit Sub
-            End If
-
-            If TankDist = 1 Then
-                SAVEfeetE = feet
-            ElseIf TankDist = 2 Then
-                SAVEfeetF = feet
-            ElseIf TankDist = 3 Then
-                SAVEfeetT = feet
             End If
 
             ' In metric mode, feet holds metres and INCH holds centimetres. The total is built in
@@ -802,10 +819,13 @@ Partial Public Class Form1
 
             End If
             If TankDist = 1 Then
+                SAVEfeetE = feet
                 SAVEinchE = INCH
             ElseIf TankDist = 2 Then
+                SAVEfeetF = feet
                 SAVEinchF = INCH
             ElseIf TankDist = 3 Then
+                SAVEfeetT = feet
                 SAVEinchT = INCH
             End If
             ' The metric path uses the same coefficient sets and break points as the feet path,
@@ -821,6 +841,7 @@ Partial Public Class Form1
                             Else
                                 ETdist = (f2 * r0a) + r0b
                             End If
+                            If ETdist < 0 Then ETdist = 0
                             ETdistSave = ETdist
                             temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
                             ' As in the feet path, the high byte is taken only when the count has
@@ -842,9 +863,14 @@ Partial Public Class Form1
                             Else
                                 ETdist = (f2 * r0a) + r0b
                             End If
+                            If ETdist < 0 Then ETdist = 0
                             ETdistSave = ETdist
                             temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                            temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                            If Len(Hex(ETdist)) - 2 > 0 Then
+                                temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                            Else
+                                temp1 = 0
+                            End If
                             PICbuf(1) = temp2
                             PICbuf(2) = temp1
                             ETdistF = 1
@@ -855,9 +881,14 @@ Partial Public Class Form1
                         Else
                             ETdist = f2 * f64c + f64d
                         End If
+                        If ETdist < 0 Then ETdist = 0
                         ETdistSave = ETdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                        If Len(Hex(ETdist)) - 2 > 0 Then
+                            temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                        Else
+                            temp1 = 0
+                        End If
                         PICbuf(1) = temp2
                         PICbuf(2) = temp1
                         ETdistF = 1
@@ -871,7 +902,7 @@ Partial Public Class Form1
                         If ETdist < 0 Then ETdist = 0
                         ETdistSave = ETdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -886,9 +917,14 @@ Partial Public Class Form1
                         Else
                             ETdist = f2 * f80c + f80d
                         End If
+                        If ETdist < 0 Then ETdist = 0
                         ETdistSave = ETdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                        If Len(Hex(ETdist)) - 2 > 0 Then
+                            temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                        Else
+                            temp1 = 0
+                        End If
                         PICbuf(1) = temp2
                         PICbuf(2) = temp1
                         ETdistF = 1
@@ -920,9 +956,14 @@ Partial Public Class Form1
                         Else
                             ETdist = f2 * f52c + f52d
                         End If
+                        If ETdist < 0 Then ETdist = 0
                         ETdistSave = ETdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                        If Len(Hex(ETdist)) - 2 > 0 Then
+                            temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                        Else
+                            temp1 = 0
+                        End If
                         PICbuf(1) = temp2
                         PICbuf(2) = temp1
                         ETdistF = 1
@@ -933,6 +974,7 @@ Partial Public Class Form1
                         Else
                             ETdist = f2 * f45c + f45d
                         End If
+                        If ETdist < 0 Then ETdist = 0
                         ETdistSave = ETdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
                         If Len(Hex(ETdist)) - 2 > 0 Then
@@ -952,9 +994,14 @@ Partial Public Class Form1
                         Else
                             ETdist = f2 * f25c + f25d
                         End If
+                        If ETdist < 0 Then ETdist = 0
                         ETdistSave = ETdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                        If Len(Hex(ETdist)) - 2 > 0 Then
+                            temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
+                        Else
+                            temp1 = 0
+                        End If
                         PICbuf(1) = temp2
                         PICbuf(2) = temp1
                         ETdistF = 1
@@ -1004,7 +1051,7 @@ Partial Public Class Form1
                             FTdistSave = FTdist
                             temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
 
-                            If ETdist > 0 Then
+                            If Len(Hex(ETdist)) - 2 > 0 Then
                                 temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                             Else
                                 temp1 = 0
@@ -1027,7 +1074,7 @@ Partial Public Class Form1
                         FTdistSave = FTdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
 
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -1048,7 +1095,7 @@ Partial Public Class Form1
                         FTdist = ETdist
                         FTdistSave = FTdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -1070,7 +1117,7 @@ Partial Public Class Form1
                         FTdist = ETdist
                         FTdistSave = FTdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -1114,7 +1161,7 @@ Partial Public Class Form1
                         FTdist = ETdist
                         FTdistSave = FTdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -1160,7 +1207,7 @@ Partial Public Class Form1
                         FTdistSave = FTdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
 
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -1217,7 +1264,7 @@ Partial Public Class Form1
                             FTdist = ETdist
                             FTdistSave = FTdist
                             temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                            If ETdist > 0 Then
+                            If Len(Hex(ETdist)) - 2 > 0 Then
                                 temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                             Else
                                 temp1 = 0
@@ -1241,7 +1288,7 @@ Partial Public Class Form1
                         FTdistSave = FTdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
 
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -1265,7 +1312,7 @@ Partial Public Class Form1
 
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
 
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -1287,7 +1334,7 @@ Partial Public Class Form1
                         FTdist = ETdist
                         FTdistSave = FTdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -1336,7 +1383,7 @@ Partial Public Class Form1
                         FTdistSave = FTdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
 
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0
@@ -1383,7 +1430,7 @@ Partial Public Class Form1
                         FTdistSave = FTdist
                         temp2 = Val("&H" & Microsoft.VisualBasic.Right(Hex(ETdist), 2))
 
-                        If ETdist > 0 Then
+                        If Len(Hex(ETdist)) - 2 > 0 Then
                             temp1 = Val("&H" & Microsoft.VisualBasic.Left(Hex(ETdist), Len(Hex(ETdist)) - 2))
                         Else
                             temp1 = 0

@@ -26,7 +26,7 @@ Partial Public Class Form1
                     ' Empty input or any answer other than 2, 3 or 4 exits with DiamFlag still 0
                     ' and the saved points untouched.
                     Dim vtest As Object = InputBox("valid diameters: 2,3,4 ", "Enter pipe diameter in inches")
-                    If vtest = "" Then GoTo timerus
+                    If vtest = "" OrElse Not IsNumeric(vtest) Then GoTo timerus
                     Select Case vtest
                         ' Choosing 2 inch does not assign selDia, so selDia keeps whatever value
                         ' it held before.
@@ -81,7 +81,7 @@ timerus:
             vtest = InputBox("", "Enter damping factor in range 1 to 255 (1 for damping off)")
             If vtest <> "" Then
                 ' The radar factor fits in one byte, so PICbuf(2) is always sent as 0.
-                If vtest >= 1 And vtest <= 255 Then
+                If IsNumeric(vtest) AndAlso (vtest >= 1 And vtest <= 255) Then
                     PICbuf(1) = vtest
                     PICbuf(2) = 0
                     AverageFlag = 1
@@ -94,7 +94,7 @@ timerus:
             vtest = InputBox("", "Enter damping factor in range 1 to 255 (1 for damping off)")
             If vtest <> "" Then
                 ' The ultrasonic limit is 200 even though the prompt says 255.
-                If vtest >= 1 And vtest <= 200 Then
+                If IsNumeric(vtest) AndAlso (vtest >= 1 And vtest <= 200) Then
                     ' Splits the factor into low and high bytes through its hex text. For example
                     ' 200 is "C8", so the low byte is 200 and the high byte is 0. No value up to
                     ' 200 needs more than two hex digits, so FAChigh always ends up 0.
@@ -160,6 +160,7 @@ timerus:
 
         ElseIf StartDataLink <> 0 Then
             MsgBox("start data link")
+            Exit Sub
         End If
 
         ' 1.5m and 90m IR, 0.5 and 10m BCP

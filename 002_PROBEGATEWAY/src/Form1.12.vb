@@ -119,10 +119,9 @@ Partial Public Class Form1
         Dim iResponse As Object
         Dim ss1 As Object
         iResponse = InputBox("", "Enter High ALARM ON POINT in inch or meter")
-        ' Cancel returns "", which skips the save. Text that is not a number makes the late-bound
-        ' ">= 0" test throw.
+        ' Cancel returns "", which skips the save. Text that is not a number also skips the save.
         If iResponse <> "" Then
-            If iResponse >= 0 Then
+            If IsNumeric(iResponse) AndAlso iResponse >= 0 Then
                 Label16.Text = iResponse
                 HHalarm(SelSID0) = iResponse
                 ss = locpath + "\um_PROBE\GatewayPC_NET\HH_DAT.txt"
@@ -151,7 +150,7 @@ Partial Public Class Form1
         ' The second prompt is independent, so cancelling the first still lets this one be saved.
         iResponse = InputBox("", "Enter High ALARM OFF POINT in inch or meter")
         If iResponse <> "" Then
-            If iResponse >= 0 Then
+            If IsNumeric(iResponse) AndAlso iResponse >= 0 Then
                 Label17.Text = iResponse
                 Halarm(SelSID0) = iResponse
                 ss1 = locpath + "\um_PROBE\GatewayPC_NET\H_DAT.txt"
@@ -185,7 +184,7 @@ Partial Public Class Form1
         Dim FF() As String
         iResponse = InputBox("", "Enter ALARM_2 Setpoint in inch or meter")
         If iResponse <> "" Then
-            If iResponse >= 0 Then
+            If IsNumeric(iResponse) AndAlso iResponse >= 0 Then
                 Label17.Text = iResponse
                 Halarm(SelSID0) = iResponse
 
@@ -209,7 +208,7 @@ Partial Public Class Form1
         Dim FF() As String
         iResponse = InputBox("", "Enter ALARM_1 Setpoint in inch or meter")
         If iResponse <> "" Then
-            If iResponse >= 0 Then
+            If IsNumeric(iResponse) AndAlso iResponse >= 0 Then
                 Label18.Text = iResponse
                 Lalarm(SelSID0) = iResponse
 
@@ -230,7 +229,7 @@ Partial Public Class Form1
         Dim FF() As String
         iResponse = InputBox("", "Enter Low ALARM ON POINT in inch or meter")
         If iResponse <> "" Then
-            If iResponse >= 0 Then
+            If IsNumeric(iResponse) AndAlso iResponse >= 0 Then
                 Label19.Text = iResponse
                 LLalarm(SelSID0) = iResponse
 
@@ -261,7 +260,7 @@ Partial Public Class Form1
         ' This writes the same Label18 and L_DAT.txt entry as Button17.
         iResponse = InputBox("", "Enter Low ALARM OFF POINT in inch or meter")
         If iResponse <> "" Then
-            If iResponse >= 0 Then
+            If IsNumeric(iResponse) AndAlso iResponse >= 0 Then
                 Label18.Text = iResponse
                 Lalarm(SelSID0) = iResponse
 
@@ -355,8 +354,8 @@ Partial Public Class Form1
     Private Sub DataLoggingFileFormatToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DataLoggingFileFormatToolStripMenuItem.Click
         Dim iResponse As Object
         iResponse = InputBox("", "Enter file format:1 for Excel, 0 for Text")
-        If iResponse <> "" Then
-            ' The value is stored as entered. Only a non-empty check is made, so it is not limited
+        If iResponse <> "" AndAlso IsNumeric(iResponse) Then
+            ' The value is stored as entered. Only a number check is made, so it is not limited
             ' to 0 or 1.
             TDformat = iResponse
         End If

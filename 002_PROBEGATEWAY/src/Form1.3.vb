@@ -48,10 +48,10 @@ Partial Public Class Form1
 
         Dim AllProcesses() As Process
         AllProcesses = Process.GetProcesses
-        ' Only entries 0 to 100 are checked; a shorter process list throws out of range, and the
-        ' empty Catch ends the scan there, as it does when a priority change is refused.
+        ' Every entry in the process list is checked; the empty Catch ends the scan when a
+        ' priority change is refused.
         Try
-            For i = 0 To 100
+            For i = 0 To AllProcesses.Length - 1
                 Dim foundSudoku As Boolean = AllProcesses(i).ProcessName = "probe_GatewayPC"
                 If foundSudoku = True Then
                     AllProcesses(i).PriorityClass = ProcessPriorityClass.High
@@ -270,15 +270,21 @@ Partial Public Class Form1
                     End If
                 Loop Until line = ""
                 SR.Close()
-                ' SensorNB is the index of the last entry: three IDs give 2, none gives -1.
+                ' SensorNB is the index of the last entry: three IDs give 2; with none, the
+                ' default ID 2 is used at index 0.
                 SensorNB = i - 1
+                If SensorNB < 0 Then
+                    SensTab(0) = 2
+                    SensorStatusForm.SENS_ID(0).Text = 2
+                    SensorNB = 0
+                End If
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
 
         Else                              'select sensorID for this session
             ' A new file holds only "2", which the reader above skips, so on the next start
-            ' SensorNB is -1 and SensTab(0) is not set from the file.
+            ' the reader falls back to the same default ID.
             SW = File.CreateText(locpath + "\um_PROBE\GatewayPC_NET/SelSID.txt")
             SW.WriteLine("2")
             SW.Close()

@@ -242,15 +242,15 @@ Partial Public Class Form1
     Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
         Dim N As Integer
         ' Indexed by port number; 1000 marks an absent port. This lists ports in numeric order, so
-        ' COM10 follows COM9. Port numbers must be 0..90 to fit the table.
-        Dim ComArry(0 To 90) As Integer
+        ' COM10 follows COM9. Port numbers must be 0..99 to fit the table.
+        Dim ComArry(0 To 99) As Integer
         Dim ComPort As String
         If PortB.Visible = False Then
             PortB.Visible = True
             For N = 0 To PortB.Items.Count - 1
                 PortB.Items.Clear()
             Next
-            For N = 0 To 90
+            For N = 0 To 99
                 ComArry(N) = 1000
             Next N
 
@@ -267,7 +267,7 @@ Partial Public Class Form1
                 End If
 
             Next
-            For N = 0 To 90
+            For N = 0 To 99
                 If ComArry(N) <> 1000 Then
                     PortB.Items.Add("com" & ComArry(N))
                 End If
@@ -309,8 +309,11 @@ Partial Public Class Form1
 
     End Sub
 
+    Private lastSerialError As SerialError
+
     Private Sub SerialPort1_ErrorReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialErrorReceivedEventArgs) Handles SerialPort1.ErrorReceived
         Try
+            lastSerialError = e.EventType
             Me.Invoke(srERROR)
 
         Catch ex As Exception
@@ -353,7 +356,7 @@ Partial Public Class Form1
 
     Public Sub error_thread()
 
-        Dim X As SerialError
+        Dim X As SerialError = lastSerialError
         Select Case X
             Case SerialError.Frame
                 MsgBox("Frame Error in data link")
@@ -544,8 +547,8 @@ Partial Public Class Form1
                 retscn = 0
                 DataReceived = 0
 
-                ' A first character below code 30 is treated as a reply frame and shown. Above 30
-                ' the buffer is discarded and polling continues.
+                ' A first character below code 30 is treated as a reply frame and shown. From 30
+                ' up the buffer is discarded and polling continues.
                 If InBuffer <> "" And AscW(Mid(InBuffer, 1, 1)) < 30 Then
 
                     UpdateScreen()
@@ -553,7 +556,7 @@ Partial Public Class Form1
                     bycnt = 0
                     Timeout = -1
                     SendNextReq()
-                ElseIf AscW(Mid(InBuffer, 1, 1)) > 30 Then
+                ElseIf AscW(Mid(InBuffer, 1, 1)) >= 30 Then
                     bycnt = 0
                     WorkBuff = ""
                     bycnt = 0

@@ -27,7 +27,7 @@ Partial Public Class Form1
                 MsgRet = InputBox("valid diameters: 2,3,4 ", "Enter pipe diameter in inches")
                 ' Cancel returns an empty string, and leaving here stops it from reaching the
                 ' numeric Case comparisons.
-                If MsgRet = "" Then 'workaround for clicking button "Cancel" in a dialog box
+                If MsgRet = "" OrElse Not IsNumeric(MsgRet) Then 'workaround for clicking button "Cancel" in a dialog box
                     Exit Sub
                 End If
                 Select Case MsgRet
@@ -83,7 +83,7 @@ Partial Public Class Form1
         If Radar = 1 And rPIPE.Checked = True Then
             DiamFlag = 0
             MsgRet = InputBox("valid diameters: 2,3,4 ", "Enter pipe diameter in inches")
-            If MsgRet = "" Then 'workaround for clicking button "Cancel" in a dialog box
+            If MsgRet = "" OrElse Not IsNumeric(MsgRet) Then 'workaround for clicking button "Cancel" in a dialog box
                 Exit Sub
             End If
             Select Case MsgRet

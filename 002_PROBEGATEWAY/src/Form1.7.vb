@@ -184,9 +184,9 @@ Partial Public Class Form1
         Dim fname, Ftxt, fname1 As String
         Dim pos1 As Integer
         Dim pos2 As Byte
-        If Text3.Text <> "" Then
+        If IsNumeric(Text3.Text) Then
             ' IDs below 2 and the ID 3 are refused here, and the panel simply closes without a
-            ' message. CInt throws if Text3 holds anything that is not a whole number.
+            ' message. Empty or non-numeric text gets "Select ID ?" below.
             If (CInt(Text3.Text) >= 2) And (CInt(Text3.Text) <> 3) Then
                 If addsensorF = 1 Then
                     Dim pos3 As Integer = 0
@@ -230,9 +230,9 @@ Partial Public Class Form1
                         Catch ex As System.Exception
                             MsgBox(ex.ToString)
                         End Try
-                        ' SensorNB is decremented before the rewrite, so writing 0 To SensorNB
-                        ' covers exactly the remaining items.
-                        SensorNB = SensorNB - 1
+                        ' SensorNB is set to the last remaining index before the rewrite, so writing
+                        ' 0 To SensorNB covers exactly the remaining items.
+                        SensorNB = List1.Items.Count - 1
                         Try
                             SW = System.IO.File.CreateText(locpath & "\um_PROBE\GatewayPC_NET/SelSID.txt")
                             For pos1 = 0 To SensorNB

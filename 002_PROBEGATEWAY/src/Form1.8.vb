@@ -12,7 +12,7 @@ Partial Public Class Form1
             DiamFlag = 0
             a = InputBox("", "Enter loss of echo time in range 0 to 4 (minutes)", "")
             If a = "" Then Exit Sub
-            If (a >= 0) And (a <= 4) Then
+            If IsNumeric(a) AndAlso ((a >= 0) And (a <= 4)) Then
                 ' Minutes are sent in fiftieths. 4 minutes gives 200, so the value fits in one
                 ' byte and the second byte is 0.
                 a = a * 50 ' 1 = 1/50 of minute
@@ -28,7 +28,7 @@ Partial Public Class Form1
             DiamFlag = 0
             a = InputBox("", "Enter loss of echo time in range 0 to 3 (minutes)", "")
             If a = "" Then Exit Sub
-            If (a >= 0) And (a <= 3) Then
+            If IsNumeric(a) AndAlso ((a >= 0) And (a <= 3)) Then
                 ' Radar counts in eightieths of a minute. The 3 minute limit gives 240, which
                 ' still fits in one byte.
                 a = a * 80 ' 1 = 1/80 of minute
@@ -75,7 +75,7 @@ Partial Public Class Form1
             End If
             a = InputBox("", "Select Burst in range 3 to 250 " & b, "")
             If a = "" Then Exit Sub
-            If (3 <= a) And (a <= 250) Then
+            If IsNumeric(a) AndAlso ((3 <= a) And (a <= 250)) Then
                 PICbuf(1) = a
                 PICbuf(2) = 0
                 Selectburst = 1
@@ -93,7 +93,7 @@ Partial Public Class Form1
             a = InputBox("", "Select Filter Width in range 1 to 10 (1 = 4 inches)", "")
             ' Empty input falls through and does nothing.
             If a = "" Then
-            ElseIf (1 <= a) And (a <= 10) Then
+            ElseIf IsNumeric(a) AndAlso ((1 <= a) And (a <= 10)) Then
                 PICbuf(1) = a
                 PICbuf(2) = 0
                 Selectfilter = 1
@@ -135,7 +135,7 @@ Partial Public Class Form1
             If Radar = 1 Then
                 DiamFlag = 0
                 a = InputBox("", "Enter damping/averaging number (positive integer)", "")
-                If a <> "" Then
+                If a <> "" AndAlso IsNumeric(a) Then
                     ' Zero and one are raised to 2 before the split, so the smallest value sent is
                     ' 2.
                     If (a = 0) Or (a = 1) Then
@@ -164,7 +164,7 @@ Partial Public Class Form1
             ElseIf Radar = 0 Then
                 a = InputBox("", "Enter damping time in range 2 to 200 (1~3sec)", "")
                 If a <> "" Then
-                    If (a > 0) And (a <= 200) Then
+                    If IsNumeric(a) AndAlso ((a >= 2) And (a <= 200)) Then
                         ' The accepted range tops out at 200 (hex C8), so FAChigh stays 0 here.
                         ' The split only matters for values over 255.
                         FAClow = Val("&H" & Microsoft.VisualBasic.Right(Hex(a), 2))
@@ -253,7 +253,7 @@ Partial Public Class Form1
         Dim a As Object
         a = InputBox("", "Enter dielectric constant from 1 to 10, step 1", "")
         If a = "" Then Exit Sub
-        If (a <= 10) And (a >= 1) Then
+        If IsNumeric(a) AndAlso ((a <= 10) And (a >= 1)) Then
             OIL_VAL = a
             Label15.Text = "current dielectric constant= " & Format(OIL_VAL, "0.000")
             ' Stored as the square root times 1000, which oilcon_Click squares back for display.
@@ -297,7 +297,7 @@ Partial Public Class Form1
             a = InputBox("", "Enter delay time in range from 3 to 200", "")
             If a = "" Then Exit Sub
             ' The check accepts 1 to 200.
-            If (1 <= a) And (a <= 200) Then
+            If IsNumeric(a) AndAlso ((1 <= a) And (a <= 200)) Then
                 PICbuf(1) = a
                 PICbuf(2) = 0
                 oil_tuning = 1

@@ -40,9 +40,9 @@ Partial Public Class Form1
                 SensorSt.Enabled = False
                 List1.Visible = False
                 atmp = InputBox("", "Enter scan time in sec (min 5s, default=20s)")
-                If atmp = "" Then
+                If atmp = "" OrElse Not IsNumeric(atmp) Then
                     autoscanTM = 20
-                ElseIf atmp < 10 Then
+                ElseIf atmp < 5 Then
                     autoscanTM = 5
                 Else
                     ' The count is Timer1's ticks, one a second, as the tank farm's Auto Scan sets it:
@@ -161,6 +161,8 @@ Partial Public Class Form1
             mes = InputBox("", "Enter value: 0 to 6 or 40")
 
             If mes = "" Then
+            ElseIf Not IsNumeric(mes) Then
+                MsgBox("Wrong data")
             ElseIf (0 <= mes) And (mes <= 6) Then
                 If mes <> 0 Then
                     ' Values 1 to 6 are sent shifted by 6 (1 sends 7, 6 sends 12); 0 is sent as 0.
@@ -347,9 +349,9 @@ Partial Public Class Form1
 
             ' An empty entry cancels without sending anything.
             If mes = "" Then
-            ElseIf (0 <= mes) And (mes <= 1) Then
+            ElseIf IsNumeric(mes) AndAlso ((0 <= mes) And (mes <= 1)) Then
 
-                PICbuf(1) = 0
+                PICbuf(1) = mes
 
                 PICbuf(2) = 0
 
@@ -436,7 +438,7 @@ Partial Public Class Form1
             If Strings.Left(d, 1) = "+" Then
                 i = Strings.Right(d, Len(d) - 1)
                 ' The check accepts 0 as well, although the prompt asks for 1 to 50.
-                If (0 <= i) And (i <= 50) Then
+                If IsNumeric(i) AndAlso ((0 <= i) And (i <= 50)) Then
                     ' A plus sign sets the base &HC0 and a minus sign &H80, so "+4" sends &HC4
                     ' (196) and "-6" sends &H86 (134); +50 gives &HF2, which still fits in a byte.
                     PICbuf(1) = &HC0 + i
@@ -447,7 +449,7 @@ Partial Public Class Form1
                 End If
             ElseIf Strings.Left(d, 1) = "-" Then
                 i = Strings.Right(d, Len(d) - 1)
-                If (0 <= i) And (i <= 50) Then
+                If IsNumeric(i) AndAlso ((0 <= i) And (i <= 50)) Then
                     PICbuf(1) = &H80 + i
                     PICbuf(2) = 0
                     DAC_flag = 1

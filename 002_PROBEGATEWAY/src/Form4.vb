@@ -15,6 +15,7 @@ Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.Event
         selfile = Dir1.FileName
 
         If selfile IsNot Nothing Then
+            If sr IsNot Nothing Then sr.Close()
             sr = New System.IO.StreamReader(selfile)
             flength = FileLen(selfile)
         Else
@@ -30,6 +31,7 @@ End Sub
 Private Sub Form4_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     ' Stopping the timer first keeps a late tick from resending once the dialog closes.
     Timer1.Enabled = False
+    If sr IsNot Nothing Then sr.Close()
     Form1.s_download.Checked = False
     Application.DoEvents()
 End Sub

@@ -17,12 +17,12 @@ Public Class MINI_MAIN
         ' folder holds it.
         FileToOpen = Dir("C:\Program Files\Accessories\wordpad.exe")
         If FileToOpen <> "" Then
-            help = Dir(locpath & "\UM_PROBE\GatewayPC_NET\PROBE_HELP.LST")
+            help = locpath & "\UM_PROBE\GatewayPC_NET\PROBE_HELP.LST"
             Dim myProcess = Process.Start("C:\Program Files\Accessories\wordpad.exe", help)
         Else
             FileToOpen = Dir("C:\Program Files\windows nt\Accessories\wordpad.exe")
             If FileToOpen <> "" Then
-                help = Dir(locpath & "\UM_PROBE\GatewayPC_NET\PROBE_HELP.LST")
+                help = locpath & "\UM_PROBE\GatewayPC_NET\PROBE_HELP.LST"
                 Dim myProcess = Process.Start("C:\Program Files\windows nt\Accessories\wordpad.exe ", help)
             ElseIf FileToOpen = "" Then
                 MsgBox("Error to find Wordpad, use WORDPAD to open  C:\LEVEL\UM_PROBE\GatewayPC_NET\PROBE_HELP.LST")
@@ -75,12 +75,12 @@ Public Class MINI_MAIN
             ' DiamFlag is cleared before the prompt, so it stays 0 even when the operator cancels.
             DiamFlag = 0
             Dim lofetime
-            ' The reply is a string compared as a number, so text that is not numeric raises an
-            ' exception at the range check instead of showing the out-of-range message.
+            ' The reply is a string compared as a number, so text that is not numeric is
+            ' rejected with the out-of-range message.
             lofetime = InputBox("", "Enter loss of echo time in range 1 to 4 (minutes)")
             If lofetime = "" Then
                 ' Do nothing
-            ElseIf lofetime >= 1 And lofetime <= 4 Then
+            ElseIf IsNumeric(lofetime) AndAlso (lofetime >= 1 And lofetime <= 4) Then
                 ' The minutes are multiplied by 50 before going into PICbuf(1), so 3 gives 150 and
                 ' 4 gives 200. A decimal such as 2.5 passes the range check and gives 125.
                 lofetime = lofetime * 50
@@ -143,7 +143,7 @@ Public Class MINI_MAIN
                 damping = InputBox("", "Enter damping factor in range 2 to 255 sec")
                 If damping <> "" Then
                     ' Radar damping is written whole into PICbuf(1), and PICbuf(2) stays 0.
-                    If damping >= 2 And damping <= 255 Then
+                    If IsNumeric(damping) AndAlso (damping >= 2 And damping <= 255) Then
                         PICbuf(1) = damping
                         PICbuf(2) = 0
                         AverageFlag = 1
@@ -155,10 +155,10 @@ Public Class MINI_MAIN
                 Dim damping
                 damping = InputBox("", "Enter damping time in range 2 to 200 (1~3sec)")
                 If damping <> "" Then
-                    If damping > 0 And damping <= 200 Then
+                    If IsNumeric(damping) AndAlso (damping >= 2 And damping <= 200) Then
                         ' The value is split into low and high bytes through its hex text. For
                         ' example, 200 is C8, so FAClow is 200 and FAChigh is 0. Within the
-                        ' accepted range of 1 to 200, FAChigh is always 0.
+                        ' accepted range of 2 to 200, FAChigh is always 0.
                         FAClow = Val("&H" & (Microsoft.VisualBasic.Right(Hex(damping), 2)))
                         If Len(Hex(damping)) > 2 Then
                             FAChigh = Val("&H" & (Microsoft.VisualBasic.Left(Hex(damping), Len(Hex(damping)) - 2)))
@@ -199,7 +199,7 @@ Public Class MINI_MAIN
             setpoint = InputBox("", "Enter Relay On Setpoint (5%-100% of Span)")
             If setpoint = "" Then
                 ' Do nothing
-            ElseIf setpoint >= 5 And setpoint <= 100 Then
+            ElseIf IsNumeric(setpoint) AndAlso (setpoint >= 5 And setpoint <= 100) Then
                 PICbuf(1) = setpoint
                 PICbuf(2) = 0
                 setpointFlag = 1

@@ -96,8 +96,8 @@ Module Module1
                 Case 15
                     If Radar = 1 Then 'radar
                         przeg1 = (B2I(AscW(Mid(WorkBuff, 4, 1)), AscW(Mid(WorkBuff, 5, 1))))
-                        modbFP = cl2
                     End If
+                    modbFP = cl2
                 Case 16
                     ' znak1 and znak2 are sign flags: 0 keeps rb and r0b positive, and any other
                     ' value negates them.
@@ -198,7 +198,7 @@ Module Module1
             If myrecord = -1 Then MsgBox("tank data error, restart application")
             ' Only the selected sensor updates the screen; replies from other sensors are matched
             ' but otherwise ignored.
-            If SelSID0 = SensorID Then 'newFHB
+            If SelSID0 = SensorID AndAlso myrecord <> -1 Then 'newFHB
                 'UPLOADING CALIBRATIONS DATA
                 'LOADING NEW VALUES TO DATABASE
                 SenFrq = Sensordb(myrecord, 1)
@@ -364,8 +364,8 @@ Module Module1
                 End Select
 
                 ' The result is treated as inches: 100 gives 8 ft 4 in and 2.54 m.
-                INCH = CTdisp - (CTdisp \ 12) * 12
-                feet = CTdisp \ 12
+                INCH = CTdisp - (Int(CTdisp) \ 12) * 12
+                feet = Int(CTdisp) \ 12
                 savmetr = CTdisp * 2.54 / 100
                 ' A zero or negative result is not stored, so the row keeps the last positive
                 ' level.

@@ -396,6 +396,7 @@ Partial Module Module1
                         If cnt < 500 Then
                         ElseIf cnt < 2500 Then
                             loc1 = loc - 30
+                            If loc1 < 0 Then loc1 = 0
                             loc2 = loc + 30
                             For ind = loc1 To loc2
                                 If ProfTab(ind) > ProfTab(loc) Then

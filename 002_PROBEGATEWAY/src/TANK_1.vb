@@ -95,10 +95,10 @@ Public Class TANK_1
 
                 ' Only the two characters after "=" are read as the tank id, matching the "  ID="
                 ' lines that Button2_Click_1 appends to TNK_IDX.TXT. Ids are therefore expected to
-                ' be at most two characters. Entries without "=" are skipped.
+                ' be at most two characters. Entries without "=" or without a numeric id are skipped.
                 v1a = InStr(1, CUSTOM_TANKS.items(i0).Controls(4).Text, "=")
 
-                If v1a <> 0 Then
+                If v1a <> 0 AndAlso IsNumeric(Mid(CUSTOM_TANKS.items(i0).Controls(4).Text, v1a + 1, 2)) Then
 
                     v14 = CSng(Mid(CUSTOM_TANKS.items(i0).Controls(4).Text, v1a + 1, 2))
 
@@ -441,8 +441,10 @@ Public Class TANK_1
                                 ' becomes about 999.55). The reverse factors are 3.28084 and
                                 ' 0.062427. A T_U value matching no case leaves v12, v13 and v15
                                 ' at 0, so volume and mass come out 0. These parses sit outside
-                                ' the Try, so T_U, T_H, T_D and T_DENSITY must hold numbers.
-                                If SIUNITS = 1 And Convert.ToSingle(T_U.Text) = 0 Then
+                                ' the Try and are skipped unless T_U, T_H, T_D and T_DENSITY hold
+                                ' numbers.
+                                If Not (IsNumeric(T_U.Text) And IsNumeric(T_H.Text) And IsNumeric(T_D.Text) And IsNumeric(T_DENSITY.Text)) Then
+                                ElseIf SIUNITS = 1 And Convert.ToSingle(T_U.Text) = 0 Then
 
                                     v12 = Convert.ToSingle(T_H.Text) * 0.3048
                                     v13 = Convert.ToSingle(T_D.Text) * 0.3048

@@ -53,10 +53,10 @@ Public Class TANK_6
                 strArray(6) = T_DENSITY.Text
 
                 path = locpath & "\um_PROBE\GatewayPC_NET\" & T_NAME.Text & ".txt"
-                System.IO.File.WriteAllLines(path, strArray)
-                ' CInt throws on a non-numeric ID or units flag, and by then the tank file is
-                ' already written.
+                ' The ID is converted before the tank file is written. CInt throws on a
+                ' non-numeric units flag, and by then the tank file is already written.
                 tankid = CInt(strArray(1))
+                System.IO.File.WriteAllLines(path, strArray)
                 ' Each new tank appends one line "name  ID=n" to TNK_IDX.TXT.
                 path = locpath & "\um_PROBE\GatewayPC_NET\TNK_IDX.txt"
                 SW = System.IO.File.AppendText(path)
@@ -171,9 +171,9 @@ Public Class TANK_6
                 ' after "=".
                 PKT = InStr(1, CUSTOM_TANKS.items(J).Controls.Item(4).Text, "=")
 
-                If PKT <> 0 Then
+                If PKT <> 0 AndAlso IsNumeric(Mid(CUSTOM_TANKS.items(J).Controls.Item(4).Text, PKT + 1, 2)) Then
                     ' Only the two characters after "=" are read, so IDs are matched as at most
-                    ' two digits. CSng throws if those characters are not numeric.
+                    ' two digits. Entries whose two characters are not numeric are skipped.
                     rPKT = CSng(Mid(CUSTOM_TANKS.items(J).Controls.Item(4).Text, PKT + 1, 2))
 
                     If T_ID.Text <> "" Then
@@ -477,9 +477,10 @@ Public Class TANK_6
                                 ' 0.3048 and lb/ft³ become kg/m³ by 16.01846. The reverse uses
                                 ' 3.28084 and 0.062427. When none of the three cases holds, TD and
                                 ' Density keep their earlier values. These conversions sit outside
-                                ' the Try, so T_U, T_H, T_D and T_DENSITY must parse as numbers in
-                                ' the current culture.
-                                If SIUNITS = 1 And Convert.ToSingle(T_U.Text) = 0 Then
+                                ' the Try and are skipped unless T_U, T_H, T_D and T_DENSITY hold
+                                ' numbers.
+                                If Not (IsNumeric(T_U.Text) And IsNumeric(T_H.Text) And IsNumeric(T_D.Text) And IsNumeric(T_DENSITY.Text)) Then
+                                ElseIf SIUNITS = 1 And Convert.ToSingle(T_U.Text) = 0 Then
                                     ' METRY
 
                                     TH = Convert.ToSingle(T_H.Text) * 0.3048
@@ -613,7 +614,7 @@ Public Class TANK_6
     ''' TANK6_FL returns to 0 only here.
     ''' </summary>
     Private Sub TANK_6_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Timer1.Enabled = True
+        Timer1.Enabled = False
         TANK6_FL = 0
     End Sub
 

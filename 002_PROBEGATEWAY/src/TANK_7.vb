@@ -210,12 +210,12 @@ Public Class TANK_7
 
 
         ' Does nothing unless MODINI is 1. Each of the 20 CUSTOM_TANKS items whose Controls(4)
-        ' text contains '=' is checked; the two characters after '=' are its tank ID, which is
-        ' matched against T_ID.
+        ' text contains '=' followed by a number is checked; the two characters after '=' are its
+        ' tank ID, which is matched against T_ID.
         If MODINI = 1 Then
             For C6 = 1 To 20
                 Q3 = InStr(1, CUSTOM_TANKS.items(C6).Controls(4).Text, "=")
-                If Q3 <> 0 Then
+                If Q3 <> 0 AndAlso IsNumeric(Mid(CUSTOM_TANKS.items(C6).Controls(4).Text, Q3 + 1, 2)) Then
                     TID = CSng(Mid(CUSTOM_TANKS.items(C6).Controls(4).Text, Q3 + 1, 2))
                     If T_ID.Text <> "" Then
                         If T_ID.Text <> "" And T_ID.Text = TID Then
@@ -498,9 +498,10 @@ Public Class TANK_7
                                 ' data was entered in; both use 1 for SI and 0 otherwise. Feet
                                 ' become meters by 0.3048 and lb/ft³ become kg/m³ by 16.01846; the
                                 ' reverse factors are 3.28084 and 0.062427. These conversions sit
-                                ' outside the Try, so T_U, T_H, T_D and T_DENSITY must hold
-                                ' numbers.
-                                If (SIUNITS = 1) And (Convert.ToSingle(T_U.Text) = 0) Then
+                                ' outside the Try and are skipped unless T_U, T_H, T_D and
+                                ' T_DENSITY hold numbers.
+                                If Not (IsNumeric(T_U.Text) And IsNumeric(T_H.Text) And IsNumeric(T_D.Text) And IsNumeric(T_DENSITY.Text)) Then
+                                ElseIf (SIUNITS = 1) And (Convert.ToSingle(T_U.Text) = 0) Then
                                     WYSF = Convert.ToSingle(T_H.Text) * 0.3048
                                     DIAMETER = Convert.ToSingle(T_D.Text) * 0.3048
                                     DENSITY_Q = Convert.ToSingle(T_DENSITY.Text) * 16.01846
@@ -609,7 +610,7 @@ Public Class TANK_7
     End Sub
 
     Private Sub TANK_7_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Timer1.Enabled = True
+        Timer1.Enabled = False
         TANK7_FL = 0
 
 

@@ -57,10 +57,10 @@ Public Class TANK_8
         ' shown and copies them to the matching overview entry.
         If MODINI = 1 Then
             ' Scans overview slots 1 to 20. Each slot's control 4 holds text with "=" followed by
-            ' a two-character tank ID. Slots without "=" are skipped.
+            ' a two-character tank ID. Slots without "=" or without a numeric ID are skipped.
             For i = 1 To 20    'TANK selection step 1
                 ml = InStr(1, CUSTOM_TANKS.items(i).Controls.Item(4).Text, "=")
-                If ml <> 0 Then
+                If ml <> 0 AndAlso IsNumeric(Mid(CUSTOM_TANKS.items(i).Controls.Item(4).Text, ml + 1, 2)) Then
                     W_TRENDED = CSng(Mid(CUSTOM_TANKS.items(i).Controls.Item(4).Text, ml + 1, 2))
                     If T_ID.Text <> "" Then
                         If T_ID.Text <> "" And T_ID.Text = W_TRENDED Then  'we know the custom tank ID
@@ -369,9 +369,10 @@ Public Class TANK_8
                                 ' (T_U) into the display units (SIUNITS). 0.3048 converts feet to
                                 ' meters, 16.01846 converts lb/ft³ to kg/m³, 3.28084 converts
                                 ' meters to feet, and 0.062427 converts kg/m³ to lb/ft³. If T_U is
-                                ' neither 0 nor 1 and differs from SIUNITS, all five values stay
-                                ' 0.
-                                If SIUNITS = 1 And Convert.ToSingle(T_U.Text) = 0 Then
+                                ' neither 0 nor 1 and differs from SIUNITS, or a box does not hold
+                                ' a number, all five values stay 0.
+                                If Not (IsNumeric(T_U.Text) And IsNumeric(T_H.Text) And IsNumeric(T_H_2.Text) And IsNumeric(T_D.Text) And IsNumeric(T_W.Text) And IsNumeric(T_DENSITY.Text)) Then
+                                ElseIf SIUNITS = 1 And Convert.ToSingle(T_U.Text) = 0 Then
                                     h_l = Convert.ToSingle(T_H.Text) * 0.3048
                                     h_f = Convert.ToSingle(T_H_2.Text) * 0.3048
                                     qf = Convert.ToSingle(T_D.Text) * 0.3048
@@ -451,8 +452,8 @@ Public Class TANK_8
                                     End If
                                 End If
                                 ' Volume is computed only when both cone height and length are
-                                ' nonzero. Otherwise VMETER and QMASS keep their previous text.
-                                If Convert.ToSingle(T_H_2.Text) <> 0 And Convert.ToSingle(T_D.Text) <> 0 Then  'cylindrical shapes
+                                ' nonzero numbers. Otherwise VMETER and QMASS keep their previous text.
+                                If IsNumeric(T_H_2.Text) AndAlso IsNumeric(T_D.Text) AndAlso (Convert.ToSingle(T_H_2.Text) <> 0 And Convert.ToSingle(T_D.Text) <> 0) Then  'cylindrical shapes
 
                                     ' Within the cone, the cross-section grows with the square of
                                     ' the fill fraction. Volume is one third of length × width ×
@@ -680,7 +681,7 @@ Public Class TANK_8
     End Sub
 
     Private Sub TANK_8_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Timer1.Enabled = True
+        Timer1.Enabled = False
         ' Clears the open marker set on load.
         TANK8_FL = 0
 

@@ -353,8 +353,8 @@ Partial Public Class CUSTOM_TANKS
                 ' with this button.
                 Form1.auto_scan_Click(0, e)
                 nn = InputBox("", "Enter scan time in sec (min 5s, default=10s)")
-                ' An empty entry gives 5 s, and values below 5 are raised to 5.
-                If nn = "" Then
+                ' An empty or non-numeric entry gives 5 s, and values below 5 are raised to 5.
+                If nn = "" OrElse Not IsNumeric(nn) Then
                     autoscanTM = 5
                     nn = 5
                 ElseIf nn < 5 Then

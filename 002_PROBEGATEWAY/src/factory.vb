@@ -14,7 +14,7 @@ Public Class factory
         Dim count As Object
         If StartDataLink = 0 Then
             If sender Is Button1 Then count = TextBox1.Text Else count = TextBox2.Text
-            If count >= 0 And count <= 65535 Then
+            If IsNumeric(count) AndAlso (count >= 0 And count <= 65535) Then
                 PICbuf(1) = count Mod 256
                 PICbuf(2) = count \ 256
                 If sender Is Button1 Then DAC20calib = 1 Else DAC4calib = 1
@@ -40,7 +40,7 @@ Public Class factory
     ' Frame7 SEND: Ntemp Transducer value.
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         If StartDataLink = 0 And Radar = 0 Then
-            If TextBox3.Text >= 0 And TextBox3.Text <= 65535 Then
+            If IsNumeric(TextBox3.Text) AndAlso (TextBox3.Text >= 0 And TextBox3.Text <= 65535) Then
                 TNtempV = TextBox3.Text
                 PICbuf(1) = TNtempV Mod 256
                 PICbuf(2) = TNtempV \ 256

@@ -244,8 +244,8 @@ Public Class Form3
             End Select
             ' Inches are split into feet and a remainder. For example, 30 inches gives 2 feet and
             ' 6.0 inches.
-            inchPart = dist - (dist \ 12) * 12
-            footPart = (dist \ 12)
+            inchPart = dist - (Int(dist) \ 12) * 12
+            footPart = (Int(dist) \ 12)
             ' savmetr is read right after this call, so each FEETO call must stay directly before
             ' the label that shows its metre value.
             FEETO(dist)
@@ -256,12 +256,12 @@ Public Class Form3
                 distMin = 0
                 distMax = 0
             End If
-            inchPart = distMin - (distMin \ 12) * 12
-            footPart = (distMin \ 12)
+            inchPart = distMin - (Int(distMin) \ 12) * 12
+            footPart = (Int(distMin) \ 12)
             FEETO(distMin)
             Label2.Text = "WindowOutMin: " & Format(footPart, "0") & " feet " & Format(inchPart, "0.0") & " inches   " & Format(savmetr, "0.000") & " m "
-            inchPart = distMax - (distMax \ 12) * 12
-            footPart = (distMax \ 12)
+            inchPart = distMax - (Int(distMax) \ 12) * 12
+            footPart = (Int(distMax) \ 12)
             FEETO(distMax)
             Label3.Text = "WindowOutMax: " & Format(footPart, "0") & " feet " & Format(inchPart, "0.0") & " inches   " & Format(savmetr, "0.000") & " m "
 
@@ -278,28 +278,28 @@ Public Class Form3
                     dist = Math.Abs((markerD - rb) / ra)
                     distMin = Math.Abs((WindowOutTimer - rb) / ra)
                     distMax = Math.Abs((WindowOutTimerM - rb) / ra)
-                    inchPart = dist - (dist \ 12) * 12
-                    footPart = (dist \ 12)
+                    inchPart = dist - (Int(dist) \ 12) * 12
+                    footPart = (Int(dist) \ 12)
                     FEETO(dist)
                     Label1.Text = "distance to selected point = " & Format(footPart, "0") & " feet " & Format(inchPart, "0.0") & " inches   " & Format(savmetr, "0.000") & " m "
                     If WindowOutTimer = 0 Or WindowOutTimerM = 0 Then
                         distMin = 0
                         distMax = 0
                     End If
-                    inchPart = distMin - (distMin \ 12) * 12
-                    footPart = (distMin \ 12)
+                    inchPart = distMin - (Int(distMin) \ 12) * 12
+                    footPart = (Int(distMin) \ 12)
                     FEETO(distMin)
                     Label2.Text = "WindowOutMin: " & Format(footPart, "0") & " feet " & Format(inchPart, "0.0") & " inches   " & Format(savmetr, "0.000") & " m "
-                    inchPart = distMax - (distMax \ 12) * 12
-                    footPart = (distMax \ 12)
+                    inchPart = distMax - (Int(distMax) \ 12) * 12
+                    footPart = (Int(distMax) \ 12)
                     FEETO(distMax)
                     Label3.Text = "WindowOutMax: " & Format(footPart, "0") & " feet " & Format(inchPart, "0.0") & " inches   " & Format(savmetr, "0.000") & " m "
                 ElseIf markerD <= switchP And r1a <> 0 And markerD > switchP0 Then
                     dist = Math.Abs((markerD - r1b) / r1a)
                     distMin = Math.Abs((WindowOutTimer - r1b) / r1a)
                     distMax = Math.Abs((WindowOutTimerM - r1b) / r1a)
-                    inchPart = dist - (dist \ 12) * 12
-                    footPart = (dist \ 12)
+                    inchPart = dist - (Int(dist) \ 12) * 12
+                    footPart = (Int(dist) \ 12)
                     FEETO(dist)
                     Label1.Text = "distance to selected point = " & Format(footPart, "0") & " feet " & Format(inchPart, "0.0") & " inches   " & Format(savmetr, "0.000") & " m "
                     If WindowOutTimer = 0 Or WindowOutTimerM = 0 Then
@@ -308,32 +308,32 @@ Public Class Form3
 
 
                     End If
-                    inchPart = distMin - (distMin \ 12) * 12
-                    footPart = (distMin \ 12)
+                    inchPart = distMin - (Int(distMin) \ 12) * 12
+                    footPart = (Int(distMin) \ 12)
                     FEETO(distMin)
                     Label2.Text = "WindowOutMin: " & Format(footPart, "0") & " feet " & Format(inchPart, "0.0") & " inches   " & Format(savmetr, "0.000") & " m "
-                    inchPart = distMax - (distMax \ 12) * 12
-                    footPart = (distMax \ 12)
+                    inchPart = distMax - (Int(distMax) \ 12) * 12
+                    footPart = (Int(distMax) \ 12)
                     FEETO(distMax)
                     Label3.Text = "WindowOutMax: " & Format(footPart, "0") & " feet " & Format(inchPart, "0.0") & " inches   " & Format(savmetr, "0.000") & " m "
                 ElseIf markerD <= switchP0 And r0a <> 0 Then
                     dist = Math.Abs((markerD - r0b) / r0a)
                     distMin = Math.Abs((WindowOutTimer - r0b) / r0a)
                     distMax = Math.Abs((WindowOutTimerM - r0b) / r0a)
-                    inchPart = dist - (dist \ 12) * 12
-                    footPart = (dist \ 12)
+                    inchPart = dist - (Int(dist) \ 12) * 12
+                    footPart = (Int(dist) \ 12)
                     FEETO(dist)
                     Label1.Text = "distance to selected point = " & Format(footPart, "0") & " feet " & Format(inchPart, "0.0") & " inches   " & Format(savmetr, "0.000") & " m "
                     If WindowOutTimer = 0 Or WindowOutTimerM = 0 Then
                         distMin = 0
                         distMax = 0
                     End If
-                    inchPart = distMin - (distMin \ 12) * 12
-                    footPart = (distMin \ 12)
+                    inchPart = distMin - (Int(distMin) \ 12) * 12
+                    footPart = (Int(distMin) \ 12)
                     FEETO(distMin)
                     Label2.Text = "WindowOutMin: " & Format(footPart, "0") & " feet " & Format(inchPart, "0.0") & " inches   " & Format(savmetr, "0.000") & " m "
-                    inchPart = distMax - (distMax \ 12) * 12
-                    footPart = (distMax \ 12)
+                    inchPart = distMax - (Int(distMax) \ 12) * 12
+                    footPart = (Int(distMax) \ 12)
                     FEETO(distMax)
                     Label3.Text = "WindowOutMax: " & Format(footPart, "0") & " feet " & Format(inchPart, "0.0") & " inches   " & Format(savmetr, "0.000") & " m "
                 End If
@@ -344,20 +344,20 @@ Public Class Form3
                     dist = Math.Abs((markerD - rb) / ra)
                     distMin = Math.Abs((WindowOutTimer - rb) / ra)
                     distMax = Math.Abs((WindowOutTimerM - rb) / ra)
-                    inchPart = dist - (dist \ 12) * 12
-                    footPart = (dist \ 12)
+                    inchPart = dist - (Int(dist) \ 12) * 12
+                    footPart = (Int(dist) \ 12)
                     FEETO(dist)
                     Label1.Text = "distance to selected point = " & Format(footPart, "0") & " feet " & Format(inchPart, "0.0") & " inches   " & Format(savmetr, "0.000") & " m "
                     If WindowOutTimer = 0 Or WindowOutTimerM = 0 Then
                         distMin = 0
                         distMax = 0
                     End If
-                    inchPart = distMin - (distMin \ 12) * 12
-                    footPart = (distMin \ 12)
+                    inchPart = distMin - (Int(distMin) \ 12) * 12
+                    footPart = (Int(distMin) \ 12)
                     FEETO(distMin)
                     Label2.Text = "WindowOutMin: " & Format(footPart, "0") & " feet " & Format(inchPart, "0.0") & " inches   " & Format(savmetr, "0.000") & " m "
-                    inchPart = distMax - (distMax \ 12) * 12
-                    footPart = (distMax \ 12)
+                    inchPart = distMax - (Int(distMax) \ 12) * 12
+                    footPart = (Int(distMax) \ 12)
                     FEETO(distMax)
                     Label3.Text = "WindowOutMax: " & Format(footPart, "0") & " feet " & Format(inchPart, "0.0") & " inches   " & Format(savmetr, "0.000") & " m "
                 ElseIf markerD <= switchP And r0a <> 0 Then
@@ -365,20 +365,20 @@ Public Class Form3
                     distMin = Math.Abs((WindowOutTimer - rb) / ra)
                     distMax = Math.Abs((WindowOutTimerM - rb) / ra)
                     inchPart = dist
-                    inchPart = dist - (dist \ 12) * 12
-                    footPart = (dist \ 12)
+                    inchPart = dist - (Int(dist) \ 12) * 12
+                    footPart = (Int(dist) \ 12)
                     FEETO(dist)
                     Label1.Text = "distance to selected point = " & Format(footPart, "0") & " feet " & Format(inchPart, "0.0") & " inches   " & Format(savmetr, "0.000") & " m "
                     If WindowOutTimer = 0 Or WindowOutTimerM = 0 Then
                         distMin = 0
                         distMax = 0
                     End If
-                    inchPart = distMin - (distMin \ 12) * 12
-                    footPart = (distMin \ 12)
+                    inchPart = distMin - (Int(distMin) \ 12) * 12
+                    footPart = (Int(distMin) \ 12)
                     FEETO(distMin)
                     Label2.Text = "WindowOutMin: " & Format(footPart, "0") & " feet " & Format(inchPart, "0.0") & " inches   " & Format(savmetr, "0.000") & " m "
-                    inchPart = distMax - (distMax \ 12) * 12
-                    footPart = (distMax \ 12)
+                    inchPart = distMax - (Int(distMax) \ 12) * 12
+                    footPart = (Int(distMax) \ 12)
                     FEETO(distMax)
                     Label3.Text = "WindowOutMax: " & Format(footPart, "0") & " feet " & Format(inchPart, "0.0") & " inches   " & Format(savmetr, "0.000") & " m "
                 End If

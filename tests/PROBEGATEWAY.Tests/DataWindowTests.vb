@@ -90,6 +90,18 @@ Public Class DataWindowTests
                   c.SaveToFileToolStripMenuItem.PerformClick()
               End Sub, "Save")
         Assert.Contains("Serial Number = 120526789", File.ReadAllLines(csv))
+        ' A click on a distance switches the units for the next opening: the 20 mA distance in cm is 2.54 times the inches.
+        Dim inches = Val(Ui.Get(Function() c.FTD1.Text))
+        Ui.Do(Sub()
+                  Ui.Click(c.FTD1)
+                  c.Close()
+                  Forms.Form1.ToolStripMenuItem6.PerformClick()
+              End Sub)
+        c = Ui.Get(Function() Forms.Calibration_Data)
+        Dim cm = Ui.Get(Function() c.FTD1.Text)
+        Ui.Do(Sub() Ui.Click(c.FTD1))
+        Assert.EndsWith(" cm", cm)
+        Assert.InRange(Val(cm), inches * 2.54 - 0.2, inches * 2.54 + 0.2)
         Ui.Do(Sub() Forms.Form1.ToolStripMenuItem6.PerformClick())
     End Sub
 End Class

@@ -68,6 +68,9 @@ Public Class LinkTests
         Keypad("REMOVEID", "8", "OK")
         Assert.Equal({"4", "5", "6"}, File.ReadAllLines(listed))
         Assert.Equal(2, Ui.Seen.Count)
+        ' An ID that is not listed removes nothing.
+        Keypad("REMOVEID", "9", "OK")
+        Assert.Equal({"4", "5", "6"}, File.ReadAllLines(listed))
         Ui.Choose("4")
     End Sub
 
@@ -167,9 +170,11 @@ Public Class LinkTests
         Assert.True(Ui.Reaches(before, "cmd 61 V=1 P=1"))
         Ui.Do(Sub() Forms.Form1.Command17.PerformClick())
         Assert.False(Ui.Get(Function() Forms.Form1.Frame6.Visible))
-        Ui.Seen.Clear()
-        Ui.Do(Sub() Forms.Form1.lofeco.PerformClick(), "9")
-        Assert.Contains(Ui.Seen, Function(s) s.Contains("out of range"))
+        For Each typed In {"9", "x"}
+            Ui.Seen.Clear()
+            Ui.Do(Sub() Forms.Form1.lofeco.PerformClick(), typed)
+            Assert.Contains(Ui.Seen, Function(s) s.Contains("out of range"))
+        Next
     End Sub
 
     <Fact>
@@ -180,6 +185,10 @@ Public Class LinkTests
         Assert.True(Ui.WaitFor(Function() seen.Add(Module1.SelSID0) AndAlso seen.Count = 3 OrElse seen.Count = 3, 30))
         Ui.Do(Sub() Forms.Form1.auto_scan.PerformClick())
         Assert.Equal(0, Ui.Get(Function() Module1.autoscanF))
+        ' A time above the 5 s minimum is kept as entered.
+        Ui.Do(Sub() Forms.Form1.auto_scan.PerformClick(), "7")
+        Assert.Equal(7, Ui.Get(Function() Module1.autoscanTM))
+        Ui.Do(Sub() Forms.Form1.auto_scan.PerformClick())
     End Sub
 
     <Fact>

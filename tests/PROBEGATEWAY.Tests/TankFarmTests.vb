@@ -65,6 +65,8 @@ Public Class TankFarmTests
         Dim index = File.ReadAllLines(Folder & "TNK_IDX.txt")
         Dim shapes = {"TANK_1", "TANK_6", "TANK_7", "TANK_8"}
         Try
+            ' The link runs, so each window's timer works out the tank its ID names from the boxes as they are.
+            Ui.StartLink()
             OpenFarm()
             For n = 0 To 3
                 Dim shape = n
@@ -73,9 +75,17 @@ Public Class TankFarmTests
                           Dim buttons = {Forms.tanks.Button1, Forms.tanks.Button2, Forms.tanks.Button3, Forms.tanks.Button4}
                           buttons(shape).PerformClick()
                       End Sub)
+                ' The height box emptied for retyping while the ID names a listed tank.
+                Dim height = Ui.Get(Function() Field(Shown(), "T_H").Text)
+                Ui.Do(Sub()
+                          Field(Shown(), "T_ID").Text = "4"
+                          Field(Shown(), "T_H").Text = ""
+                      End Sub)
+                Threading.Thread.Sleep(2500)
                 Ui.Seen.Clear()
                 Ui.Do(Sub()
                           Dim w = Shown()
+                          Field(w, "T_H").Text = height
                           Assert.Equal(shapes(shape), w.Name)
                           Field(w, "T_NAME").Text = "New" & shape
                           Field(w, "T_ID").Text = CStr(7 + shape)

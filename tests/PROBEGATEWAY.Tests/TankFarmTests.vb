@@ -183,9 +183,9 @@ Public Class TankFarmTests
                   Forms.CUSTOM_TANKS.ListBox1.SelectedIndex = 0
                   Ui.Click(Forms.CUSTOM_TANKS.ListBox1)
               End Sub)
-        Assert.True(Ui.WaitFor(Function() Module1.SelSID0 = 4 AndAlso Forms.CUSTOM_TANKS.tbar(1).Level > 0, 20))
+        ' The bar follows the probe at once; the level text once Diesel's own window has worked it out.
+        Assert.True(Ui.WaitFor(Function() Module1.SelSID0 = 4 AndAlso Forms.CUSTOM_TANKS.tbar(1).Level > 0 AndAlso Forms.CUSTOM_TANKS.items(1).Controls(3).Text.Any(AddressOf Char.IsDigit), 20))
         Dim level = Ui.Get(Function() Forms.CUSTOM_TANKS.items(1).Controls(3).Text)
-        Assert.True(level.Any(AddressOf Char.IsDigit), level)
         Assert.True(Ui.Get(Function() Forms.CUSTOM_TANKS.items(1).Controls(1).Text).Any(AddressOf Char.IsDigit))
         Assert.True(Ui.WaitFor(Function() Forms.CUSTOM_TANKS.items(1).Controls(3).Text <> level, 20))
     End Sub

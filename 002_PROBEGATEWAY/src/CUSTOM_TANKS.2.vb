@@ -154,7 +154,7 @@ Partial Public Class CUSTOM_TANKS
         Dim DANE() As Object
         Dim PATH As Object
         Dim TIDX As Object
-        Dim tempchartohex As Object
+        Dim idxLength As Object
         Dim location As Object
 
 
@@ -168,10 +168,10 @@ Partial Public Class CUSTOM_TANKS
             TNAME = DANE(17)
 
             location = InStr(1, TIDX, "=")
-            tempchartohex = Len(TIDX)
+            idxLength = Len(TIDX)
             ' Everything after "=" is the ID. With text length 60 and "=" at position 58,
             ' Right(text, 2) is taken.
-            TIDX = Convert.ToInt16(Microsoft.VisualBasic.Right(TIDX, tempchartohex - location))
+            TIDX = Convert.ToInt16(Microsoft.VisualBasic.Right(TIDX, idxLength - location))
 
             ' Only IDs of 2 or more, other than 3, start a query.
             If (TIDX >= 2) And (TIDX <> 3) Then

@@ -28,52 +28,52 @@ Partial Public Class CUSTOM_TANKS
         ' When no form name matches, nothing opens and CUSTOM keeps its earlier value.
         If TANK_1.Name = TNAME Then
             CUSTOM = 1
-            Dim new_form2_instance As TANK_1 = New TANK_1
+            Dim tankWindow As TANK_1 = New TANK_1
 
 
-            new_form2_instance.Visible = True
+            tankWindow.Visible = True
         ElseIf TANK_2.Name = TNAME Then
             CUSTOM = 2
-            Dim new_form2_instance As TANK_2 = New TANK_2
+            Dim tankWindow As TANK_2 = New TANK_2
 
 
-            new_form2_instance.Visible = True
+            tankWindow.Visible = True
         ElseIf TANK_3.Name = TNAME Then
             CUSTOM = 3
-            Dim new_form2_instance As TANK_3 = New TANK_3
+            Dim tankWindow As TANK_3 = New TANK_3
 
 
-            new_form2_instance.Visible = True
+            tankWindow.Visible = True
         ElseIf TANK_4.Name = TNAME Then
             CUSTOM = 4
-            Dim new_form2_instance As TANK_4 = New TANK_4
+            Dim tankWindow As TANK_4 = New TANK_4
 
 
-            new_form2_instance.Visible = True
+            tankWindow.Visible = True
         ElseIf TANK_5.Name = TNAME Then
             CUSTOM = 5
-            Dim new_form2_instance As TANK_5 = New TANK_5
+            Dim tankWindow As TANK_5 = New TANK_5
 
 
-            new_form2_instance.Visible = True
+            tankWindow.Visible = True
         ElseIf TANK_6.Name = TNAME Then
             CUSTOM = 6
-            Dim new_form2_instance As TANK_6 = New TANK_6
+            Dim tankWindow As TANK_6 = New TANK_6
 
 
-            new_form2_instance.Visible = True
+            tankWindow.Visible = True
         ElseIf TANK_7.Name = TNAME Then
             CUSTOM = 7
-            Dim new_form2_instance As TANK_7 = New TANK_7
+            Dim tankWindow As TANK_7 = New TANK_7
 
 
-            new_form2_instance.Visible = True
+            tankWindow.Visible = True
         ElseIf TANK_8.Name = TNAME Then
             CUSTOM = 8
-            Dim new_form2_instance As TANK_8 = New TANK_8
+            Dim tankWindow As TANK_8 = New TANK_8
 
 
-            new_form2_instance.Visible = True
+            tankWindow.Visible = True
         End If
     End Sub
 
@@ -91,52 +91,52 @@ Partial Public Class CUSTOM_TANKS
         TNAME = (DANE(17))
         If TANK_1.Name = TNAME Then
             CUSTOM = 1
-            Dim new_form2_instance As TANK_1 = New TANK_1
+            Dim tankWindow As TANK_1 = New TANK_1
 
 
-            new_form2_instance.Visible = True
+            tankWindow.Visible = True
         ElseIf TANK_2.Name = TNAME Then
             CUSTOM = 2
-            Dim new_form2_instance As TANK_2 = New TANK_2
+            Dim tankWindow As TANK_2 = New TANK_2
 
 
-            new_form2_instance.Visible = True
+            tankWindow.Visible = True
         ElseIf TANK_3.Name = TNAME Then
             CUSTOM = 3
-            Dim new_form2_instance As TANK_3 = New TANK_3
+            Dim tankWindow As TANK_3 = New TANK_3
 
 
-            new_form2_instance.Visible = True
+            tankWindow.Visible = True
         ElseIf TANK_4.Name = TNAME Then
             CUSTOM = 4
-            Dim new_form2_instance As TANK_4 = New TANK_4
+            Dim tankWindow As TANK_4 = New TANK_4
 
 
-            new_form2_instance.Visible = True
+            tankWindow.Visible = True
         ElseIf TANK_5.Name = TNAME Then
             CUSTOM = 5
-            Dim new_form2_instance As TANK_5 = New TANK_5
+            Dim tankWindow As TANK_5 = New TANK_5
 
 
-            new_form2_instance.Visible = True
+            tankWindow.Visible = True
         ElseIf TANK_6.Name = TNAME Then
             CUSTOM = 6
-            Dim new_form2_instance As TANK_6 = New TANK_6
+            Dim tankWindow As TANK_6 = New TANK_6
 
 
-            new_form2_instance.Visible = True
+            tankWindow.Visible = True
         ElseIf TANK_7.Name = TNAME Then
             CUSTOM = 7
-            Dim new_form2_instance As TANK_7 = New TANK_7
+            Dim tankWindow As TANK_7 = New TANK_7
 
 
-            new_form2_instance.Visible = True
+            tankWindow.Visible = True
         ElseIf TANK_8.Name = TNAME Then
             CUSTOM = 8
-            Dim new_form2_instance As TANK_8 = New TANK_8
+            Dim tankWindow As TANK_8 = New TANK_8
 
 
-            new_form2_instance.Visible = True
+            tankWindow.Visible = True
         End If
     End Sub
 
@@ -164,14 +164,14 @@ Partial Public Class CUSTOM_TANKS
         file = New System.IO.StreamWriter(sefi, False)
         Dim SP, SP1 As String
         Dim i, Tname, Tname1
-        Dim tsfhx
+        Dim spacePos
         ' Time and date are taken once, so every block carries the same stamp, e.g. 14:05.
         SP = Format(TimeOfDay, "HH:mm")
         SP1 = Format(Today, "MM/dd/yy")
         For i = 0 To ListBox1.Items.Count - 1
             Tname = ListBox1.Items.Item(i)
-            tsfhx = InStr(1, Tname, " ")
-            Tname1 = Microsoft.VisualBasic.Left(Tname, tsfhx - 1)
+            spacePos = InStr(1, Tname, " ")
+            Tname1 = Microsoft.VisualBasic.Left(Tname, spacePos - 1)
             If TDformat = 1 Then
                 ' Only the CSV output prefixes the stamp line with an apostrophe.
                 file.WriteLine("'" + SP + "  " + SP1)

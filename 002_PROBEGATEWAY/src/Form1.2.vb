@@ -27,7 +27,7 @@ Partial Public Class Form1
     Public WithEvents modbusunits As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents enbCBUT As System.Windows.Forms.ToolStripMenuItem
 
-#Region " File Level Const2ants "
+#Region " No Close Button "
     ''' <summary>
     ''' Windows Forms reads CreateParams only when the window handle is created, so this style is
     ''' fixed from the first show. A change to it later has no effect until the handle is recreated.

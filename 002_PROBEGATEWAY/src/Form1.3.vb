@@ -52,8 +52,8 @@ Partial Public Class Form1
         ' priority change is refused.
         Try
             For i = 0 To AllProcesses.Length - 1
-                Dim foundSudoku As Boolean = AllProcesses(i).ProcessName = "probe_GatewayPC"
-                If foundSudoku = True Then
+                Dim foundGateway As Boolean = AllProcesses(i).ProcessName = "probe_GatewayPC"
+                If foundGateway = True Then
                     AllProcesses(i).PriorityClass = ProcessPriorityClass.High
                 End If
             Next

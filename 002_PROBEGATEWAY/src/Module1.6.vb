@@ -31,55 +31,55 @@ Module Module1
     Public Function ShowTank()
         If TANK_1.Name = TNAME Then
             CUSTOM = 1
-            Dim custouai As New TANK_1()
-            tankcp(tankcpo) = custouai
+            Dim tankWindow As New TANK_1()
+            tankcp(tankcpo) = tankWindow
             ' Show first so the form loads and starts running, then hide it so it keeps working in
             ' the background without being seen.
-            custouai.Show()
-            custouai.Visible = 0
+            tankWindow.Show()
+            tankWindow.Visible = 0
         ElseIf TANK_2.Name = TNAME Then
             CUSTOM = 2
-            Dim custouai As New TANK_2()
-            tankcp(tankcpo) = custouai
-            custouai.Show()
-            custouai.Visible = 0
+            Dim tankWindow As New TANK_2()
+            tankcp(tankcpo) = tankWindow
+            tankWindow.Show()
+            tankWindow.Visible = 0
 
         ElseIf TANK_3.Name = TNAME Then
             CUSTOM = 3
-            Dim custouai As New TANK_3()
-            tankcp(tankcpo) = custouai
-            custouai.Show()
-            custouai.Visible = 0
+            Dim tankWindow As New TANK_3()
+            tankcp(tankcpo) = tankWindow
+            tankWindow.Show()
+            tankWindow.Visible = 0
         ElseIf TANK_4.Name = TNAME Then
             CUSTOM = 4
-            Dim custouai As New TANK_4()
-            tankcp(tankcpo) = custouai
-            custouai.Show()
-            custouai.Visible = 0
+            Dim tankWindow As New TANK_4()
+            tankcp(tankcpo) = tankWindow
+            tankWindow.Show()
+            tankWindow.Visible = 0
         ElseIf TANK_5.Name = TNAME Then
             CUSTOM = 5
-            Dim custouai As New TANK_5()
-            tankcp(tankcpo) = custouai
-            custouai.Show()
-            custouai.Visible = 0
+            Dim tankWindow As New TANK_5()
+            tankcp(tankcpo) = tankWindow
+            tankWindow.Show()
+            tankWindow.Visible = 0
         ElseIf TANK_6.Name = TNAME Then
             CUSTOM = 6
-            Dim custouai As New TANK_6()
-            tankcp(tankcpo) = custouai
-            custouai.Show()
-            custouai.Visible = 0
+            Dim tankWindow As New TANK_6()
+            tankcp(tankcpo) = tankWindow
+            tankWindow.Show()
+            tankWindow.Visible = 0
         ElseIf TANK_7.Name = TNAME Then
             CUSTOM = 7
-            Dim custouai As New TANK_7()
-            tankcp(tankcpo) = custouai
-            custouai.Show()
-            custouai.Visible = 0
+            Dim tankWindow As New TANK_7()
+            tankcp(tankcpo) = tankWindow
+            tankWindow.Show()
+            tankWindow.Visible = 0
         ElseIf TANK_8.Name = TNAME Then
             CUSTOM = 8
-            Dim custouai As New TANK_8()
-            tankcp(tankcpo) = custouai
-            custouai.Show()
-            custouai.Visible = 0
+            Dim tankWindow As New TANK_8()
+            tankcp(tankcpo) = tankWindow
+            tankWindow.Show()
+            tankWindow.Visible = 0
         End If
         ' Returns 1 even when no tank name matches. In that case nothing is stored and CUSTOM
         ' keeps its old value.

@@ -202,12 +202,12 @@ Public Class TANK_6
                                 ' calibration below.
                                 CutawayControl1.Level = Sensordb(index_tank, 24)
 
-                                Dim date_time, bottom_cali, Tdiameter, adatas, asensor As Single
+                                Dim emptyDist, fullDist, Tdiameter, slope, sensorFrq As Single
                                 Try
                                     ' Coefficients are stored in Sensordb as scaled integers:
                                     ' columns 2 and 4 in hundredths, columns 3 and 5 in tenths. A
                                     ' non-zero flag in column 19 or 20 makes Kx or Ky negative.
-                                    adatas = Sensordb(index_tank, 2) / 100
+                                    slope = Sensordb(index_tank, 2) / 100
                                     If Sensordb(index_tank, 19) = 0 Then
                                         Kx = Sensordb(index_tank, 3) / 10
                                     Else
@@ -219,11 +219,11 @@ Public Class TANK_6
                                     Else
                                         Ky = -Sensordb(index_tank, 5) / 10
                                     End If
-                                    asensor = Sensordb(index_tank, 1)
+                                    sensorFrq = Sensordb(index_tank, 1)
                                     ' Type 0 reassigns all six coefficients from columns 2 to 7
                                     ' with different scalings, so the values computed just above
                                     ' apply only to the other probe types.
-                                    If asensor = 0 Then
+                                    If sensorFrq = 0 Then
                                         Kx = Sensordb(index_tank, 2) / 100
                                         Jx = Sensordb(index_tank, 3) / 100
                                         Ky = Sensordb(index_tank, 4) / 100
@@ -240,185 +240,185 @@ Public Class TANK_6
                                         ' 100 gives Jx = 1.0, so a raw column 8 of 51 above column
                                         ' 17 gives (51 - 1) / 2.5 = 20 inches.
                                         If Sensordb(index_tank, 8) > Sensordb(index_tank, 17) Then
-                                            date_time = (Sensordb(index_tank, 8) - Jx) / Kx
+                                            emptyDist = (Sensordb(index_tank, 8) - Jx) / Kx
                                         ElseIf Sensordb(index_tank, 8) > Sensordb(index_tank, 18) And Sensordb(index_tank, 8) <= Sensordb(index_tank, 17) Then
-                                            date_time = (Sensordb(index_tank, 8) - K2) / K1
+                                            emptyDist = (Sensordb(index_tank, 8) - K2) / K1
                                         Else
-                                            date_time = (Sensordb(index_tank, 8) - Jy) / Ky
+                                            emptyDist = (Sensordb(index_tank, 8) - Jy) / Ky
                                         End If
 
                                         If Sensordb(index_tank, 9) > Sensordb(index_tank, 17) Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Jx) / Kx
+                                            fullDist = (Sensordb(index_tank, 9) - Jx) / Kx
                                         ElseIf Sensordb(index_tank, 9) > Sensordb(index_tank, 18) And Sensordb(index_tank, 9) <= Sensordb(index_tank, 17) Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - K2) / K1
+                                            fullDist = (Sensordb(index_tank, 9) - K2) / K1
                                         Else
-                                            bottom_cali = (Sensordb(index_tank, 9) - Jy) / Ky
+                                            fullDist = (Sensordb(index_tank, 9) - Jy) / Ky
                                         End If
 
-                                    ElseIf asensor = 64 Then
+                                    ElseIf sensorFrq = 64 Then
 
                                         ' Each listed probe type uses the same two-segment
-                                        ' inversion split at column 17: (raw - Kx) / adatas above
+                                        ' inversion split at column 17: (raw - Kx) / slope above
                                         ' it, (raw - Ky) / Jx otherwise. A type not listed in this
-                                        ' chain gives date_time and bottom_cali no new value.
+                                        ' chain gives emptyDist and fullDist no new value.
                                         If Sensordb(index_tank, 8) > Sensordb(index_tank, 17) Then
-                                            date_time = (Sensordb(index_tank, 8) - Kx) / adatas
+                                            emptyDist = (Sensordb(index_tank, 8) - Kx) / slope
                                         Else
-                                            date_time = (Sensordb(index_tank, 8) - Ky) / Jx
+                                            emptyDist = (Sensordb(index_tank, 8) - Ky) / Jx
                                         End If
 
-                                        ' A raw column 9 of zero or below gives a bottom_cali of 0
+                                        ' A raw column 9 of zero or below gives a fullDist of 0
                                         ' instead of a negative height. Column 8 has no such
                                         ' floor.
                                         If Sensordb(index_tank, 9) > Sensordb(index_tank, 17) Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Kx) / adatas
+                                            fullDist = (Sensordb(index_tank, 9) - Kx) / slope
                                         ElseIf Sensordb(index_tank, 9) > 0 Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Ky) / Jx
+                                            fullDist = (Sensordb(index_tank, 9) - Ky) / Jx
                                         Else
-                                            bottom_cali = 0
+                                            fullDist = 0
                                         End If
 
-                                    ElseIf asensor = 69 Then
+                                    ElseIf sensorFrq = 69 Then
 
                                         If Sensordb(index_tank, 8) > Sensordb(index_tank, 17) Then
-                                            date_time = (Sensordb(index_tank, 8) - Kx) / adatas
+                                            emptyDist = (Sensordb(index_tank, 8) - Kx) / slope
                                         Else
-                                            date_time = (Sensordb(index_tank, 8) - Ky) / Jx
+                                            emptyDist = (Sensordb(index_tank, 8) - Ky) / Jx
                                         End If
 
                                         If Sensordb(index_tank, 9) > Sensordb(index_tank, 17) Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Kx) / adatas
+                                            fullDist = (Sensordb(index_tank, 9) - Kx) / slope
                                         ElseIf Sensordb(index_tank, 9) > 0 Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Ky) / Jx
+                                            fullDist = (Sensordb(index_tank, 9) - Ky) / Jx
                                         Else
-                                            bottom_cali = 0
+                                            fullDist = 0
                                         End If
 
-                                    ElseIf asensor = 80 Then
+                                    ElseIf sensorFrq = 80 Then
 
 
                                         If Sensordb(index_tank, 8) > Sensordb(index_tank, 17) Then
-                                            date_time = (Sensordb(index_tank, 8) - Kx) / adatas
+                                            emptyDist = (Sensordb(index_tank, 8) - Kx) / slope
                                         Else
-                                            date_time = (Sensordb(index_tank, 8) - Ky) / Jx
+                                            emptyDist = (Sensordb(index_tank, 8) - Ky) / Jx
                                         End If
 
                                         If Sensordb(index_tank, 9) > Sensordb(index_tank, 17) Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Kx) / adatas
+                                            fullDist = (Sensordb(index_tank, 9) - Kx) / slope
                                         ElseIf Sensordb(index_tank, 9) > 0 Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Ky) / Jx
+                                            fullDist = (Sensordb(index_tank, 9) - Ky) / Jx
                                         Else
-                                            bottom_cali = 0
+                                            fullDist = 0
                                         End If
 
-                                    ElseIf asensor = 148 Then
+                                    ElseIf sensorFrq = 148 Then
 
                                         If Sensordb(index_tank, 8) > Sensordb(index_tank, 17) Then
-                                            date_time = (Sensordb(index_tank, 8) - Kx) / adatas
+                                            emptyDist = (Sensordb(index_tank, 8) - Kx) / slope
                                         Else
-                                            date_time = (Sensordb(index_tank, 8) - Ky) / Jx
+                                            emptyDist = (Sensordb(index_tank, 8) - Ky) / Jx
                                         End If
 
                                         If Sensordb(index_tank, 9) > Sensordb(index_tank, 17) Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Kx) / adatas
+                                            fullDist = (Sensordb(index_tank, 9) - Kx) / slope
                                         ElseIf Sensordb(index_tank, 9) > 0 Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Ky) / Jx
+                                            fullDist = (Sensordb(index_tank, 9) - Ky) / Jx
                                         Else
-                                            bottom_cali = 0
+                                            fullDist = 0
                                         End If
 
-                                    ElseIf asensor = 51 Then
+                                    ElseIf sensorFrq = 51 Then
 
                                         If Sensordb(index_tank, 8) > Sensordb(index_tank, 17) Then
-                                            date_time = (Sensordb(index_tank, 8) - Kx) / adatas
+                                            emptyDist = (Sensordb(index_tank, 8) - Kx) / slope
                                         Else
-                                            date_time = (Sensordb(index_tank, 8) - Ky) / Jx
+                                            emptyDist = (Sensordb(index_tank, 8) - Ky) / Jx
                                         End If
 
                                         If Sensordb(index_tank, 9) > Sensordb(index_tank, 17) Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Kx) / adatas
+                                            fullDist = (Sensordb(index_tank, 9) - Kx) / slope
                                         ElseIf Sensordb(index_tank, 9) > 0 Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Ky) / Jx
+                                            fullDist = (Sensordb(index_tank, 9) - Ky) / Jx
                                         Else
-                                            bottom_cali = 0
+                                            fullDist = 0
                                         End If
-                                    ElseIf asensor = 45 Then
+                                    ElseIf sensorFrq = 45 Then
 
                                         If Sensordb(index_tank, 8) > Sensordb(index_tank, 17) Then
-                                            date_time = (Sensordb(index_tank, 8) - Kx) / adatas
+                                            emptyDist = (Sensordb(index_tank, 8) - Kx) / slope
                                         Else
-                                            date_time = (Sensordb(index_tank, 8) - Ky) / Jx
+                                            emptyDist = (Sensordb(index_tank, 8) - Ky) / Jx
                                         End If
 
                                         If Sensordb(index_tank, 9) > Sensordb(index_tank, 17) Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Kx) / adatas
+                                            fullDist = (Sensordb(index_tank, 9) - Kx) / slope
                                         ElseIf Sensordb(index_tank, 9) > 0 Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Ky) / Jx
+                                            fullDist = (Sensordb(index_tank, 9) - Ky) / Jx
                                         Else
-                                            bottom_cali = 0
+                                            fullDist = 0
                                         End If
-                                    ElseIf asensor = 25 Then
+                                    ElseIf sensorFrq = 25 Then
 
 
                                         If Sensordb(index_tank, 8) > Sensordb(index_tank, 17) Then
-                                            date_time = (Sensordb(index_tank, 8) - Kx) / adatas
+                                            emptyDist = (Sensordb(index_tank, 8) - Kx) / slope
                                         Else
-                                            date_time = (Sensordb(index_tank, 8) - Ky) / Jx
+                                            emptyDist = (Sensordb(index_tank, 8) - Ky) / Jx
                                         End If
 
                                         If Sensordb(index_tank, 9) > Sensordb(index_tank, 17) Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Kx) / adatas
+                                            fullDist = (Sensordb(index_tank, 9) - Kx) / slope
                                         ElseIf Sensordb(index_tank, 9) > 0 Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Ky) / Jx
+                                            fullDist = (Sensordb(index_tank, 9) - Ky) / Jx
                                         Else
-                                            bottom_cali = 0
+                                            fullDist = 0
                                         End If
-                                    ElseIf asensor = 15 Then
+                                    ElseIf sensorFrq = 15 Then
 
                                         If Sensordb(index_tank, 8) > Sensordb(index_tank, 17) Then
-                                            date_time = (Sensordb(index_tank, 8) - Kx) / adatas
+                                            emptyDist = (Sensordb(index_tank, 8) - Kx) / slope
                                         Else
-                                            date_time = (Sensordb(index_tank, 8) - Ky) / Jx
+                                            emptyDist = (Sensordb(index_tank, 8) - Ky) / Jx
                                         End If
 
                                         If Sensordb(index_tank, 9) > Sensordb(index_tank, 17) Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Kx) / adatas
+                                            fullDist = (Sensordb(index_tank, 9) - Kx) / slope
                                         ElseIf Sensordb(index_tank, 9) > 0 Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Ky) / Jx
+                                            fullDist = (Sensordb(index_tank, 9) - Ky) / Jx
                                         Else
-                                            bottom_cali = 0
+                                            fullDist = 0
                                         End If
 
-                                    ElseIf asensor = 17 Then
+                                    ElseIf sensorFrq = 17 Then
 
                                         If Sensordb(index_tank, 8) > Sensordb(index_tank, 17) Then
-                                            date_time = (Sensordb(index_tank, 8) - Kx) / adatas
+                                            emptyDist = (Sensordb(index_tank, 8) - Kx) / slope
                                         Else
-                                            date_time = (Sensordb(index_tank, 8) - Ky) / Jx
+                                            emptyDist = (Sensordb(index_tank, 8) - Ky) / Jx
                                         End If
 
                                         If Sensordb(index_tank, 9) > Sensordb(index_tank, 17) Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Kx) / adatas
+                                            fullDist = (Sensordb(index_tank, 9) - Kx) / slope
                                         ElseIf Sensordb(index_tank, 9) > 0 Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Ky) / Jx
+                                            fullDist = (Sensordb(index_tank, 9) - Ky) / Jx
                                         Else
-                                            bottom_cali = 0
+                                            fullDist = 0
                                         End If
 
-                                    ElseIf asensor = 16 Then
+                                    ElseIf sensorFrq = 16 Then
 
                                         If Sensordb(index_tank, 8) > Sensordb(index_tank, 17) Then
-                                            date_time = (Sensordb(index_tank, 8) - Kx) / adatas
+                                            emptyDist = (Sensordb(index_tank, 8) - Kx) / slope
                                         Else
-                                            date_time = (Sensordb(index_tank, 8) - Ky) / Jx
+                                            emptyDist = (Sensordb(index_tank, 8) - Ky) / Jx
                                         End If
 
                                         If Sensordb(index_tank, 9) > Sensordb(index_tank, 17) Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Kx) / adatas
+                                            fullDist = (Sensordb(index_tank, 9) - Kx) / slope
                                         ElseIf Sensordb(index_tank, 9) > 0 Then
-                                            bottom_cali = (Sensordb(index_tank, 9) - Ky) / Jx
+                                            fullDist = (Sensordb(index_tank, 9) - Ky) / Jx
                                         Else
-                                            bottom_cali = 0
+                                            fullDist = 0
                                         End If
 
                                     End If
@@ -426,40 +426,40 @@ Public Class TANK_6
 
                                     If SIUNITS = 0 Then
 
-                                        If date_time > 0 Then
+                                        If emptyDist > 0 Then
                                             ' Readings are in inches here. Example: 150 inches
                                             ' shows as 12 feet 6.00 inches, and TFeet becomes
                                             ' 12.5.
-                                            inch = date_time - Int(date_time / 12) * 12
-                                            feet = Int(date_time / 12)
+                                            inch = emptyDist - Int(emptyDist / 12) * 12
+                                            feet = Int(emptyDist / 12)
                                         Else
                                             inch = 0
                                             feet = 0
                                         End If
                                         ET_CALIB.Text = String.Format("{0:0}", feet) + " feet " + String.Format("{0:0.00}", inch) + " inches "
-                                        TFeet = date_time / 12
-                                        If bottom_cali > 0 Then
-                                            inch = bottom_cali - Int(bottom_cali / 12) * 12
-                                            feet = Int(bottom_cali / 12)
+                                        TFeet = emptyDist / 12
+                                        If fullDist > 0 Then
+                                            inch = fullDist - Int(fullDist / 12) * 12
+                                            feet = Int(fullDist / 12)
                                         Else
                                             inch = 0
                                             feet = 0
                                         End If
                                         FT_CALIB.Text = String.Format("{0:0}", feet) + " feet " + String.Format("{0:0.00}", inch) + " inches "
-                                        TOffset = bottom_cali / 12
+                                        TOffset = fullDist / 12
                                     Else
                                         ' In SI mode the inch reading becomes centimetres and then
                                         ' metres. Example: 150 inches gives 381.0015 cm and shows
                                         ' as 3.810 m.
-                                        date_time = date_time * 2.54001
-                                        inch = date_time
+                                        emptyDist = emptyDist * 2.54001
+                                        inch = emptyDist
                                         TMeter = inch / 100
                                         ET_CALIB.Text = String.Format("{0:0.000}", TMeter) + " m "
-                                        ' Tdiameter holds the rounded metre value of date_time,
+                                        ' Tdiameter holds the rounded metre value of emptyDist,
                                         ' and the level step below compares it with TOffset.
                                         Tdiameter = Math.Round(TMeter, 3)
-                                        bottom_cali = bottom_cali * 2.54001
-                                        inch = bottom_cali
+                                        fullDist = fullDist * 2.54001
+                                        inch = fullDist
                                         TMeter = inch / 100
                                         FT_CALIB.Text = String.Format("{0:0.000}", TMeter) + " m "
                                         TOffset = Math.Round(TMeter, 3)
@@ -504,13 +504,13 @@ Public Class TANK_6
 
                                 ' The fill height is the larger of the two readings minus the
                                 ' probe offset in column 22, which is in inches. Example:
-                                ' date_time 150 and column 22 of 6 give 12.5 - 0.5 = 12 feet,
+                                ' emptyDist 150 and column 22 of 6 give 12.5 - 0.5 = 12 feet,
                                 ' shown as 12Ft 0.0inch. When neither reading reaches the offset,
                                 ' ThLevel stays empty and ThLevel2 is not set.
                                 If SIUNITS = 0 Then
                                     If TFeet >= TOffset And TFeet - Sensordb(index_tank, 22) / 12 >= 0 Then
                                         ThLevel2 = TFeet - Sensordb(index_tank, 22) / 12
-                                        ThLevel1 = date_time - Sensordb(index_tank, 22)
+                                        ThLevel1 = emptyDist - Sensordb(index_tank, 22)
                                         If ThLevel1 > 0 Then
                                             inch = ThLevel1 - Int(ThLevel1 / 12) * 12
                                             feet = Int(ThLevel1 / 12)
@@ -523,7 +523,7 @@ Public Class TANK_6
                                     Else
                                         If TFeet < TOffset And TOffset - Sensordb(index_tank, 22) / 12 >= 0 Then
                                             ThLevel2 = TOffset - Sensordb(index_tank, 22) / 12
-                                            ThLevel1 = bottom_cali - Sensordb(index_tank, 22)
+                                            ThLevel1 = fullDist - Sensordb(index_tank, 22)
 
                                             If ThLevel1 > 0 Then
                                                 inch = ThLevel1 - Int(ThLevel1 / 12) * 12

@@ -24,10 +24,10 @@ Public Class TANK_7
         Dim DESCRIPTION As Object
 
         DESCRIPTION = locpath & "\um_PROBE\GatewayPC_NET\" & TNAME1 & ".txt"
-        Dim logrr() As Object = IO.File.ReadAllLines(DESCRIPTION)
+        Dim tankLines() As Object = IO.File.ReadAllLines(DESCRIPTION)
         If CUSTOM = 7 Then
 
-            Me.Text = logrr(0)
+            Me.Text = tankLines(0)
             TANK_VOLUME.Visible = True
             VMETER.Visible = True
             MASS.Visible = True
@@ -69,18 +69,18 @@ Public Class TANK_7
             If CUSTOM <> 7 Then
 
                 DESCRIPTION = locpath & "\um_PROBE\GatewayPC_NET\TANK_7.txt"
-                Dim asan6() As String = IO.File.ReadAllLines(DESCRIPTION)
-                asan6(0) = T_NAME.Text
-                asan6(1) = T_ID.Text
-                asan6(2) = T_MATERIAL.Text
-                asan6(3) = T_U.Text
-                asan6(4) = T_H.Text
-                asan6(5) = T_D.Text
-                asan6(6) = T_DENSITY.Text
+                Dim tankLines() As String = IO.File.ReadAllLines(DESCRIPTION)
+                tankLines(0) = T_NAME.Text
+                tankLines(1) = T_ID.Text
+                tankLines(2) = T_MATERIAL.Text
+                tankLines(3) = T_U.Text
+                tankLines(4) = T_H.Text
+                tankLines(5) = T_D.Text
+                tankLines(6) = T_DENSITY.Text
 
                 DESCRIPTION = locpath & "\um_PROBE\GatewayPC_NET\" & T_NAME.Text & ".txt"
-                IO.File.WriteAllLines(DESCRIPTION, asan6)
-                tankid = asan6(1)
+                IO.File.WriteAllLines(DESCRIPTION, tankLines)
+                tankid = tankLines(1)
 
                 DESCRIPTION = locpath & "\um_PROBE\GatewayPC_NET\TNK_IDX.txt"
                 ' Appends "name  ID=id" to TNK_IDX.TXT on every save of a new tank, even if the
@@ -90,53 +90,53 @@ Public Class TANK_7
                 SW.WriteLine(T_NAME.Text & "  ID=" & tankid)
                 SW.Close()
 
-                SIUNITS = asan6(3)
+                SIUNITS = tankLines(3)
                 ' Both unit branches store the entered length, diameter and density as they are,
                 ' with length and diameter passing through the Single field feet. A units value
                 ' other than 0 or 1 leaves wysokosc_7, srednica_7 and QM_7 unchanged.
                 If SIUNITS = 0 Then
-                    feet = asan6(4)
+                    feet = tankLines(4)
                     wysokosc_7 = feet
-                    feet = asan6(5)
+                    feet = tankLines(5)
                     srednica_7 = feet
-                    QM_7 = asan6(6)
+                    QM_7 = tankLines(6)
                 ElseIf SIUNITS = 1 Then
-                    feet = asan6(4)
+                    feet = tankLines(4)
                     wysokosc_7 = feet
-                    feet = asan6(5)
+                    feet = tankLines(5)
                     srednica_7 = feet
-                    QM_7 = asan6(6)
+                    QM_7 = tankLines(6)
                 End If
                 MsgBox("Tank data added to custom data base")
             ElseIf CUSTOM = 7 Then
                 ' For an existing tank, the file named after T_NAME must already exist. It is
                 ' rewritten in place, and no index line is added.
                 DESCRIPTION = locpath & "\um_PROBE\GatewayPC_NET\" & T_NAME.Text & ".txt"
-                Dim asan6() As String = IO.File.ReadAllLines(DESCRIPTION)
-                asan6(0) = T_NAME.Text
-                asan6(1) = T_ID.Text
-                asan6(2) = T_MATERIAL.Text
-                asan6(3) = T_U.Text
-                asan6(4) = T_H.Text
-                asan6(5) = T_D.Text
-                asan6(6) = T_DENSITY.Text
+                Dim tankLines() As String = IO.File.ReadAllLines(DESCRIPTION)
+                tankLines(0) = T_NAME.Text
+                tankLines(1) = T_ID.Text
+                tankLines(2) = T_MATERIAL.Text
+                tankLines(3) = T_U.Text
+                tankLines(4) = T_H.Text
+                tankLines(5) = T_D.Text
+                tankLines(6) = T_DENSITY.Text
 
 
-                IO.File.WriteAllLines(DESCRIPTION, asan6)
-                tankid = asan6(1)
-                SIUNITS = asan6(3)
+                IO.File.WriteAllLines(DESCRIPTION, tankLines)
+                tankid = tankLines(1)
+                SIUNITS = tankLines(3)
                 If SIUNITS = 0 Then
-                    feet = asan6(4)
+                    feet = tankLines(4)
                     wysokosc_7 = feet
-                    feet = asan6(5)
+                    feet = tankLines(5)
                     srednica_7 = feet
-                    QM_7 = asan6(6)
+                    QM_7 = tankLines(6)
                 ElseIf SIUNITS = 1 Then
-                    feet = asan6(4)
+                    feet = tankLines(4)
                     wysokosc_7 = feet
-                    feet = asan6(5)
+                    feet = tankLines(5)
                     srednica_7 = feet
-                    QM_7 = asan6(6)
+                    QM_7 = tankLines(6)
                 End If
             End If
 
@@ -160,14 +160,14 @@ Public Class TANK_7
         Dim DESCRIPTION As Object
 
         DESCRIPTION = locpath & "\um_PROBE\GatewayPC_NET\" & TNAME1 & ".txt"
-        Dim logrr() As Object = IO.File.ReadAllLines(DESCRIPTION)
-        T_NAME.Text = logrr(0)
-        T_ID.Text = logrr(1)
-        T_MATERIAL.Text = logrr(2)
-        T_U.Text = logrr(3)
-        T_H.Text = logrr(4)
-        T_D.Text = logrr(5)
-        T_DENSITY.Text = logrr(6)
+        Dim tankLines() As Object = IO.File.ReadAllLines(DESCRIPTION)
+        T_NAME.Text = tankLines(0)
+        T_ID.Text = tankLines(1)
+        T_MATERIAL.Text = tankLines(2)
+        T_U.Text = tankLines(3)
+        T_H.Text = tankLines(4)
+        T_D.Text = tankLines(5)
+        T_DENSITY.Text = tankLines(6)
     End Sub
 
     ''' <summary>

@@ -45,11 +45,11 @@ Public Class TANK_8
     End Sub
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         PI = 3.14
-        Dim ml, i, m, W_TRENDED As Object
+        Dim ml, i, m, slotId As Object
         Dim TOLEVEL_EMPTY1, TOLEVEL_EMPTY3, TOLEVEL_FULL1, TOLEVEL_FULL3 As Single
         Dim TOLEVEL_EMPTY_M, TOLEVEL_FULL_M, fv, f_value, height, height_tr, vtr, qtr As Single
         Dim vm, vf, h_l, h_f, w_k, w_min, qf, Ws, f_value_str As Single
-        Dim lvol As Object
+        Dim sensorRow As Object
         Dim lstr As String = ""
         Dim lvstr As String = ""
         Dim slevel As String
@@ -61,22 +61,22 @@ Public Class TANK_8
             For i = 1 To 20    'TANK selection step 1
                 ml = InStr(1, CUSTOM_TANKS.items(i).Controls.Item(4).Text, "=")
                 If ml <> 0 AndAlso IsNumeric(Mid(CUSTOM_TANKS.items(i).Controls.Item(4).Text, ml + 1, 2)) Then
-                    W_TRENDED = CSng(Mid(CUSTOM_TANKS.items(i).Controls.Item(4).Text, ml + 1, 2))
+                    slotId = CSng(Mid(CUSTOM_TANKS.items(i).Controls.Item(4).Text, ml + 1, 2))
                     If T_ID.Text <> "" Then
-                        If T_ID.Text <> "" And T_ID.Text = W_TRENDED Then  'we know the custom tank ID
-                            lvol = -1
+                        If T_ID.Text <> "" And T_ID.Text = slotId Then  'we know the custom tank ID
+                            sensorRow = -1
                             ' When several sensor rows carry this ID, the last one wins. Rows
                             ' count only when columns 22 and 23 are both nonzero.
                             For m = 0 To 20          'sensor data base
-                                If Sensordb(m, 0) = W_TRENDED And Sensordb(m, 23) <> 0 And Sensordb(m, 22) <> 0 Then
-                                    lvol = m
+                                If Sensordb(m, 0) = slotId And Sensordb(m, 23) <> 0 And Sensordb(m, 22) <> 0 Then
+                                    sensorRow = m
                                 End If
                             Next
                             ' With no matching sensor row, the cutaway shows empty and no readouts
                             ' are updated for this tank.
-                            If lvol = -1 Then CutawayControl1.Level = 0
-                            If lvol <> -1 Then
-                                CutawayControl1.Level = Sensordb(lvol, 24)  'trendline pressure
+                            If sensorRow = -1 Then CutawayControl1.Level = 0
+                            If sensorRow <> -1 Then
+                                CutawayControl1.Level = Sensordb(sensorRow, 24)  'trendline pressure
                                 Try
                                     ' Columns 2 and 4 store slopes scaled by 100, and columns 3
                                     ' and 5 store offsets scaled by 10. A nonzero flag in column
@@ -84,67 +84,67 @@ Public Class TANK_8
                                     ' 250, col3 = 40, col19 = 0 gives vm = 2.5 and offset 4.0, so
                                     ' a reading of 54 above the column 17 threshold yields (54 -
                                     ' 4) / 2.5 = 20.
-                                    vm = Sensordb(lvol, 2) / 100
-                                    If Sensordb(lvol, 19) = 0 Then
-                                        TOLEVEL_EMPTY_M = Sensordb(lvol, 3) / 10
+                                    vm = Sensordb(sensorRow, 2) / 100
+                                    If Sensordb(sensorRow, 19) = 0 Then
+                                        TOLEVEL_EMPTY_M = Sensordb(sensorRow, 3) / 10
                                     Else
-                                        TOLEVEL_EMPTY_M = -Sensordb(lvol, 3) / 10
+                                        TOLEVEL_EMPTY_M = -Sensordb(sensorRow, 3) / 10
                                     End If
-                                    vf = Sensordb(lvol, 4) / 100
-                                    If Sensordb(lvol, 20) = 0 Then
-                                        TOLEVEL_FULL_M = Sensordb(lvol, 5) / 10
+                                    vf = Sensordb(sensorRow, 4) / 100
+                                    If Sensordb(sensorRow, 20) = 0 Then
+                                        TOLEVEL_FULL_M = Sensordb(sensorRow, 5) / 10
                                     Else
-                                        TOLEVEL_FULL_M = -Sensordb(lvol, 5) / 10
+                                        TOLEVEL_FULL_M = -Sensordb(sensorRow, 5) / 10
                                     End If
 
                                     ' Column 1 is the unit code of the reading. Every nonzero code
                                     ' handled below uses the same two-segment formula, and an
                                     ' unlisted code leaves height and height_tr at 0. Column 8 is
                                     ' converted into height and column 9 into height_tr.
-                                    f_value = Sensordb(lvol, 1)
+                                    f_value = Sensordb(sensorRow, 1)
                                     ' For code 0, three straight-line segments are used. Readings
                                     ' above column 17 use the first segment, readings from column
                                     ' 18 up to column 17 use the second, and readings at or below
                                     ' column 18 use the third. In this branch the TOLEVEL_*
                                     ' variables hold calibration values, not levels.
                                     If f_value = 0 Then  'vol
-                                        vtr = Sensordb(lvol, 2) / 100
-                                        TOLEVEL_EMPTY1 = Sensordb(lvol, 3) / 100
-                                        qtr = Sensordb(lvol, 4) / 100
-                                        TOLEVEL_FULL1 = Sensordb(lvol, 5) / 10
-                                        TOLEVEL_EMPTY3 = Sensordb(lvol, 6) / 100
-                                        TOLEVEL_FULL3 = Sensordb(lvol, 7) / 10
-                                        If Sensordb(lvol, 8) > Sensordb(lvol, 17) Then
-                                            height = (Sensordb(lvol, 8) - TOLEVEL_EMPTY1) / vtr
+                                        vtr = Sensordb(sensorRow, 2) / 100
+                                        TOLEVEL_EMPTY1 = Sensordb(sensorRow, 3) / 100
+                                        qtr = Sensordb(sensorRow, 4) / 100
+                                        TOLEVEL_FULL1 = Sensordb(sensorRow, 5) / 10
+                                        TOLEVEL_EMPTY3 = Sensordb(sensorRow, 6) / 100
+                                        TOLEVEL_FULL3 = Sensordb(sensorRow, 7) / 10
+                                        If Sensordb(sensorRow, 8) > Sensordb(sensorRow, 17) Then
+                                            height = (Sensordb(sensorRow, 8) - TOLEVEL_EMPTY1) / vtr
                                         Else
-                                            If Sensordb(lvol, 8) > Sensordb(lvol, 18) And Sensordb(lvol, 8) <= Sensordb(lvol, 17) Then
-                                                height = (Sensordb(lvol, 8) - TOLEVEL_FULL3) / TOLEVEL_EMPTY3
+                                            If Sensordb(sensorRow, 8) > Sensordb(sensorRow, 18) And Sensordb(sensorRow, 8) <= Sensordb(sensorRow, 17) Then
+                                                height = (Sensordb(sensorRow, 8) - TOLEVEL_FULL3) / TOLEVEL_EMPTY3
                                             Else
-                                                height = (Sensordb(lvol, 8) - TOLEVEL_FULL1) / qtr
+                                                height = (Sensordb(sensorRow, 8) - TOLEVEL_FULL1) / qtr
                                             End If
                                         End If
-                                        If Sensordb(lvol, 9) > Sensordb(lvol, 17) Then
-                                            height_tr = (Sensordb(lvol, 9) - TOLEVEL_EMPTY1) / vtr
+                                        If Sensordb(sensorRow, 9) > Sensordb(sensorRow, 17) Then
+                                            height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_EMPTY1) / vtr
                                         Else
-                                            If Sensordb(lvol, 9) > Sensordb(lvol, 18) And Sensordb(lvol, 9) <= Sensordb(lvol, 17) Then
-                                                height_tr = (Sensordb(lvol, 9) - TOLEVEL_FULL3) / TOLEVEL_EMPTY3
+                                            If Sensordb(sensorRow, 9) > Sensordb(sensorRow, 18) And Sensordb(sensorRow, 9) <= Sensordb(sensorRow, 17) Then
+                                                height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_FULL3) / TOLEVEL_EMPTY3
                                             Else
-                                                height_tr = (Sensordb(lvol, 9) - TOLEVEL_FULL1) / qtr
+                                                height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_FULL1) / qtr
                                             End If
                                         End If
                                     Else
 
                                         If f_value = 64 Then   'Hz
-                                            If Sensordb(lvol, 8) > Sensordb(lvol, 17) Then
-                                                height = (Sensordb(lvol, 8) - TOLEVEL_EMPTY_M) / vm
+                                            If Sensordb(sensorRow, 8) > Sensordb(sensorRow, 17) Then
+                                                height = (Sensordb(sensorRow, 8) - TOLEVEL_EMPTY_M) / vm
                                             Else
-                                                height = (Sensordb(lvol, 8) - TOLEVEL_FULL_M) / vf
+                                                height = (Sensordb(sensorRow, 8) - TOLEVEL_FULL_M) / vf
                                             End If
-                                            If Sensordb(lvol, 9) > Sensordb(lvol, 17) Then
-                                                height_tr = (Sensordb(lvol, 9) - TOLEVEL_EMPTY_M) / vm
+                                            If Sensordb(sensorRow, 9) > Sensordb(sensorRow, 17) Then
+                                                height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_EMPTY_M) / vm
                                             Else
-                                                If Sensordb(lvol, 9) > 0 Then
-                                                    height_tr = (Sensordb(lvol, 9) - TOLEVEL_FULL_M) / vf
+                                                If Sensordb(sensorRow, 9) > 0 Then
+                                                    height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_FULL_M) / vf
                                                 Else
                                                     height_tr = 0
                                                 End If
@@ -152,16 +152,16 @@ Public Class TANK_8
 
                                         Else
                                             If f_value = 69 Then 'Vin direct measurement
-                                                If Sensordb(lvol, 8) > Sensordb(lvol, 17) Then
-                                                    height = (Sensordb(lvol, 8) - TOLEVEL_EMPTY_M) / vm
+                                                If Sensordb(sensorRow, 8) > Sensordb(sensorRow, 17) Then
+                                                    height = (Sensordb(sensorRow, 8) - TOLEVEL_EMPTY_M) / vm
                                                 Else
-                                                    height = (Sensordb(lvol, 8) - TOLEVEL_FULL_M) / vf
+                                                    height = (Sensordb(sensorRow, 8) - TOLEVEL_FULL_M) / vf
                                                 End If
-                                                If Sensordb(lvol, 9) > Sensordb(lvol, 17) Then
-                                                    height_tr = (Sensordb(lvol, 9) - TOLEVEL_EMPTY_M) / vm
+                                                If Sensordb(sensorRow, 9) > Sensordb(sensorRow, 17) Then
+                                                    height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_EMPTY_M) / vm
                                                 Else
-                                                    If Sensordb(lvol, 9) > 0 Then
-                                                        height_tr = (Sensordb(lvol, 9) - TOLEVEL_FULL_M) / vf
+                                                    If Sensordb(sensorRow, 9) > 0 Then
+                                                        height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_FULL_M) / vf
                                                     Else
                                                         height_tr = 0
                                                     End If
@@ -169,16 +169,16 @@ Public Class TANK_8
 
                                             Else
                                                 If f_value = 80 Then  'bar
-                                                    If Sensordb(lvol, 8) > Sensordb(lvol, 17) Then
-                                                        height = (Sensordb(lvol, 8) - TOLEVEL_EMPTY_M) / vm
+                                                    If Sensordb(sensorRow, 8) > Sensordb(sensorRow, 17) Then
+                                                        height = (Sensordb(sensorRow, 8) - TOLEVEL_EMPTY_M) / vm
                                                     Else
-                                                        height = (Sensordb(lvol, 8) - TOLEVEL_FULL_M) / vf
+                                                        height = (Sensordb(sensorRow, 8) - TOLEVEL_FULL_M) / vf
                                                     End If
-                                                    If Sensordb(lvol, 9) > Sensordb(lvol, 17) Then
-                                                        height_tr = (Sensordb(lvol, 9) - TOLEVEL_EMPTY_M) / vm
+                                                    If Sensordb(sensorRow, 9) > Sensordb(sensorRow, 17) Then
+                                                        height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_EMPTY_M) / vm
                                                     Else
-                                                        If Sensordb(lvol, 9) > 0 Then
-                                                            height_tr = (Sensordb(lvol, 9) - TOLEVEL_FULL_M) / vf
+                                                        If Sensordb(sensorRow, 9) > 0 Then
+                                                            height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_FULL_M) / vf
                                                         Else
                                                             height_tr = 0
                                                         End If
@@ -186,16 +186,16 @@ Public Class TANK_8
 
                                                 Else
                                                     If f_value = 148 Then   'kPa
-                                                        If Sensordb(lvol, 8) > Sensordb(lvol, 17) Then
-                                                            height = (Sensordb(lvol, 8) - TOLEVEL_EMPTY_M) / vm
+                                                        If Sensordb(sensorRow, 8) > Sensordb(sensorRow, 17) Then
+                                                            height = (Sensordb(sensorRow, 8) - TOLEVEL_EMPTY_M) / vm
                                                         Else
-                                                            height = (Sensordb(lvol, 8) - TOLEVEL_FULL_M) / vf
+                                                            height = (Sensordb(sensorRow, 8) - TOLEVEL_FULL_M) / vf
                                                         End If
-                                                        If Sensordb(lvol, 9) > Sensordb(lvol, 17) Then
-                                                            height_tr = (Sensordb(lvol, 9) - TOLEVEL_EMPTY_M) / vm
+                                                        If Sensordb(sensorRow, 9) > Sensordb(sensorRow, 17) Then
+                                                            height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_EMPTY_M) / vm
                                                         Else
-                                                            If Sensordb(lvol, 9) > 0 Then
-                                                                height_tr = (Sensordb(lvol, 9) - TOLEVEL_FULL_M) / vf
+                                                            If Sensordb(sensorRow, 9) > 0 Then
+                                                                height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_FULL_M) / vf
                                                             Else
                                                                 height_tr = 0
                                                             End If
@@ -203,16 +203,16 @@ Public Class TANK_8
 
                                                     Else
                                                         If f_value = 51 Then ' ft  H2O
-                                                            If Sensordb(lvol, 8) > Sensordb(lvol, 17) Then
-                                                                height = (Sensordb(lvol, 8) - TOLEVEL_EMPTY_M) / vm
+                                                            If Sensordb(sensorRow, 8) > Sensordb(sensorRow, 17) Then
+                                                                height = (Sensordb(sensorRow, 8) - TOLEVEL_EMPTY_M) / vm
                                                             Else
-                                                                height = (Sensordb(lvol, 8) - TOLEVEL_FULL_M) / vf
+                                                                height = (Sensordb(sensorRow, 8) - TOLEVEL_FULL_M) / vf
                                                             End If
-                                                            If Sensordb(lvol, 9) > Sensordb(lvol, 17) Then
-                                                                height_tr = (Sensordb(lvol, 9) - TOLEVEL_EMPTY_M) / vm
+                                                            If Sensordb(sensorRow, 9) > Sensordb(sensorRow, 17) Then
+                                                                height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_EMPTY_M) / vm
                                                             Else
-                                                                If Sensordb(lvol, 9) > 0 Then
-                                                                    height_tr = (Sensordb(lvol, 9) - TOLEVEL_FULL_M) / vf
+                                                                If Sensordb(sensorRow, 9) > 0 Then
+                                                                    height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_FULL_M) / vf
                                                                 Else
                                                                     height_tr = 0
                                                                 End If
@@ -220,16 +220,16 @@ Public Class TANK_8
 
                                                         Else
                                                             If f_value = 45 Then   'mm  H20
-                                                                If Sensordb(lvol, 8) > Sensordb(lvol, 17) Then
-                                                                    height = (Sensordb(lvol, 8) - TOLEVEL_EMPTY_M) / vm
+                                                                If Sensordb(sensorRow, 8) > Sensordb(sensorRow, 17) Then
+                                                                    height = (Sensordb(sensorRow, 8) - TOLEVEL_EMPTY_M) / vm
                                                                 Else
-                                                                    height = (Sensordb(lvol, 8) - TOLEVEL_FULL_M) / vf
+                                                                    height = (Sensordb(sensorRow, 8) - TOLEVEL_FULL_M) / vf
                                                                 End If
-                                                                If Sensordb(lvol, 9) > Sensordb(lvol, 17) Then
-                                                                    height_tr = (Sensordb(lvol, 9) - TOLEVEL_EMPTY_M) / vm
+                                                                If Sensordb(sensorRow, 9) > Sensordb(sensorRow, 17) Then
+                                                                    height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_EMPTY_M) / vm
                                                                 Else
-                                                                    If Sensordb(lvol, 9) > 0 Then
-                                                                        height_tr = (Sensordb(lvol, 9) - TOLEVEL_FULL_M) / vf
+                                                                    If Sensordb(sensorRow, 9) > 0 Then
+                                                                        height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_FULL_M) / vf
                                                                     Else
                                                                         height_tr = 0
                                                                     End If
@@ -237,32 +237,32 @@ Public Class TANK_8
 
                                                             Else
                                                                 If f_value = 25 Then   ' ft  H2O
-                                                                    If Sensordb(lvol, 8) > Sensordb(lvol, 17) Then
-                                                                        height = (Sensordb(lvol, 8) - TOLEVEL_EMPTY_M) / vm
+                                                                    If Sensordb(sensorRow, 8) > Sensordb(sensorRow, 17) Then
+                                                                        height = (Sensordb(sensorRow, 8) - TOLEVEL_EMPTY_M) / vm
                                                                     Else
-                                                                        height = (Sensordb(lvol, 8) - TOLEVEL_FULL_M) / vf
+                                                                        height = (Sensordb(sensorRow, 8) - TOLEVEL_FULL_M) / vf
                                                                     End If
-                                                                    If Sensordb(lvol, 9) > Sensordb(lvol, 17) Then
-                                                                        height_tr = (Sensordb(lvol, 9) - TOLEVEL_EMPTY_M) / vm
+                                                                    If Sensordb(sensorRow, 9) > Sensordb(sensorRow, 17) Then
+                                                                        height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_EMPTY_M) / vm
                                                                     Else
-                                                                        If Sensordb(lvol, 9) > 0 Then
-                                                                            height_tr = (Sensordb(lvol, 9) - TOLEVEL_FULL_M) / vf
+                                                                        If Sensordb(sensorRow, 9) > 0 Then
+                                                                            height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_FULL_M) / vf
                                                                         Else
                                                                             height_tr = 0
                                                                         End If
                                                                     End If
                                                                 Else
                                                                     If f_value = 15 Then      'mm H2O
-                                                                        If Sensordb(lvol, 8) > Sensordb(lvol, 17) Then
-                                                                            height = (Sensordb(lvol, 8) - TOLEVEL_EMPTY_M) / vm
+                                                                        If Sensordb(sensorRow, 8) > Sensordb(sensorRow, 17) Then
+                                                                            height = (Sensordb(sensorRow, 8) - TOLEVEL_EMPTY_M) / vm
                                                                         Else
-                                                                            height = (Sensordb(lvol, 8) - TOLEVEL_FULL_M) / vf
+                                                                            height = (Sensordb(sensorRow, 8) - TOLEVEL_FULL_M) / vf
                                                                         End If
-                                                                        If Sensordb(lvol, 9) > Sensordb(lvol, 17) Then
-                                                                            height_tr = (Sensordb(lvol, 9) - TOLEVEL_EMPTY_M) / vm
+                                                                        If Sensordb(sensorRow, 9) > Sensordb(sensorRow, 17) Then
+                                                                            height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_EMPTY_M) / vm
                                                                         Else
-                                                                            If Sensordb(lvol, 9) > 0 Then
-                                                                                height_tr = (Sensordb(lvol, 9) - TOLEVEL_FULL_M) / vf
+                                                                            If Sensordb(sensorRow, 9) > 0 Then
+                                                                                height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_FULL_M) / vf
                                                                             Else
                                                                                 height_tr = 0
                                                                             End If
@@ -270,16 +270,16 @@ Public Class TANK_8
 
                                                                     Else
                                                                         If f_value = 17 Then   ' ft  H2O
-                                                                            If Sensordb(lvol, 8) > Sensordb(lvol, 17) Then
-                                                                                height = (Sensordb(lvol, 8) - TOLEVEL_EMPTY_M) / vm
+                                                                            If Sensordb(sensorRow, 8) > Sensordb(sensorRow, 17) Then
+                                                                                height = (Sensordb(sensorRow, 8) - TOLEVEL_EMPTY_M) / vm
                                                                             Else
-                                                                                height = (Sensordb(lvol, 8) - TOLEVEL_FULL_M) / vf
+                                                                                height = (Sensordb(sensorRow, 8) - TOLEVEL_FULL_M) / vf
                                                                             End If
-                                                                            If Sensordb(lvol, 9) > Sensordb(lvol, 17) Then
-                                                                                height_tr = (Sensordb(lvol, 9) - TOLEVEL_EMPTY_M) / vm
+                                                                            If Sensordb(sensorRow, 9) > Sensordb(sensorRow, 17) Then
+                                                                                height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_EMPTY_M) / vm
                                                                             Else
-                                                                                If Sensordb(lvol, 9) > 0 Then
-                                                                                    height_tr = (Sensordb(lvol, 9) - TOLEVEL_FULL_M) / vf
+                                                                                If Sensordb(sensorRow, 9) > 0 Then
+                                                                                    height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_FULL_M) / vf
                                                                                 Else
                                                                                     height_tr = 0
                                                                                 End If
@@ -287,16 +287,16 @@ Public Class TANK_8
 
                                                                         Else
                                                                             If f_value = 16 Then  'cm  H2O
-                                                                                If Sensordb(lvol, 8) > Sensordb(lvol, 17) Then
-                                                                                    height = (Sensordb(lvol, 8) - TOLEVEL_EMPTY_M) / vm
+                                                                                If Sensordb(sensorRow, 8) > Sensordb(sensorRow, 17) Then
+                                                                                    height = (Sensordb(sensorRow, 8) - TOLEVEL_EMPTY_M) / vm
                                                                                 Else
-                                                                                    height = (Sensordb(lvol, 8) - TOLEVEL_FULL_M) / vf
+                                                                                    height = (Sensordb(sensorRow, 8) - TOLEVEL_FULL_M) / vf
                                                                                 End If
-                                                                                If Sensordb(lvol, 9) > Sensordb(lvol, 17) Then
-                                                                                    height_tr = (Sensordb(lvol, 9) - TOLEVEL_EMPTY_M) / vm
+                                                                                If Sensordb(sensorRow, 9) > Sensordb(sensorRow, 17) Then
+                                                                                    height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_EMPTY_M) / vm
                                                                                 Else
-                                                                                    If Sensordb(lvol, 9) > 0 Then
-                                                                                        height_tr = (Sensordb(lvol, 9) - TOLEVEL_FULL_M) / vf
+                                                                                    If Sensordb(sensorRow, 9) > 0 Then
+                                                                                        height_tr = (Sensordb(sensorRow, 9) - TOLEVEL_FULL_M) / vf
                                                                                     Else
                                                                                         height_tr = 0
                                                                                     End If
@@ -405,12 +405,12 @@ Public Class TANK_8
                                 ' path and column 23 as meters on the SI path. If the result would
                                 ' be negative, slevel stays empty and f_value_str stays 0.
                                 If SIUNITS = 0 Then
-                                    If TOLEVEL_EMPTY1 >= TOLEVEL_FULL1 And TOLEVEL_EMPTY1 - Sensordb(lvol, 22) / 12 >= 0 Then
+                                    If TOLEVEL_EMPTY1 >= TOLEVEL_FULL1 And TOLEVEL_EMPTY1 - Sensordb(sensorRow, 22) / 12 >= 0 Then
                                         ' f_value_str is in feet here. The displayed text uses the
                                         ' same difference in inches. Example: height 75 and column
                                         ' 22 = 15 give 5.00 ft and "5Ft 0.00inch".
-                                        f_value_str = TOLEVEL_EMPTY1 - Sensordb(lvol, 22) / 12
-                                        w_k = height - Sensordb(lvol, 22)
+                                        f_value_str = TOLEVEL_EMPTY1 - Sensordb(sensorRow, 22) / 12
+                                        w_k = height - Sensordb(sensorRow, 22)
                                         If w_k > 0 Then
 
                                             inch = w_k - (Int(w_k) \ 12) * 12
@@ -422,9 +422,9 @@ Public Class TANK_8
 
                                         slevel = String.Format("{0:0}", feet) + "Ft " + String.Format("{0:0.00}", inch) + "inch"
                                     Else
-                                        If TOLEVEL_EMPTY1 < TOLEVEL_FULL1 And TOLEVEL_FULL1 - Sensordb(lvol, 22) / 12 >= 0 Then
-                                            f_value_str = TOLEVEL_FULL1 - Sensordb(lvol, 22) / 12
-                                            w_k = height_tr - Sensordb(lvol, 22)
+                                        If TOLEVEL_EMPTY1 < TOLEVEL_FULL1 And TOLEVEL_FULL1 - Sensordb(sensorRow, 22) / 12 >= 0 Then
+                                            f_value_str = TOLEVEL_FULL1 - Sensordb(sensorRow, 22) / 12
+                                            w_k = height_tr - Sensordb(sensorRow, 22)
                                             If w_k > 0 Then
 
                                                 inch = w_k - (Int(w_k) \ 12) * 12
@@ -440,13 +440,13 @@ Public Class TANK_8
 
                                     End If
                                 Else
-                                    If TOLEVEL_EMPTY1 >= TOLEVEL_FULL1 And TOLEVEL_EMPTY1 - Sensordb(lvol, 23) >= 0 Then
-                                        f_value_str = TOLEVEL_EMPTY1 - Sensordb(lvol, 23)
-                                        slevel = String.Format("{0:0.000}", (TOLEVEL_EMPTY1 - Sensordb(lvol, 23))) + " meter"
+                                    If TOLEVEL_EMPTY1 >= TOLEVEL_FULL1 And TOLEVEL_EMPTY1 - Sensordb(sensorRow, 23) >= 0 Then
+                                        f_value_str = TOLEVEL_EMPTY1 - Sensordb(sensorRow, 23)
+                                        slevel = String.Format("{0:0.000}", (TOLEVEL_EMPTY1 - Sensordb(sensorRow, 23))) + " meter"
                                     Else
-                                        If TOLEVEL_EMPTY1 < TOLEVEL_FULL1 And TOLEVEL_FULL1 - Sensordb(lvol, 23) >= 0 Then
-                                            f_value_str = TOLEVEL_FULL1 - Sensordb(lvol, 23)
-                                            slevel = String.Format("{0:0.000}", (TOLEVEL_FULL1 - Sensordb(lvol, 23))) + " meter"
+                                        If TOLEVEL_EMPTY1 < TOLEVEL_FULL1 And TOLEVEL_FULL1 - Sensordb(sensorRow, 23) >= 0 Then
+                                            f_value_str = TOLEVEL_FULL1 - Sensordb(sensorRow, 23)
+                                            slevel = String.Format("{0:0.000}", (TOLEVEL_FULL1 - Sensordb(sensorRow, 23))) + " meter"
 
                                         End If
                                     End If
@@ -502,7 +502,7 @@ Public Class TANK_8
                                     ' Only the two characters after "=" are taken as the ID,
                                     ' matching the "  ID=" format written to TNK_IDX.TXT on save.
                                     Dim lid As Object = Mid(lstr1, pos + 1, 2)
-                                    If lid = Sensordb(lvol, 0) And VMETER.Text <> "" And Sensordb(lvol, 23) <> 0 And Sensordb(lvol, 22) <> 0 Then
+                                    If lid = Sensordb(sensorRow, 0) And VMETER.Text <> "" And Sensordb(sensorRow, 23) <> 0 And Sensordb(sensorRow, 22) <> 0 Then
 
                                         CUSTOM_TANKS.items(m + 1).Controls.Item(1).Text = "Volume " + lvstr
                                         CUSTOM_TANKS.items(m + 1).Controls.Item(0).Text = "Mass " + lstr

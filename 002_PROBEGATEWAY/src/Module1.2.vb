@@ -7,8 +7,8 @@ Module Module1
 #Region "update screen"
     ''' <summary>
     ''' Handles one reply from the serial bus per call, by one of three paths. While modbFP is not
-    ''' ch4, the selected sensor's calibration registers are read, one per reply, into working
-    ''' variables. Once modbFP is ch4, each reply is a live distance that is converted to level and
+    ''' 21, the selected sensor's calibration registers are read, one per reply, into working
+    ''' variables. Once modbFP is 21, each reply is a live distance that is converted to level and
     ''' current. With scanDB = 1, registers are copied raw into the Sensordb row at Soffset.
     ''' </summary>
     Public Function UpdateScreen() As Integer
@@ -21,7 +21,7 @@ Module Module1
         WorkBuff = InBuffer
         InBuffer = ""
         '///////////////////////////////////back
-        If (WorkBuff <> "") And (ModRTUready = 2) And (modbFP <> ch4) And (scanDB = 0) Then
+        If (WorkBuff <> "") And (ModRTUready = 2) And (modbFP <> 21) And (scanDB = 0) Then
             ' Keeps the alarm button in step with dzwo while calibration is read; a dzwo value
             ' other than 0 or 1 leaves the text unchanged.
             If dzwo(SelSID0) = 0 Then
@@ -36,9 +36,9 @@ Module Module1
                 Case 0
                     SenFrq = AscW(Mid(WorkBuff, 5, 1))
                     ' In a single-line If the Else covers both statements. A frequency at or below
-                    ' echoCur1 marks the sensor as radar and forces SenFrq to 0, which selects the
+                    ' 10 marks the sensor as radar and forces SenFrq to 0, which selects the
                     ' three-segment conversion.
-                    If SenFrq > echoCur1 Then Radar = 0 Else SenFrq = 0 : Radar = 1
+                    If SenFrq > 10 Then Radar = 0 Else SenFrq = 0 : Radar = 1
                     modbFP = 1
                 Case 1
                     ' Registers hold values scaled by 100 or 10. rb uses 100 for radar and 10
@@ -75,41 +75,41 @@ Module Module1
                     ' are joined only when the current is computed.
                     cal20L = AscW(Mid(WorkBuff, 5, 1))
                     cal20H = AscW(Mid(WorkBuff, 4, 1))
-                    modbFP = echoCur1
+                    modbFP = 10
                 Case 10
                     cal4L = AscW(Mid(WorkBuff, 5, 1))
                     cal4H = AscW(Mid(WorkBuff, 4, 1))
-                    modbFP = cntndata
+                    modbFP = 11
                 Case 11
                     SensorID = AscW(Mid(WorkBuff, 5, 1))
-                    modbFP = cl0
+                    modbFP = 12
                 Case 12
                     spanL = AscW(Mid(WorkBuff, 5, 1))
                     spanH = AscW(Mid(WorkBuff, 4, 1))
-                    modbFP = ch0
+                    modbFP = 13
                 Case 13
                     CTdisp = (B2I(AscW(Mid(WorkBuff, 4, 1)), AscW(Mid(WorkBuff, 5, 1)))) / 100.0
-                    modbFP = cl1
+                    modbFP = 14
                 Case 14
                     przeg = (B2I(AscW(Mid(WorkBuff, 4, 1)), AscW(Mid(WorkBuff, 5, 1))))
-                    modbFP = ch1
+                    modbFP = 15
                 Case 15
                     If Radar = 1 Then 'radar
                         przeg1 = (B2I(AscW(Mid(WorkBuff, 4, 1)), AscW(Mid(WorkBuff, 5, 1))))
                     End If
-                    modbFP = cl2
+                    modbFP = 16
                 Case 16
                     ' znak1 and znak2 are sign flags: 0 keeps rb and r0b positive, and any other
                     ' value negates them.
                     znak1 = AscW(Mid(WorkBuff, 5, 1))
                     znak2 = AscW(Mid(WorkBuff, 4, 1))
-                    ' Copies the coefficients into the set used for this frequency. 148 and ch1
-                    ' both write the f140 set, and BURST and ch2 both write the f45 set.
+                    ' Copies the coefficients into the set used for this frequency. 148 and 15
+                    ' both write the f140 set, and 45 and 17 both write the f45 set.
                     Select Case SenFrq
                         Case 0
                             switchP = przeg1 'Fisher switching point
                             switchP0 = przeg
-                        Case echoET1
+                        Case 64
                             switchP = przeg
                             f64a = ra
                             If znak1 = 0 Then f64b = rb Else f64b = -rb
@@ -139,31 +139,31 @@ Module Module1
                             If znak1 = 0 Then f52b = rb Else f52b = -rb
                             f52c = r0a
                             If znak2 = 0 Then f52d = r0b Else f52d = -r0b
-                        Case BURST
+                        Case 45
                             switchP = przeg
                             f45a = ra
                             If znak1 = 0 Then f45b = rb Else f45b = -rb
                             f45c = r0a
                             If znak2 = 0 Then f45d = r0b Else f45d = -r0b
-                        Case ch6
+                        Case 25
                             switchP = przeg
                             f25a = ra
                             If znak1 = 0 Then f25b = rb Else f25b = -rb
                             f25c = r0a
                             If znak2 = 0 Then f25d = r0b Else f25d = -r0b
-                        Case ch1
+                        Case 15
                             switchP = przeg
                             f140a = ra
                             If znak1 = 0 Then f140b = rb Else f140b = -rb
                             f140c = r0a
                             If znak2 = 0 Then f140d = r0b Else f140d = -r0b
-                        Case ch2
+                        Case 17
                             switchP = przeg
                             f45a = ra
                             If znak1 = 0 Then f45b = rb Else f45b = -rb
                             f45c = r0a
                             If znak2 = 0 Then f45d = r0b Else f45d = -r0b
-                        Case cl2 'custom for TANK #6
+                        Case 16 'custom for TANK #6
                             switchP = przeg
                             f80a = ra
                             If znak1 = 0 Then f80b = rb Else f80b = -rb
@@ -171,7 +171,7 @@ Module Module1
                             If znak2 = 0 Then f80d = r0b Else f80d = -r0b
                     End Select
                     ' The tank views start refreshing only after all calibration registers are in.
-                    ' Setting modbFP to ch4 then sends later replies down the measurement path.
+                    ' Setting modbFP to 21 then sends later replies down the measurement path.
                     CUSTOM_TANKS.Timer1.Enabled = True
                     TANK_1.Timer1.Enabled = True
                     TANK_2.Timer1.Enabled = True
@@ -181,16 +181,16 @@ Module Module1
                     TANK_6.Timer1.Enabled = True
                     TANK_7.Timer1.Enabled = True
                     TANK_8.Timer1.Enabled = True
-                    modbFP = ch4
+                    modbFP = 21
             End Select
             '///////////////////////////////////front
-        ElseIf (WorkBuff <> "") And (modbFP = ch4) And (ModRTUready = 2) And (scanDB = 0) Then
-            modbFP = ch4
+        ElseIf (WorkBuff <> "") And (modbFP = 21) And (ModRTUready = 2) And (scanDB = 0) Then
+            modbFP = 21
             ' In a measurement reply the first character is the sensor ID, matched against column
             ' 0 of Sensordb. When IDs repeat, the last matching row wins.
             SensorID = AscW(Mid(WorkBuff, 1, 1))
             myrecord = -1
-            For i = 0 To cl4
+            For i = 0 To 20
                 If Sensordb(i, 0) = SensorID Then
                     myrecord = i
                 End If
@@ -202,7 +202,7 @@ Module Module1
                 'UPLOADING CALIBRATIONS DATA
                 'LOADING NEW VALUES TO DATABASE
                 SenFrq = Sensordb(myrecord, 1)
-                If SenFrq > echoCur1 Then Radar = 0 Else SenFrq = 0 : Radar = 1
+                If SenFrq > 10 Then Radar = 0 Else SenFrq = 0 : Radar = 1
                 ra = Sensordb(myrecord, 2) / 100.0F
                 If Radar = 0 Then
                     rb = Sensordb(myrecord, 3) / 10.0F
@@ -215,21 +215,21 @@ Module Module1
                 r1b = Sensordb(myrecord, 7) / 10.0F
                 ETCdist = Sensordb(myrecord, 8)
                 FTCdist = Sensordb(myrecord, 9)
-                cal20L = Sensordb(myrecord, echoCur1)
-                cal20H = Sensordb(myrecord, cntndata)
-                cal4L = Sensordb(myrecord, cl0)
-                cal4H = Sensordb(myrecord, ch0)
-                spanL = Sensordb(myrecord, cl1)
-                spanH = Sensordb(myrecord, ch1)
-                CTdisp = Sensordb(myrecord, cl2) / 100.0F
-                przeg = Sensordb(myrecord, ch2)
-                If Radar = 1 Then przeg1 = Sensordb(myrecord, cl3)
-                znak1 = Sensordb(myrecord, ch3)
-                znak2 = Sensordb(myrecord, cl4)
+                cal20L = Sensordb(myrecord, 10)
+                cal20H = Sensordb(myrecord, 11)
+                cal4L = Sensordb(myrecord, 12)
+                cal4H = Sensordb(myrecord, 13)
+                spanL = Sensordb(myrecord, 14)
+                spanH = Sensordb(myrecord, 15)
+                CTdisp = Sensordb(myrecord, 16) / 100.0F
+                przeg = Sensordb(myrecord, 17)
+                If Radar = 1 Then przeg1 = Sensordb(myrecord, 18)
+                znak1 = Sensordb(myrecord, 19)
+                znak2 = Sensordb(myrecord, 20)
                 '///////////////////////////////////////////////////////////////////////////
                 CTdist = (B2I(AscW(Mid(WorkBuff, 4, 1)), AscW(Mid(WorkBuff, 5, 1))))
-                ' The raw distance is saved in column ch4 of the row before conversion.
-                Sensordb(myrecord, ch4) = CTdist
+                ' The raw distance is saved in column 21 of the row before conversion.
+                Sensordb(myrecord, 21) = CTdist
                 dzwonek = 1
                 Form1.Label16.Text = HHalarm(SelSID0)
                 Form1.Label17.Text = Halarm(SelSID0)
@@ -266,7 +266,7 @@ Module Module1
                     Case 0
                         switchP = przeg1 'Fisher switching point
                         switchP0 = przeg
-                    Case echoET1
+                    Case 64
                         switchP = przeg
                         f64a = ra
                         If znak1 = 0 Then f64b = rb Else f64b = -rb
@@ -296,31 +296,31 @@ Module Module1
                         If znak1 = 0 Then f52b = rb Else f52b = -rb
                         f52c = r0a
                         If znak2 = 0 Then f52d = r0b Else f52d = -r0b
-                    Case BURST
+                    Case 45
                         switchP = przeg
                         f45a = ra
                         If znak1 = 0 Then f45b = rb Else f45b = -rb
                         f45c = r0a
                         If znak2 = 0 Then f45d = r0b Else f45d = -r0b
-                    Case ch6
+                    Case 25
                         switchP = przeg
                         f25a = ra
                         If znak1 = 0 Then f25b = rb Else f25b = -rb
                         f25c = r0a
                         If znak2 = 0 Then f25d = r0b Else f25d = -r0b
-                    Case ch1
+                    Case 15
                         switchP = przeg
                         f140a = ra
                         If znak1 = 0 Then f140b = rb Else f140b = -rb
                         f140c = r0a
                         If znak2 = 0 Then f140d = r0b Else f140d = -r0b
-                    Case ch2
+                    Case 17
                         switchP = przeg
                         f45a = ra
                         If znak1 = 0 Then f45b = rb Else f45b = -rb
                         f45c = r0a
                         If znak2 = 0 Then f45d = r0b Else f45d = -r0b
-                    Case cl2 'custom for TANK #6
+                    Case 16 'custom for TANK #6
                         switchP = przeg
                         f80a = ra
                         If znak1 = 0 Then f80b = rb Else f80b = -rb
@@ -341,7 +341,7 @@ Module Module1
                         Else
                             CTdisp = (CTdist - r0b) / r0a
                         End If
-                    Case echoET1
+                    Case 64
                         If CTdist > switchP Then CTdisp = (CTdist - f64b) / f64a Else CTdisp = (CTdist - f64d) / f64c
                     Case 69
                         If CTdist > switchP Then CTdisp = (CTdist - f69b) / f69a Else CTdisp = (CTdist - f69d) / f69c
@@ -351,15 +351,15 @@ Module Module1
                         If CTdist > switchP Then CTdisp = (CTdist - f140b) / f140a Else CTdisp = (CTdist - f140d) / f140c
                     Case 51
                         If CTdist > switchP Then CTdisp = (CTdist - f52b) / f52a Else CTdisp = (CTdist - f52d) / f52c
-                    Case BURST
+                    Case 45
                         If CTdist > switchP Then CTdisp = (CTdist - f45b) / f45a Else CTdisp = (CTdist - f45d) / f45c
-                    Case ch6
+                    Case 25
                         If CTdist > switchP Then CTdisp = (CTdist - f25b) / f25a Else CTdisp = (CTdist - f25d) / f25c
-                    Case ch1
+                    Case 15
                         If CTdist > switchP Then CTdisp = (CTdist - f140b) / f140a Else CTdisp = (CTdist - f140d) / f140c
-                    Case ch2
+                    Case 17
                         If CTdist > switchP Then CTdisp = (CTdist - f45b) / f45a Else CTdisp = (CTdist - f45d) / f45c
-                    Case cl2
+                    Case 16
                         If CTdist > switchP Then CTdisp = (CTdist - f80b) / f80a Else CTdisp = (CTdist - f80d) / f80c
                 End Select
 
@@ -371,9 +371,9 @@ Module Module1
                 ' level.
                 If CTdisp > 0 Then
                     T_FEET = CTdisp ' Dec 16, 2009
-                    Sensordb(myrecord, cl5) = Math.Round(T_FEET, 2, MidpointRounding.AwayFromZero)
+                    Sensordb(myrecord, 22) = Math.Round(T_FEET, 2, MidpointRounding.AwayFromZero)
                     T_METER = savmetr
-                    Sensordb(myrecord, ch5) = Math.Round(T_METER, 3, MidpointRounding.AwayFromZero)
+                    Sensordb(myrecord, 23) = Math.Round(T_METER, 3, MidpointRounding.AwayFromZero)
                 End If
 
                 hitlim = B2I(cal20H, cal20L)
@@ -388,9 +388,9 @@ Module Module1
                 ' Values under 4 are raised to 4 before scaling; values above 20 are replaced by a
                 ' fixed value.
                 If (pomiarMA < 4) Then tint = 4
-                If (pomiarMA > 20) Then tint = cl4
-                arrpomiar(2) = 100 * (tint / cl2) - ch6
-                Sensordb(myrecord, cl6) = arrpomiar(2)
+                If (pomiarMA > 20) Then tint = 20
+                arrpomiar(2) = 100 * (tint / 16) - 25
+                Sensordb(myrecord, 24) = arrpomiar(2)
                 MODINI = 1
                 ' TANK_1's timer stands for all nine views, and they are re-enabled together only
                 ' when it is off.
@@ -415,7 +415,7 @@ Module Module1
                     SenFrq = AscW(Mid(WorkBuff, 5, 1))
                     ' Radar rows are stored with frequency 0, the value the conversion switches
                     ' on.
-                    If SenFrq > echoCur1 Then Radar = 0 Else SenFrq = 0 : Radar = 1
+                    If SenFrq > 10 Then Radar = 0 Else SenFrq = 0 : Radar = 1
                     Sensordb(Soffset, 1) = SenFrq
                     modbFP = 1
                 Case 1
@@ -447,35 +447,35 @@ Module Module1
                     Sensordb(Soffset, 9) = B2I(AscW(Mid(WorkBuff, 4, 1)), AscW(Mid(WorkBuff, 5, 1)))
                     modbFP = 9
                 Case 9
-                    Sensordb(Soffset, echoCur1) = (AscW(Mid(WorkBuff, 5, 1)))
-                    Sensordb(Soffset, cntndata) = (AscW(Mid(WorkBuff, 4, 1)))
-                    modbFP = echoCur1
+                    Sensordb(Soffset, 10) = (AscW(Mid(WorkBuff, 5, 1)))
+                    Sensordb(Soffset, 11) = (AscW(Mid(WorkBuff, 4, 1)))
+                    modbFP = 10
                 Case 10
-                    Sensordb(Soffset, cl0) = (AscW(Mid(WorkBuff, 5, 1)))
-                    Sensordb(Soffset, ch0) = (AscW(Mid(WorkBuff, 4, 1)))
-                    modbFP = cntndata
+                    Sensordb(Soffset, 12) = (AscW(Mid(WorkBuff, 5, 1)))
+                    Sensordb(Soffset, 13) = (AscW(Mid(WorkBuff, 4, 1)))
+                    modbFP = 11
                 Case 11
                     Sensordb(Soffset, 0) = AscW(Mid(WorkBuff, 5, 1))
-                    modbFP = cl0
+                    modbFP = 12
                 Case 12
-                    Sensordb(Soffset, cl1) = (AscW(Mid(WorkBuff, 5, 1)))
-                    Sensordb(Soffset, ch1) = (AscW(Mid(WorkBuff, 4, 1)))
-                    modbFP = ch0
+                    Sensordb(Soffset, 14) = (AscW(Mid(WorkBuff, 5, 1)))
+                    Sensordb(Soffset, 15) = (AscW(Mid(WorkBuff, 4, 1)))
+                    modbFP = 13
                 Case 13
-                    Sensordb(Soffset, cl2) = (B2I(AscW(Mid(WorkBuff, 4, 1)), (AscW(Mid(WorkBuff, 5, 1)))))
-                    modbFP = cl1
+                    Sensordb(Soffset, 16) = (B2I(AscW(Mid(WorkBuff, 4, 1)), (AscW(Mid(WorkBuff, 5, 1)))))
+                    modbFP = 14
                 Case 14
-                    Sensordb(Soffset, ch2) = (B2I(AscW(Mid(WorkBuff, 4, 1)), AscW(Mid(WorkBuff, 5, 1))))
-                    modbFP = ch1
+                    Sensordb(Soffset, 17) = (B2I(AscW(Mid(WorkBuff, 4, 1)), AscW(Mid(WorkBuff, 5, 1))))
+                    modbFP = 15
                 Case 15 'przeg1 for radar
                     If Radar = 1 Then
-                        Sensordb(Soffset, cl3) = (B2I(AscW(Mid(WorkBuff, 4, 1)), AscW(Mid(WorkBuff, 5, 1))))
+                        Sensordb(Soffset, 18) = (B2I(AscW(Mid(WorkBuff, 4, 1)), AscW(Mid(WorkBuff, 5, 1))))
                     End If
-                    modbFP = cl2
+                    modbFP = 16
                 Case 16 'znak1, znak2
-                    Sensordb(Soffset, ch3) = AscW(Mid(WorkBuff, 5, 1))
-                    Sensordb(Soffset, cl4) = AscW(Mid(WorkBuff, 4, 1))
-                    modbFP = ch2
+                    Sensordb(Soffset, 19) = AscW(Mid(WorkBuff, 5, 1))
+                    Sensordb(Soffset, 20) = AscW(Mid(WorkBuff, 4, 1))
+                    modbFP = 17
             End Select
         End If
     End Function 'Update Screen

@@ -6,8 +6,6 @@ Partial Module Module1
     Public selDia As Single
 
     Public Const Pecho1 As Integer = 46
-    Public Const echoET1 As Integer = 64
-    Public Const echoCur1 As Integer = 10
 
     ' Radar values:
     Public Const ch0 As Integer = 13
@@ -22,7 +20,6 @@ Partial Module Module1
     Public Const ch5 As Integer = 23
     Public Const cl6 As Integer = 24
     Public Const ch6 As Integer = 25
-    Public Const BURST As Integer = 45
 
     Public Const ClR1 As Double = 17.5
     Public Const CalD1 As Double = 126.75
@@ -420,9 +417,9 @@ Partial Module Module1
 
         Dim echar As Byte
         echar = CByte(AscW(Mid(InBuffer, 2, 1)))
-        ' A reply other than Pecho1 after at least one line resends the same OutBuffer1 without
+        ' A reply other than "." after at least one line resends the same OutBuffer1 without
         ' reading a new line. With LineCount = 0, any reply reads the first line.
-        If echar <> Pecho1 And LineCount > 0 Then
+        If echar <> AscW(".") And LineCount > 0 Then
             SendToSensor()
             Form4.Label3.Text = ChrW(echar) & " " & LineCount & _
             "  " & OutBuffer1
@@ -470,13 +467,13 @@ Partial Module Module1
         End If
     End Function
     ''' <summary>
-    ''' This copies PeakTab(1) through PeakTab(echoCur1) into chart rows 1 to 10, column 1. PeakTab
+    ''' This copies PeakTab(1) through PeakTab(10) into chart rows 1 to 10, column 1. PeakTab
     ''' needs an upper bound of at least 10, and index 0 is not used.
     ''' </summary>
     Public Function PeakWidth() As Integer
 
         Dim lindex As Integer
-        For lindex = 1 To echoCur1
+        For lindex = 1 To 10
             With echo_form.MSChart4
                 .Row = lindex
                 .Column = 1

@@ -12,10 +12,7 @@ Partial Module Module1
     Public SoftRev As Integer
     Public NBpoints As Integer
     Public Const Pecho0 As Integer = 47
-    Public Const FRQ As Integer = 60
     Public Const echoFT0 As Integer = 65
-    Public Const cntndata As Integer = 11
-    Public Const rd2 As Integer = 30
 
     Public psize As Integer
     Public FreezeProfile As Integer
@@ -54,7 +51,7 @@ Partial Module Module1
                     Else
                         Data0 = AscW(Mid(InBuffer, ind + 2, 1))
                     End If
-                    If Data0 > FRQ Then
+                    If Data0 > 60 Then
                         ptemp = 1
                         Exit For
                     End If
@@ -87,8 +84,8 @@ Partial Module Module1
                         With Form3.MSChart1
                             .Row = ind + (zz * echoFT0)
                             .Column = 1
-                            If ProfTab(ind + (zz * echoFT0)) < ch1 Then
-                                ProfTab(ind + (zz * echoFT0)) = cl2
+                            If ProfTab(ind + (zz * echoFT0)) < 15 Then
+                                ProfTab(ind + (zz * echoFT0)) = 16
                             End If
                             .Data = ProfTab(ind + (zz * echoFT0))
                         End With
@@ -102,7 +99,7 @@ Partial Module Module1
             If Radar = 0 Then
                 Scurs = SenFrq
                 Select Case CInt(Scurs)
-                    Case ch6
+                    Case 25
                         markerD = markerD \ 1
                         loc = B2I(A1, A0) \ 35
                         cnt = loc * 52
@@ -124,7 +121,7 @@ Partial Module Module1
                                 End If
                             Next ind
                         End If
-                    Case echoET1
+                    Case 64
                         loc = B2I(A1, A0) \ 70
                         cnt = loc * 52
                         If cnt < 1500 Then
@@ -189,7 +186,7 @@ Partial Module Module1
                             Next ind
                         End If
 
-                    Case BURST
+                    Case 45
                         loc = B2I(A1, A0) \ 70
                         cnt = loc * 52
                         If cnt < 1500 Then
@@ -292,20 +289,20 @@ Partial Module Module1
                     Select Case CInt(Scurs)
                         Case 0
                             psize = 4
-                        Case echoET1
-                            psize = echoCur1
+                        Case 64
+                            psize = 10
                         Case 69
-                            psize = echoCur1
+                            psize = 10
                         Case 80
                             psize = 5
                         Case 148
                             psize = 5
                         Case 51
-                            psize = cl4
+                            psize = 20
                         Case 45
-                            psize = cl4
+                            psize = 20
                         Case 25
-                            psize = rd2
+                            psize = 30
                     End Select
                     If miniprobe = 0 And zz = psize - 2 Then
                         EchoProfile = 1
@@ -374,8 +371,8 @@ Partial Module Module1
                         With Form3.MSChart1
                             .Row = ind + (zz * echoFT0)
                             .Column = 1
-                            If ProfTab(ind + (zz * echoFT0)) < ch1 Then
-                                ProfTab(ind + (zz * echoFT0)) = cl2
+                            If ProfTab(ind + (zz * echoFT0)) < 15 Then
+                                ProfTab(ind + (zz * echoFT0)) = 16
                             End If
                             .Data = ProfTab(ind + (zz * echoFT0))
                         End With
@@ -389,7 +386,7 @@ Partial Module Module1
             If Radar = 0 Then
                 Scurs = SenFrq
                 Select Case CInt(Scurs)
-                    Case ch6
+                    Case 25
                         markerD = markerD \ 1
                         loc = B2I(A1, A0) \ 35
                         cnt = loc * 52
@@ -412,7 +409,7 @@ Partial Module Module1
                                 End If
                             Next ind
                         End If
-                    Case echoET1
+                    Case 64
                         loc = B2I(A1, A0) \ 70
                         cnt = loc * 52
                         If cnt < 500 Then
@@ -477,7 +474,7 @@ Partial Module Module1
                             Next ind
                         End If
 
-                    Case BURST
+                    Case 45
                         loc = B2I(A1, A0) \ 70
                         cnt = loc * 52
                         If cnt < 500 Then
@@ -579,20 +576,20 @@ Partial Module Module1
                     Select Case CInt(Scurs)
                         Case 0
                             psize = 4
-                        Case echoET1
-                            psize = echoCur1
+                        Case 64
+                            psize = 10
                         Case 69
-                            psize = echoCur1
+                            psize = 10
                         Case 80
                             psize = 5
                         Case 148
                             psize = 5
                         Case 51
-                            psize = cl4
+                            psize = 20
                         Case 45
-                            psize = cl4
+                            psize = 20
                         Case 25
-                            psize = rd2
+                            psize = 30
                     End Select
                     If zz = psize - 2 Then
                         EchoProfile = 1
@@ -607,13 +604,13 @@ Partial Module Module1
                         Exit Function
                     End If
                     If Radar = 1 And zz = 9 Then
-                        psize = echoCur1
+                        psize = 10
                         EchoProfile = 1
                         form3fl = 0
                         Exit Function
                     End If
-                    If Radar = 1 And zz = cntndata Then
-                        psize = cl0
+                    If Radar = 1 And zz = 11 Then
+                        psize = 12
                         EchoProfile = 1
                         form3fl = 0
                         Exit Function

@@ -181,7 +181,7 @@ Module Module1
         objStreamWr = IO.File.AppendText(locpath + "\um_PROBE\GatewayPC_NET\AlarmSAV.txt")
         ' The loop is inclusive, so it writes 21 values (0 to 20). ALARMFt needs at least 21
         ' elements.
-        For nonro = 0 To cl4
+        For nonro = 0 To 20
             objStreamWr.WriteLine(ALARMFt(nonro))
         Next nonro
         objStreamWr.Close()

@@ -222,13 +222,13 @@ Partial Module Module1
             End Select
             CmdAck = 0
             ' An uploaded sensor's last step (modbFP = 17) has nothing to read: Timer1 moves the scan on.
-            If scanDB = 1 And modbFP = ch2 Then Exit Sub
+            If scanDB = 1 And modbFP = 17 Then Exit Sub
             If scanDB = 1 Then UploadFlag = 1 Else ini_speed = 0
-            If scanDB = 0 And modbFP = ch4 And SensorID = SelSID0 Then firstpass = 1
+            If scanDB = 0 And modbFP = 21 And SensorID = SelSID0 Then firstpass = 1
             ' Form3 closed (EchoProfile = 1, WAIT shown): no more segments are asked for, and Echo Profile may open again.
             If EchoProfile = 1 Then EchoProfile = 0 : profFlag = 0 : Form1.Label11.Visible = False
             ' Ultrasonic probes have no second switch point (register 15).
-            If scanDB = 0 And modbFP = ch1 And Radar = 0 Then modbFP = cl2
+            If scanDB = 0 And modbFP = 15 And Radar = 0 Then modbFP = 16
             id = SelSID0
             p1 = PICbuf(1)
             p2 = PICbuf(2)
@@ -270,17 +270,17 @@ Partial Module Module1
             Else
                 ReqFunc = 3 : ReqSub = 0 : p2 = 0 : p1 = 1
                 If RDsenID = 1 Then
-                    id = 0 : ReqReg = cntndata : RDsenID = 0
+                    id = 0 : ReqReg = 11 : RDsenID = 0
                 ElseIf Reread <> 0 Then
                     ReqReg = Reread
-                ElseIf AllSensorsStatus = 1 And scanDB = 0 And modbFP = ch4 Then
+                ElseIf AllSensorsStatus = 1 And scanDB = 0 And modbFP = 21 Then
                     ' Update All (SensorStatusForm): each listed sensor in turn is asked for its ID; one that leaves
                     ' three requests unanswered (retscn, counted by Timer1's timeout) is DOWN and the next is asked.
                     If retscn >= 3 Then SensorStatusForm.SENS_ST(Soffset).Text = "DOWN" : Soffset = Soffset + 1 : retscn = 0
                     If Soffset > SensorNB Then Soffset = 0
                     id = SensTab(Soffset)
-                    ReqReg = cntndata
-                ElseIf scanDB = 0 And modbFP = ch4 And ReqReg = ch4 Then
+                    ReqReg = 11
+                ElseIf scanDB = 0 And modbFP = 21 And ReqReg = 21 Then
                     ' After each live distance one data register of the probe (README; StoreData): in turn those of
                     ' the data windows open (22 Temp. Sensor, 23 Diagnostic, 24..33 Echo Chart), else 22 to 39.
                     Dim t As Boolean = temp_form.Visible, d As Boolean = diagnostic_form.Visible, e As Boolean = echo_form.Visible
@@ -358,7 +358,7 @@ Partial Module Module1
                 value = B2I(AscW(Mid(InBuffer, 4, 1)), AscW(Mid(InBuffer, 5, 1)))
                 If Reread <> 0 Then
                     ' A calibration count read back after a calibration: into the sensor's row and the working values.
-                    For row = 0 To cl4
+                    For row = 0 To 20
                         If Sensordb(row, 0) = SelSID0 Then Sensordb(row, Reread + 1) = value
                     Next
                     If Reread = 7 Then ETCdist = value Else FTCdist = value
@@ -367,7 +367,7 @@ Partial Module Module1
                     Form1.StatusBar1.Items(0).Text = "Sensor ID " & value
                 ElseIf ReqReg >= 22 And ReqReg <= 39 Then
                     StoreData(ReqReg, value)
-                ElseIf ReqReg = cntndata And scanDB = 0 And modbFP = ch4 Then
+                ElseIf ReqReg = 11 And scanDB = 0 And modbFP = 21 Then
                     ' A sensor asked by Update All answered (a reply after EXIT or after Update All started again is dropped).
                     If AllSensorsStatus = 1 And SensTab(Soffset) = OutBuffer(0) Then SensorStatusForm.SENS_ST(Soffset).Text = "UP" : Soffset = Soffset + 1 : retscn = 0
                 Else

@@ -5,10 +5,10 @@
 Public Class echo_form
 
     ''' <summary>
-    ''' Load runs inside echo_form.Show(), before PeakWidth() writes rows 1 to echoCur1 (10).
+    ''' Load runs inside echo_form.Show(), before PeakWidth() writes rows 1 to 10.
     ''' </summary>
     Private Sub echo_form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        MSChart4.RowCount = echoCur1
+        MSChart4.RowCount = 10
     End Sub
 
 End Class

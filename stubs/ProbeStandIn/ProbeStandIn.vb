@@ -12,8 +12,8 @@
 '
 ' Start values of every probe (all probes alike except reg 11 = its ID), and what the program makes of them
 ' (UpdateScreen in Module1.2.vb, B2I in Module1.3.vb, cal420 in Module1.4.vb):
-'   reg  0 = 12*256+45 = 3117  SoftRev 12 (high byte), SenFrq 45 (low byte): 45 > echoCur1 (10) so ultrasonic,
-'                              conversion case BURST (45), coefficients f45a..f45d
+'   reg  0 = 12*256+45 = 3117  SoftRev 12 (high byte), SenFrq 45 (low byte): 45 > 10 so ultrasonic,
+'                              conversion case 45, coefficients f45a..f45d
 '   reg  1 = 1000   ra  = 10.00 counts per inch           reg  2 = 200  rb  = 20.0 counts (offset), znak1 = 0
 '   reg  3 = 1000   r0a = 10.00 (near segment)            reg  4 = 200  r0b = 20.0,                 znak2 = 0
 '   reg  5 = 1000   r1a = 10.00 (radar only)              reg  6 = 200  r1b = 20.0 (radar only)
@@ -289,7 +289,7 @@ Class Probe
     ' (temperature, status flags, peak widths...) go here, or, when computed on each read, in ReadRegister.
     Shared Function StartValues() As Dictionary(Of Integer, Integer)
         Dim d As New Dictionary(Of Integer, Integer)()
-        d(0) = 12 * 256 + 45   ' SoftRev 12, SenFrq 45 kHz (ultrasonic, BURST)
+        d(0) = 12 * 256 + 45   ' SoftRev 12, SenFrq 45 kHz (ultrasonic, case 45)
         d(1) = 1000            ' ra * 100
         d(2) = 200             ' rb * 10
         d(3) = 1000            ' r0a * 100

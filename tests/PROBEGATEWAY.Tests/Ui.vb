@@ -31,7 +31,7 @@ Friend Module Ui
     Private Sub Start()
         If host IsNot Nothing Then Exit Sub
         DataRoot = Path.Combine(Path.GetTempPath(), "probe-gateway-tests-" & Process.GetCurrentProcess().Id)
-        Dim shipped = Path.Combine(RepoRoot, "002_PROBEGATEWAY/level")
+        Dim shipped = Path.Combine(RepoRoot, "level")
         For Each f In Directory.GetFiles(shipped, "*", SearchOption.AllDirectories)
             Dim target = DataRoot & f.Substring(shipped.Length)
             Directory.CreateDirectory(Path.GetDirectoryName(target))

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Echo chart window. Form1 shows it (Echo Chart button) and PeakWidth() (Module1.4) writes the
+''' Echo chart window. Form1 shows it (Echo Chart button) and PeakWidth() (Module1.UploadDownload) writes the
 ''' peak widths into MSChart4 rows 1 to 10, column 1.
 ''' </summary>
 Public Class echo_form

@@ -1,10 +1,10 @@
 ''' <summary>
-''' Factory-settings window. Form1's Factory Settings items (Form1.10) show it and make one frame
+''' Factory-settings window. Form1's Factory Settings items (Form1.FactoryCalibration) show it and make one frame
 ''' visible: Frame20mA / Frame4mA (DAC 20 mA / 4 mA calibration), Frame5 (Ntemp Radar) or Frame7
 ''' (Ntemp Transducer). Like the Form1 handlers, each SEND fills PICbuf(1) (low byte) and
 ''' PICbuf(2) (high byte) first and then raises the request flag with factory_set = 1; the link
 ''' sends the request.
-''' Label16 (" Ntemp= ...") sits below the frames, not inside one: Form1.10 TNtemp_Click writes it
+''' Label16 (" Ntemp= ...") sits below the frames, not inside one: Form1.FactoryCalibration TNtemp_Click writes it
 ''' while only Frame7 is shown, and the radar path (Frame5) raises NtempDisp for it.
 ''' </summary>
 Public Class factory

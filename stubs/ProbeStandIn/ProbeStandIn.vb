@@ -11,7 +11,7 @@
 ' is answered by the first probe (with its own ID in the reply). One line per request goes to stdout.
 '
 ' Start values of every probe (all probes alike except reg 11 = its ID), and what the program makes of them
-' (UpdateScreen in Module1.2.vb, B2I in Module1.3.vb, cal420 in Module1.4.vb):
+' (UpdateScreen in Module1.UpdateScreen.vb, B2I in Module1.Conversions.vb, cal420 in Module1.UploadDownload.vb):
 '   reg  0 = 12*256+45 = 3117  SoftRev 12 (high byte), SenFrq 45 (low byte): 45 > 10 so ultrasonic,
 '                              conversion case 45, coefficients f45a..f45d
 '   reg  1 = 1000   ra  = 10.00 counts per inch           reg  2 = 200  rb  = 20.0 counts (offset), znak1 = 0

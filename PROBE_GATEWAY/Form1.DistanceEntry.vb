@@ -749,7 +749,7 @@ Partial Public Class Form1
             If TankDist = 2 Then LOWfeet = 104 : LOWinch = 105
             If TankDist = 3 Then LOWfeet = 106 : LOWinch = 107
 
-            If Not Text1.Text = "" Then
+            If IsNumeric(Text1.Text) Then
                 ' The feet and INCH variables and the SAVEfeet/SAVEinch slots are reused for
                 ' metres and centimetres. What is saved is in whatever units were entered, not
                 ' converted.
@@ -760,7 +760,7 @@ Partial Public Class Form1
                 Exit Sub
             End If
 
-            If Not Text2.Text = "" Then
+            If IsNumeric(Text2.Text) Then
                 INCH = Text2.Text
                 INCH = INCH
             Else

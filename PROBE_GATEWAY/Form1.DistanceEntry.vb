@@ -33,7 +33,6 @@ Partial Public Class Form1
             ' saved, so the operator can retype.
             If IsNumeric(Text1.Text) Then
                 feet = Text1.Text
-                feet = feet
             Else
                 MsgBox("enter distance in feet")
                 Exit Sub
@@ -754,7 +753,6 @@ Partial Public Class Form1
                 ' metres and centimetres. What is saved is in whatever units were entered, not
                 ' converted.
                 feet = Text1.Text
-                feet = feet
             Else
                 MsgBox("enter distance in meters")
                 Exit Sub
@@ -762,7 +760,6 @@ Partial Public Class Form1
 
             If IsNumeric(Text2.Text) Then
                 INCH = Text2.Text
-                INCH = INCH
             Else
                 MsgBox("enter distance in centimeters")
                 Exit Sub

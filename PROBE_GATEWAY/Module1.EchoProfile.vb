@@ -29,7 +29,6 @@ Partial Module Module1
         Dim zz As Integer
         Dim loc As Long
         Dim Data0 As Integer
-        Dim Scurs As Integer
         Dim cnt As Long
         Dim loc1 As Integer
         Dim loc2 As Integer
@@ -97,10 +96,8 @@ Partial Module Module1
             A1 = AscW(Mid((WorkBuff), Pecho1, 1))
             markerD = B2I(A1, A0)
             If Radar = 0 Then
-                Scurs = SenFrq
-                Select Case CInt(Scurs)
+                Select Case SenFrq
                     Case 25
-                        markerD = markerD \ 1
                         loc = B2I(A1, A0) \ 35
                         cnt = loc * 52
                         If cnt < 1500 Then
@@ -164,7 +161,6 @@ Partial Module Module1
                             Next ind
                         End If
                     Case 51
-                        markerD = markerD \ 1
                         loc = B2I(A1, A0) \ 70
                         cnt = loc * 52
                         If cnt < 1500 Then
@@ -285,8 +281,7 @@ Partial Module Module1
             End If
             If logprof = 1 Then
                 If Radar = 0 Then
-                    Scurs = SenFrq
-                    Select Case CInt(Scurs)
+                    Select Case SenFrq
                         Case 0
                             psize = 4
                         Case 64
@@ -327,7 +322,6 @@ Partial Module Module1
 
     End Function
     Public Function DispProf() As Integer
-        Dim Scurs As Integer
         Dim Sid As Integer
         Dim A0 As Byte
         Dim A1 As Byte
@@ -384,10 +378,8 @@ Partial Module Module1
             A1 = AscW(Mid((WorkBuff), Pecho1, 1))
             markerD = B2I(A1, A0)
             If Radar = 0 Then
-                Scurs = SenFrq
-                Select Case CInt(Scurs)
+                Select Case SenFrq
                     Case 25
-                        markerD = markerD \ 1
                         loc = B2I(A1, A0) \ 35
                         cnt = loc * 52
                         If cnt < 500 Then
@@ -452,7 +444,6 @@ Partial Module Module1
                             Next ind
                         End If
                     Case 51
-                        markerD = markerD \ 1
                         loc = B2I(A1, A0) \ 70
                         cnt = loc * 52
                         If cnt < 500 Then
@@ -572,8 +563,7 @@ Partial Module Module1
             End If
             If logprof = 1 Then
                 If Radar = 0 Then
-                    Scurs = SenFrq
-                    Select Case CInt(Scurs)
+                    Select Case SenFrq
                         Case 0
                             psize = 4
                         Case 64

@@ -160,10 +160,9 @@ Partial Module Module1
                     ' With ra = 0 the raw AD value goes on unscaled.
                     aa = CLng((aa - rb) / ra)
                 End If
-                ' Integer division by 12, then the D2 format and CLng round trip, which keeps the
-                ' value. Values above 341 match no Case, so aa keeps the computed number and
-                ' radarRflag keeps its value from the previous frame.
-                aa = CLng(String.Format("{0:D2}", aa \ 12))
+                ' Integer division by 12. Values above 341 match no Case, so aa keeps the computed
+                ' number and radarRflag keeps its value from the previous frame.
+                aa = aa \ 12
                 ' Rounds the range to a fixed step. For example, a scaled AD of 1210 gives 1210 \
                 ' 12 = 100, which shows as 100 feet with radarRflag 2. Negative values fall into
                 ' the first step.
@@ -252,7 +251,7 @@ Partial Module Module1
                     If ra <> 0 Then
                         aa = CLng((aa - rb) / ra)
                     End If
-                    aa = CLng(String.Format("{0:D2}", aa \ 12))
+                    aa = aa \ 12
                     ' This table has no 34 step, so in pipe mode 19 to 51 all map to 50 with
                     ' radarRflag 1.
                     Select Case aa
@@ -275,12 +274,10 @@ Partial Module Module1
                             aa = 340
                             radarRflag = 7
                     End Select
-                    Dim aQ As Single
-                    aQ = feet
                     ' A ratio under 0.99 means a 2 foot pipe with DiamFac 0.9. For example,
                     ' Savetp2 = 80 and aa = 100 give 0.8. Otherwise the user's selDia is used, or
                     ' 3 feet when selDia is 0.
-                    If (aQ < 0.99F) Then
+                    If (feet < 0.99F) Then
                         feet = 2
                         DiamFac = 0.9
                     Else

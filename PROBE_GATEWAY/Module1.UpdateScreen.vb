@@ -370,10 +370,8 @@ Module Module1
                 ' A zero or negative result is not stored, so the row keeps the last positive
                 ' level.
                 If CTdisp > 0 Then
-                    T_FEET = CTdisp ' Dec 16, 2009
-                    Sensordb(myrecord, 22) = Math.Round(T_FEET, 2, MidpointRounding.AwayFromZero)
-                    T_METER = savmetr
-                    Sensordb(myrecord, 23) = Math.Round(T_METER, 3, MidpointRounding.AwayFromZero)
+                    Sensordb(myrecord, 22) = Math.Round(CTdisp, 2, MidpointRounding.AwayFromZero) ' Dec 16, 2009
+                    Sensordb(myrecord, 23) = Math.Round(savmetr, 3, MidpointRounding.AwayFromZero)
                 End If
 
                 hitlim = B2I(cal20H, cal20L)

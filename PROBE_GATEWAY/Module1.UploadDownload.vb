@@ -295,7 +295,7 @@ Partial Module Module1
         Else
             If Radar = 0 Then  ' gcu
                 ' This sets ClR2 equal to CalD1, so a later radar frame takes the cal3 branch.
-                ClR2 = 126.75  ' 3
+                ClR2 = CalD1  ' 3
 
                 ' SenFrq picks which coefficient set is written. 148 writes f140a to f140d, and 51
                 ' writes f52a to f52d. A SenFrq of 0 or any unlisted value leaves every set

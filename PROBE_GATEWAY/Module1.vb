@@ -60,7 +60,6 @@ Partial Module Module1
     Public spanH, spanL As Integer
     Public pomiarMA As Single
     Public arrpomiar(2) As Single
-    Public T_FEET, T_METER As Single
     Public WindowOutTimer, WindowOutTimerM As Long
     '---------------------------------- distance calibration (Frame4)
     Public TankDist As Integer

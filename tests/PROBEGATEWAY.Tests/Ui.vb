@@ -63,6 +63,13 @@ Friend Module Ui
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
         ready.WaitOne()
+        ' At exit Mono aborts the background threads and waits for them, and this one, pumping messages, did not
+        ' always end (the runner hung after its summary): its loop is ended first.
+        AddHandler AppDomain.CurrentDomain.ProcessExit,
+            Sub()
+                host.BeginInvoke(New MethodInvoker(AddressOf Application.ExitThread))
+                t.Join(10000)
+            End Sub
     End Sub
 
     Public ProbeLog As New List(Of String)

@@ -362,8 +362,8 @@ Public Class Form3
                     Label3.Text = "WindowOutMax: " & Format(footPart, "0") & " feet " & Format(inchPart, "0.0") & " inches   " & Format(savmetr, "0.000") & " m "
                 ElseIf markerD <= switchP And r0a <> 0 Then
                     dist = Math.Abs((markerD - r0b) / r0a)
-                    distMin = Math.Abs((WindowOutTimer - rb) / ra)
-                    distMax = Math.Abs((WindowOutTimerM - rb) / ra)
+                    distMin = Math.Abs((WindowOutTimer - r0b) / r0a)
+                    distMax = Math.Abs((WindowOutTimerM - r0b) / r0a)
                     inchPart = dist
                     inchPart = dist - (Int(dist) \ 12) * 12
                     footPart = (Int(dist) \ 12)

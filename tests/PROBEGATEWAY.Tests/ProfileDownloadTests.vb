@@ -45,6 +45,21 @@ Public Class ProfileDownloadTests
         Dim mark = Ui.ProbeLines().Count
         Ui.Do(Sub() Forms.Form3.command3.PerformClick())
         Assert.True(Ui.Reaches(mark, "ID 4 cmd 48 V=1 P=" & marker))
+        ' A radar at software revision 10, a point below its switch point: the limits (1220 counts) take the lower
+        ' segment's calibration, as the distance does (10 counts an inch from 20: 120 inches).
+        Dim limit = Ui.Get(Function()
+                               Dim saved = {Module1.Radar, Module1.SoftRev, Module1.switchP, Module1.ra, Module1.r0a, Module1.r0b, Module1.WindowOutTimer, Module1.WindowOutTimerM, Module1.markerD}
+                               Module1.Radar = 1 : Module1.SoftRev = 10 : Module1.switchP = 100000 : Module1.ra = 0 : Module1.r0a = 10 : Module1.r0b = 20
+                               Module1.WindowOutTimer = 1220 : Module1.WindowOutTimerM = 1220
+                               Try
+                                   GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(chart, {New MouseEventArgs(MouseButtons.Left, 1, chart.Width \ 2, chart.Height \ 2, 0)})
+                                   Return Forms.Form3.Label2.Text
+                               Finally
+                                   Module1.Radar = saved(0) : Module1.SoftRev = saved(1) : Module1.switchP = saved(2) : Module1.ra = saved(3) : Module1.r0a = saved(4) : Module1.r0b = saved(5)
+                                   Module1.WindowOutTimer = saved(6) : Module1.WindowOutTimerM = saved(7) : Module1.markerD = saved(8)
+                               End Try
+                           End Function)
+        Assert.StartsWith("WindowOutMin: 10 feet 0.0 inches", limit)
         Ui.Do(Sub() Forms.Form3.Close())
     End Sub
 

@@ -458,11 +458,11 @@ Public Class TANK_8
                                     ' Within the cone, the cross-section grows with the square of
                                     ' the fill fraction. Volume is one third of length × width ×
                                     ' (level / cone height)² × level.
-                                    If f_value_str <= Convert.ToSingle(T_H_2.Text) Then
+                                    If f_value_str <= h_f Then
                                         volume = 0.3333 * (qf * w_min * (f_value_str / h_f) * (f_value_str / h_f) * f_value_str)
                                     Else
 
-                                        If f_value_str > Convert.ToSingle(T_H_2.Text) Then
+                                        If f_value_str > h_f Then
 
                                             ' Above the cone, the volume is the full cone (one
                                             ' third of length × width × cone height) plus a

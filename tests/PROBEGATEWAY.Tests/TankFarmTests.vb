@@ -188,5 +188,36 @@ Public Class TankFarmTests
         Dim level = Ui.Get(Function() Forms.CUSTOM_TANKS.items(1).Controls(3).Text)
         Assert.True(Ui.Get(Function() Forms.CUSTOM_TANKS.items(1).Controls(1).Text).Any(AddressOf Char.IsDigit))
         Assert.True(Ui.WaitFor(Function() Forms.CUSTOM_TANKS.items(1).Controls(3).Text <> level, 20))
+        ' A new silo on probe 6 (slot 3), its sizes in feet and the farm in metres, the link stopped at a level: with the
+        ' cone half as high as that level, the volume is the whole cone and the part above it, all in metres.
+        Dim units = Ui.Get(Function() Module1.SIUNITS)
+        Ui.Choose("6")
+        Ui.Do(Sub()
+                  If units = 0 Then Forms.CUSTOM_TANKS.Button2.PerformClick()
+                  Forms.Form1.TANKDISPLAYToolStripMenuItem.PerformClick()
+                  Forms.tanks.Button4.PerformClick()
+                  For Each box In {"T_ID=6", "T_U=0", "T_H=20", "T_H_2=1", "T_D=10", "T_W=10", "T_DENSITY=100"}
+                      Field(Shown(), box.Split("="c)(0)).Text = box.Split("="c)(1)
+                  Next
+              End Sub)
+        Try
+            Dim slot = Function() Forms.CUSTOM_TANKS.items(3).Controls(3).Text
+            Assert.True(Ui.WaitFor(Function() slot().EndsWith(" meter") AndAlso CSng(slot().Split(" "c)(1)) > 0.3, 120))
+            Ui.Do(Sub() Forms.Form1.ToolStripButton5.PerformClick())
+            Threading.Thread.Sleep(2500)
+            Dim siloLevel = Ui.Get(Function() CSng(slot().Split(" "c)(1)))
+            Dim cone = siloLevel / 2 / 0.3048
+            Ui.Do(Sub() Field(Shown(), "T_H_2").Text = cone.ToString())
+            Threading.Thread.Sleep(2500)
+            Dim side = 10 * 0.3048, coneHeight = cone * 0.3048
+            Dim volume = 1000 * side * side * (coneHeight / 3 + siloLevel - coneHeight)
+            Assert.InRange(Ui.Get(Function() CSng(Field(Shown(), "VMETER").Text.Split(" "c)(0))), 0.99 * volume, 1.01 * volume)
+        Finally
+            Ui.Do(Sub()
+                      Shown().Close()
+                      If units = 0 Then Forms.CUSTOM_TANKS.Button2.PerformClick()
+                  End Sub)
+            Ui.StartLink()
+        End Try
     End Sub
 End Class

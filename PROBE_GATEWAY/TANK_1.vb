@@ -104,7 +104,7 @@ Public Class TANK_1
 
                     If T_ID.Text <> "" Then
 
-                        If T_ID.Text <> "" And T_ID.Text = v14 Then
+                        If T_ID.Text <> "" AndAlso IsNumeric(T_ID.Text) AndAlso T_ID.Text = v14 Then
 
                             answer = -1
                             For q4 = 0 To 20

@@ -177,7 +177,7 @@ Public Class TANK_6
                     rPKT = CSng(Mid(CUSTOM_TANKS.items(J).Controls.Item(4).Text, PKT + 1, 2))
 
                     If T_ID.Text <> "" Then
-                        If T_ID.Text <> "" And T_ID.Text = rPKT Then
+                        If T_ID.Text <> "" AndAlso IsNumeric(T_ID.Text) AndAlso T_ID.Text = rPKT Then
 
                             Dim index_tank As Object
                             index_tank = -1

@@ -218,7 +218,7 @@ Public Class TANK_7
                 If Q3 <> 0 AndAlso IsNumeric(Mid(CUSTOM_TANKS.items(C6).Controls(4).Text, Q3 + 1, 2)) Then
                     TID = CSng(Mid(CUSTOM_TANKS.items(C6).Controls(4).Text, Q3 + 1, 2))
                     If T_ID.Text <> "" Then
-                        If T_ID.Text <> "" And T_ID.Text = TID Then
+                        If T_ID.Text <> "" AndAlso IsNumeric(T_ID.Text) AndAlso T_ID.Text = TID Then
                             Q1 = -1
                             ' The last row from 0 to 20 whose column 0 equals this tank's ID and
                             ' whose columns 22 and 23 are both nonzero wins; the loop does not

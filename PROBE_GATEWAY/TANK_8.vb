@@ -63,7 +63,7 @@ Public Class TANK_8
                 If ml <> 0 AndAlso IsNumeric(Mid(CUSTOM_TANKS.items(i).Controls.Item(4).Text, ml + 1, 2)) Then
                     slotId = CSng(Mid(CUSTOM_TANKS.items(i).Controls.Item(4).Text, ml + 1, 2))
                     If T_ID.Text <> "" Then
-                        If T_ID.Text <> "" And T_ID.Text = slotId Then  'we know the custom tank ID
+                        If T_ID.Text <> "" AndAlso IsNumeric(T_ID.Text) AndAlso T_ID.Text = slotId Then  'we know the custom tank ID
                             sensorRow = -1
                             ' When several sensor rows carry this ID, the last one wins. Rows
                             ' count only when columns 22 and 23 are both nonzero.

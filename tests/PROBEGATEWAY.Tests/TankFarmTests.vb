@@ -82,6 +82,9 @@ Public Class TankFarmTests
                           Field(Shown(), "T_H").Text = ""
                       End Sub)
                 Threading.Thread.Sleep(2500)
+                ' Then the ID box retyped: text that is no number yet.
+                Ui.Do(Sub() Field(Shown(), "T_ID").Text = "A")
+                Threading.Thread.Sleep(1500)
                 Ui.Seen.Clear()
                 Ui.Do(Sub()
                           Dim w = Shown()

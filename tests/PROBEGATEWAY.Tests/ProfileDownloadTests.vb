@@ -34,8 +34,9 @@ Public Class ProfileDownloadTests
         Ui.Do(Sub() Forms.Form3.command1.PerformClick())
         ' A click in the middle of the frozen chart.
         Dim chart = Ui.Get(Function() Forms.Form3.MSChart1)
+        Dim clickMiddle As Action = Sub() GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(chart, {New MouseEventArgs(MouseButtons.Left, 1, chart.Width \ 2, chart.Height \ 2, 0)})
         Dim label = Ui.Get(Function()
-                               GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(chart, {New MouseEventArgs(MouseButtons.Left, 1, chart.Width \ 2, chart.Height \ 2, 0)})
+                               clickMiddle()
                                Return Forms.Form3.Label1.Text
                            End Function)
         Dim marker = Ui.Get(Function() Module1.markerD)
@@ -52,7 +53,7 @@ Public Class ProfileDownloadTests
                                Module1.Radar = 1 : Module1.SoftRev = 10 : Module1.switchP = 100000 : Module1.ra = 0 : Module1.r0a = 10 : Module1.r0b = 20
                                Module1.WindowOutTimer = 1220 : Module1.WindowOutTimerM = 1220
                                Try
-                                   GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(chart, {New MouseEventArgs(MouseButtons.Left, 1, chart.Width \ 2, chart.Height \ 2, 0)})
+                                   clickMiddle()
                                    Return Forms.Form3.Label2.Text
                                Finally
                                    Module1.Radar = saved(0) : Module1.SoftRev = saved(1) : Module1.switchP = saved(2) : Module1.ra = saved(3) : Module1.r0a = saved(4) : Module1.r0b = saved(5)

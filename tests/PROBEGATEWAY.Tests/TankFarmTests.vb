@@ -209,10 +209,10 @@ Public Class TankFarmTests
             Ui.Do(Sub() Forms.Form1.ToolStripButton5.PerformClick())
             Threading.Thread.Sleep(2500)
             Dim siloLevel = Ui.Get(Function() CSng(slot().Split(" "c)(1)))
-            Dim cone = siloLevel / 2 / 0.3048
-            Ui.Do(Sub() Field(Shown(), "T_H_2").Text = cone.ToString())
+            Dim coneHeight = siloLevel / 2
+            Ui.Do(Sub() Field(Shown(), "T_H_2").Text = (coneHeight / 0.3048).ToString())
             Threading.Thread.Sleep(2500)
-            Dim side = 10 * 0.3048, coneHeight = cone * 0.3048
+            Dim side = 10 * 0.3048
             Dim volume = 1000 * side * side * (coneHeight / 3 + siloLevel - coneHeight)
             Assert.InRange(Ui.Get(Function() CSng(Field(Shown(), "VMETER").Text.Split(" "c)(0))), 0.99 * volume, 1.01 * volume)
         Finally
